@@ -1,0 +1,4 @@
+Partial Class frmIndustryComparativeCapacityVisualizer
+    Inherits com.galdalor.pelnevan.synergy.pluginAPI.SynergyForm
+
+End Class

@@ -1,0 +1,18 @@
+/*
+ * Yields one site solution per site of the allocator, built lazily as the sequence is read, so
+ * each enumeration runs the hardware search again.
+ */
+using System.Collections.Generic;
+using com.galdalor.pelnevan.synergy.dbapi20;
+using com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
+using com.galdalor.pelnevan.synergy.dbapi20.ExtensionIntentManager;
+
+namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
+    public class GaldaLorSolutionFactory : IDeterminesSiteHardware {
+
+        public IEnumerable<ISiteHardware> DetermineSiteHardwareToMeetCapacityRequirements(SiteAndPoolAllocator allocator, GetsModelHint modelHinter) {
+            foreach (var site in allocator.Sites)
+                yield return new GaldaLorSiteSolution(site, modelHinter);
+        }
+    }
+}

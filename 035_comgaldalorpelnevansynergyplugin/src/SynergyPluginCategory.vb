@@ -1,0 +1,19 @@
+''' <summary>
+''' Main categories are single bits from &amp;H10000 upward. Subcategories OR a low bit into
+''' MODELING: PERF_MODELING is &amp;H40004, and And-ing it with MODELING gives MODELING back.
+''' </summary>
+Public Enum SynergyPluginCategory As ULong
+    NONE = &H0
+    PORTFOLIO = &H10000
+    REFERENCE = &H20000
+    MODELING = &H40000
+    DESIGNERS = &H80000
+    REPORTS = &H100000
+    TOOLS = &H200000
+    PLANNING = &H400000
+
+    ' Sub-categories
+    CAPACITY_MODELING = MODELING Or &H1
+    ENV_MODELING = MODELING Or &H2
+    PERF_MODELING = MODELING Or &H4
+End Enum

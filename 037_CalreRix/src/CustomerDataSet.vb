@@ -1,0 +1,3 @@
+Partial Class CustomerDataSet
+
+End Class
