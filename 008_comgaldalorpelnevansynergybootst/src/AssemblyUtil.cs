@@ -42,10 +42,10 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
 		{
 			Assembly entryAssembly	= Assembly.GetEntryAssembly();
 			string exeName			= entryAssembly.Location.ToString();
-			// Cuts at the last backslash, so C:\Apps\tool.exe becomes C:\Apps; a path with no
-			// backslash, or with one only at index 0, comes back unchanged with the file name
-			// still on it.
-			int nPos				= exeName.LastIndexOf('\\');
+			// Cuts at the last backslash or slash, so C:\Apps\tool.exe becomes C:\Apps and
+			// /opt/app/tool.exe becomes /opt/app; a path with neither, or with one only at index 0,
+			// comes back unchanged with the file name still on it.
+			int nPos				= exeName.LastIndexOfAny(new char[] { '\\', '/' });
 			if ( nPos > 0 )
 				exeName				= exeName.Substring( 0, nPos );
 			return exeName;
