@@ -26,6 +26,18 @@ Public Class HtmlMessageBox
         Return HtmlMessageBox.ShowMessage(Nothing, title, message, buttons, defaultButton)
     End Function
 
+    ''' <summary>
+    ''' The kind of message a caller shows; the box looks the same for each kind.
+    ''' </summary>
+    Public Enum MESSAGE_TYPE
+        INFORMATION
+        WARNING
+    End Enum
+
+    Public Shared Function ShowMessage(ByVal owner As System.Windows.Forms.IWin32Window, ByVal title As String, ByVal message As String, ByVal buttons() As String, ByVal messageType As MESSAGE_TYPE) As Integer
+        Return HtmlMessageBox.ShowMessage(owner, title, message, buttons, 0)
+    End Function
+
     Public Shared Function ShowMessage(ByVal owner As System.Windows.Forms.IWin32Window, ByVal title As String, ByVal message As String, Optional ByVal buttons() As String = Nothing, Optional ByVal defaultButton As Integer = 0) As Integer 'result is index into buttons array of the one that was clicked, or -1 if the user clicked the close icon (X)
         ' Each call builds a fresh dialog. The value returned is the clicked button index, not a
         ' DialogResult.
@@ -88,6 +100,10 @@ Public Class HtmlMessageBox
         ' Navigating to about:blank first gives the browser a Document that the HTML can then be
         ' written into.
         wbMessage.Navigate("about:blank")
+        ' Mono's WebBrowser has no Document: there the message goes in through DocumentText.
+        If wbMessage.Document Is Nothing Then
+            wbMessage.DocumentText = strMessage
+        Else
         wbMessage.Document.Write(strMessage)
         wbMessage.Document.BackColor = Me.BackColor
 
@@ -99,6 +115,7 @@ Public Class HtmlMessageBox
             ' with a client height of 221 adds 79 pixels.
             Dim overHeight As Integer = scrollHeight - clientHeight
             Me.Height = Me.Height + overHeight
+        End If
         End If
 
         ' The layout panel grows by columns, so the buttons line up in one row in label order.
@@ -127,6 +144,7 @@ Public Class HtmlMessageBox
     ''' background colour and resizes again only if the body still overflows.
     ''' </summary>
     Private Sub wbMessage_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles wbMessage.DocumentCompleted
+        If wbMessage.Document Is Nothing Then Return
         If wbMessage.Document.BackColor <> Me.BackColor Then
             wbMessage.Document.BackColor = Me.BackColor
         End If

@@ -1,23 +1,93 @@
 ''' <summary>
-''' Wraps the Win32 ANSI private-profile API for a single INI file path. Every reader except
+''' Reads and writes one INI file path in the manner of the Win32 ANSI private-profile API. Every reader except
 ''' GetInteger goes through one unmanaged buffer shared by all instances.
 ''' </summary>
 Public Class IniFile
 
     ''' <summary>
-    ''' Declared with an IntPtr buffer so the same unmanaged memory can receive null-separated lists
-    ''' of names as well as single values.
+    ''' The kernel32 private-profile functions are missing under Mono, so these managed ones take
+    ''' their place with the same names, arguments and results: they read the INI text, answer
+    ''' into the buffer (lists separated by nulls), and rewrite the file on every change.
+    ''' Section and key names match without regard to case, as the API does.
     ''' </summary>
-    Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As IntPtr, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    'buffer version - use when expected string may contain nulls
-    Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-    Private Declare Function GetPrivateProfileInt Lib "kernel32" Alias "GetPrivateProfileIntA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal nDefault As Integer, ByVal lpFileName As String) As Integer
+    Private Shared Function LoadIni(ByVal lpFileName As String) As List(Of KeyValuePair(Of String, List(Of String())))
+        Dim ini As New List(Of KeyValuePair(Of String, List(Of String())))
+        If Not IO.File.Exists(lpFileName) Then Return ini
+        For Each strLine As String In IO.File.ReadAllLines(lpFileName, Text.Encoding.Default)
+            Dim t As String = strLine.Trim()
+            If t.StartsWith("[") AndAlso t.EndsWith("]") Then
+                ini.Add(New KeyValuePair(Of String, List(Of String()))(t.Substring(1, t.Length - 2).Trim(), New List(Of String())))
+            ElseIf ini.Count > 0 AndAlso t.IndexOf("="c) > 0 AndAlso Not t.StartsWith(";") Then
+                ini(ini.Count - 1).Value.Add(New String() {t.Substring(0, t.IndexOf("="c)).Trim(), t.Substring(t.IndexOf("="c) + 1).Trim()})
+            End If
+        Next
+        Return ini
+    End Function
+
+    Private Shared Function FindIni(ByVal ini As List(Of KeyValuePair(Of String, List(Of String()))), ByVal strSection As String) As List(Of String())
+        For Each kv As KeyValuePair(Of String, List(Of String())) In ini
+            If String.Equals(kv.Key, strSection, StringComparison.OrdinalIgnoreCase) Then Return kv.Value
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function FindKey(ByVal keys As List(Of String()), ByVal strKey As String) As Integer
+        Return If(keys Is Nothing, -1, keys.FindIndex(Function(k) String.Equals(k(0), strKey, StringComparison.OrdinalIgnoreCase)))
+    End Function
+
+    Private Shared Function CopyToBuffer(ByVal strValue As String, ByVal lpReturnedString As IntPtr, ByVal nSize As Integer) As Integer
+        Dim bytes() As Byte = Text.Encoding.Default.GetBytes(strValue)
+        Dim nLength As Integer = Math.Min(bytes.Length, nSize - 1)
+        Runtime.InteropServices.Marshal.Copy(bytes, 0, lpReturnedString, nLength)
+        Runtime.InteropServices.Marshal.WriteByte(lpReturnedString, nLength, 0)
+        Return nLength
+    End Function
+
+    Private Shared Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As IntPtr, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+        Dim keys As List(Of String()) = FindIni(LoadIni(lpFileName), lpApplicationName)
+        Dim strValue As String = If(lpDefault, String.Empty)
+        If keys IsNot Nothing AndAlso lpKeyName Is Nothing Then
+            strValue = String.Concat(keys.Select(Function(k) k(0) & ControlChars.NullChar))
+        ElseIf FindKey(keys, lpKeyName) >= 0 Then
+            strValue = keys(FindKey(keys, lpKeyName))(1)
+        End If
+        Return CopyToBuffer(strValue, lpReturnedString, nSize)
+    End Function
+
+    Private Shared Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+        Dim ini As List(Of KeyValuePair(Of String, List(Of String()))) = LoadIni(lpFileName)
+        Dim keys As List(Of String()) = FindIni(ini, lpApplicationName)
+        If lpKeyName Is Nothing Then
+            ini.RemoveAll(Function(kv) kv.Value Is keys)
+        ElseIf keys IsNot Nothing OrElse lpString IsNot Nothing Then
+            If keys Is Nothing Then
+                keys = New List(Of String())
+                ini.Add(New KeyValuePair(Of String, List(Of String()))(lpApplicationName, keys))
+            End If
+            Dim nIndex As Integer = FindKey(keys, lpKeyName)
+            If nIndex >= 0 Then keys.RemoveAt(nIndex) Else nIndex = keys.Count
+            If lpString IsNot Nothing Then keys.Insert(nIndex, New String() {lpKeyName, lpString})
+        End If
+        IO.File.WriteAllLines(lpFileName, ini.SelectMany(Function(kv) {"[" & kv.Key & "]"}.Concat(kv.Value.Select(Function(k) k(0) & "=" & k(1)))), Text.Encoding.Default)
+        Return 1
+    End Function
+
+    Private Shared Function GetPrivateProfileInt(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal nDefault As Integer, ByVal lpFileName As String) As Integer
+        Dim keys As List(Of String()) = FindIni(LoadIni(lpFileName), lpApplicationName)
+        Return If(FindKey(keys, lpKeyName) < 0, nDefault, CInt(Val(keys(FindKey(keys, lpKeyName))(1))))
+    End Function
+
     ''' <summary>
-    ''' The same export as WritePrivateProfileString, but declared with Integer parameters so that
-    ''' zeros can be passed as null pointers.
+    ''' Stands for the API's flush request: the managed functions keep no cached copy, so there is
+    ''' nothing to flush.
     ''' </summary>
-    Private Declare Function FlushPrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As Integer, ByVal lpKeyName As Integer, ByVal lpString As Integer, ByVal lpFileName As String) As Integer
-    Private Declare Function GetPrivateProfileSectionNames Lib "kernel32" Alias "GetPrivateProfileSectionNamesA" (ByVal lpReturnedString As IntPtr, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+    Private Shared Function FlushPrivateProfileString(ByVal lpApplicationName As Integer, ByVal lpKeyName As Integer, ByVal lpString As Integer, ByVal lpFileName As String) As Integer
+        Return 0
+    End Function
+
+    Private Shared Function GetPrivateProfileSectionNames(ByVal lpReturnedString As IntPtr, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+        Return CopyToBuffer(String.Concat(LoadIni(lpFileName).Select(Function(kv) kv.Key & ControlChars.NullChar)), lpReturnedString, nSize)
+    End Function
 
 #Region "Member Variables"
 

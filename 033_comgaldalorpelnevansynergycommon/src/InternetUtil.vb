@@ -73,7 +73,12 @@ Public Class InternetUtil
 
     Public Function setWebBrowserControlCookie(ByVal strURL As String, ByVal strName As String, ByVal strData As String) As Boolean
         'see also: didc.registerAWMCookies
-        Return InternetSetCookie(strURL, strName, strData)
+        Try
+            Return InternetSetCookie(strURL, strName, strData)
+        Catch ex As DllNotFoundException
+            ' wininet is missing under Mono, and Mono's WebBrowser keeps no WinINet cookies.
+            Return False
+        End Try
     End Function
 
     ''' <summary>

@@ -104,6 +104,15 @@ Public Class LoginUtil
         UNKNOWN = 0
         INTERNAL = 1
         EXTERNAL = 2
+        ''' <summary>
+        ''' Names the callers use: inside the company's own network is GaldaLor, outside it EMC;
+        ''' reaching the public web services (where the sign-in and the Environments Library
+        ''' answer) is WEB, also called CONTEXT_VALID_LOGIN.
+        ''' </summary>
+        GaldaLor = INTERNAL
+        EMC = EXTERNAL
+        WEB = EXTERNAL
+        CONTEXT_VALID_LOGIN = EXTERNAL
     End Enum
 
     ''' <summary>

@@ -218,7 +218,7 @@ Public Class RegistryUtil
             ' open or create 
             rkey = rkParent.OpenSubKey(strKeyName, bWriteable)
             If ((rkey Is Nothing) And bCreateIfMissing) Then
-                rkey = rkParent.CreateSubKey(strKeyName, CInt(IIf(bWriteable, RegistryKeyPermissionCheck.ReadWriteSubTree, RegistryKeyPermissionCheck.Default)))
+                rkey = rkParent.CreateSubKey(strKeyName, CType(IIf(bWriteable, RegistryKeyPermissionCheck.ReadWriteSubTree, RegistryKeyPermissionCheck.Default), RegistryKeyPermissionCheck))
             End If
         End If
 

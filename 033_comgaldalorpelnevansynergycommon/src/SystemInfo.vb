@@ -113,7 +113,14 @@ Public Class SystemInfo
         Dim strValue As String = String.Empty
         Dim strSelection As String = String.Format("select {0} from {1}", strItem, strKey)
         Dim query = New ManagementObjectSearcher(strSelection)
-        Dim queryCollection As ManagementObjectCollection = query.Get()
+        Dim queryCollection As ManagementObjectCollection
+        Try
+            queryCollection = query.Get()
+        Catch ex As NotImplementedException
+            ' WMI is not implemented under Mono: there the machine id stands for the BIOS
+            ' serial number, and the other sources give nothing.
+            Return If(strKey = "Win32_BIOS" AndAlso IO.File.Exists("/etc/machine-id"), IO.File.ReadAllText("/etc/machine-id").Trim(), String.Empty)
+        End Try
         If (Not queryCollection Is Nothing) Then
             Dim mo As ManagementObject
             Dim propData As PropertyData
@@ -139,7 +146,12 @@ Public Class SystemInfo
         Dim strValue As String = String.Empty
         ' The drive holding C: is the one identified; if C: cannot be traced to a partition,
         ' the result is an empty string.
-        Dim strPartitionId As String = getPartitionDeviceId("C:")
+        Dim strPartitionId As String
+        Try
+            strPartitionId = getPartitionDeviceId("C:")
+        Catch ex As NotImplementedException
+            Return getSysBlockDriveId()
+        End Try
         If (strPartitionId.Length > 0) Then
             Dim strPhysicalDrive As String = getPhysicalDriveId(strPartitionId)
             ' Association references store the drive DeviceID with escaped, doubled
@@ -175,6 +187,21 @@ Public Class SystemInfo
         End If
 
         Return strValue
+    End Function
+
+    ''' <summary>
+    ''' WMI is not implemented under Mono: there the first disk under /sys/block gives the same
+    ''' "model+++serial" shape, with its name for a missing model and its size in sectors for a
+    ''' missing serial number.
+    ''' </summary>
+    Private Function getSysBlockDriveId() As String
+        Dim arrDisks() As String = If(IO.Directory.Exists("/sys/block"), IO.Directory.GetDirectories("/sys/block"), New String() {})
+        For Each strDisk As String In arrDisks.Where(Function(d) Not IO.Path.GetFileName(d) Like "loop*" AndAlso Not IO.Path.GetFileName(d) Like "*ram*").OrderBy(Function(d) d)
+            Dim strModel As String = If(IO.File.Exists(strDisk & "/device/model"), IO.File.ReadAllText(strDisk & "/device/model").Trim(), IO.Path.GetFileName(strDisk))
+            Dim strSerial As String = If(IO.File.Exists(strDisk & "/device/serial"), IO.File.ReadAllText(strDisk & "/device/serial").Trim(), IO.File.ReadAllText(strDisk & "/size").Trim())
+            Return String.Format("{0}+++{1}", strModel, strSerial)
+        Next
+        Return String.Empty
     End Function
 
     Private Function getPartitionDeviceId(ByVal strDiskId As String) As String

@@ -20,7 +20,7 @@ Public Class TimeUtil
         Return elapsedMilliSeconds
     End Function
 
-    Shared dateUnixOrigin As DateTime
+    Shared dateUnixOrigin As DateTime = New DateTime(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)
 
     Shared Function getUnixTime() As Integer
         Dim nSeconds As Double = (DateTime.UtcNow - dateUnixOrigin).TotalSeconds

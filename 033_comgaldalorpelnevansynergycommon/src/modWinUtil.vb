@@ -89,6 +89,19 @@ Public Module modWinUtil
     Private Declare Function AdjustWindowRect Lib "user32" (ByRef lpRect As RECT, ByVal dwStyle As Integer, ByVal bMenu As Integer) As Integer
     Public Declare Function MessageBeep Lib "user32" (ByVal nType As MessageBeepType) As Boolean
 
+    Private iwWatcher As InputWatcher = Nothing
+
+    Private Class InputWatcher
+        Implements IMessageFilter
+        Public dwLastInput As Integer = Environment.TickCount
+
+        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            ' WM_KEYFIRST..WM_KEYLAST and WM_MOUSEFIRST..WM_MOUSELAST
+            If (m.Msg >= &H100 AndAlso m.Msg <= &H109) OrElse (m.Msg >= &H200 AndAlso m.Msg <= &H20E) Then dwLastInput = Environment.TickCount
+            Return False
+        End Function
+    End Class
+
     ''' <summary>
     ''' Get's the idle time for the system
     ''' </summary>
@@ -99,7 +112,16 @@ Public Module modWinUtil
         ' GetLastInputInfo needs cbSize to hold the structure's byte size, which is 8 for two
         ' 4-byte fields.
         lastInputInfo.cbSize = Len(lastInputInfo)
-        If GetLastInputInfo(lastInputInfo) Then
+        Dim bHaveInput As Boolean
+        Try
+            bHaveInput = GetLastInputInfo(lastInputInfo)
+        Catch ex As DllNotFoundException
+            ' user32 is missing under Mono: the tick count of the last key or mouse message
+            ' this application received stands in for the system's last input.
+            If iwWatcher Is Nothing Then iwWatcher = New InputWatcher : Application.AddMessageFilter(iwWatcher)
+            lastInputInfo.dwTime = iwWatcher.dwLastInput : bHaveInput = True
+        End Try
+        If bHaveInput Then
             Dim tempVar As Long = Environment.TickCount
             Dim temp As Long = lastInputInfo.dwTime
             ' Both values are 32-bit tick counts in milliseconds since startup, so the difference
@@ -129,7 +151,15 @@ Public Module modWinUtil
         ' A missing or disposed form is never reported as foreground.
         IsForegroundWindow = False
         If ((frm Is Nothing = False) AndAlso (frm.IsDisposed = False)) Then
-            Dim foregroundWindowHandle As Integer = GetForegroundWindow()
+            Dim foregroundWindowHandle As Integer
+            Try
+                foregroundWindowHandle = GetForegroundWindow()
+            Catch ex As DllNotFoundException
+                ' user32 is missing under Mono: the active form of this application is taken
+                ' as the foreground window.
+                If Form.ActiveForm Is Nothing Then Return False
+                foregroundWindowHandle = Form.ActiveForm.Handle
+            End Try
             IsForegroundWindow = (frm.Handle = foregroundWindowHandle)
             ' Falls back to the application's active form, so another form of this application in
             ' the foreground, such as a popup, also counts.
