@@ -311,6 +311,7 @@ Public Class SynergyMetricsValidator
             If tsPostInterval.TotalMinutes < -180 Then ' If server time is more than 3 hours ahead, most likely a compromise, unless we need to revoke
                 bCanPost = True
             ElseIf tsPostInterval.TotalHours < 48 Then
+                bCanPost = False
             End If
         End If
 
