@@ -174,7 +174,7 @@ Public Class LicenseManager
                     row.Item("Features") = features
                 End If
             Else
-                Dim strError As Object = "An identical GUID is already registered!"
+                Return "An identical GUID is already registered!"
             End If
         Else
             row.Item("ID") = productid
@@ -709,7 +709,7 @@ Public Class LicenseManager
 #Region "bit manipulation function"
     Private Function IsTrue(ByVal nVal1 As Integer, ByVal nVal2 As Integer) As Boolean
 
-        If ((nVal1 And nVal2) = nVal1 Or (nVal1 And nVal2) = nVal2) Then
+        If ((nVal1 And nVal2) = nVal2) Then
             IsTrue = True
         Else
             IsTrue = False

@@ -1,0 +1,76 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My.Resources
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module Resources
+        
+        Private resourceMan As Global.System.Resources.ResourceManager
+        
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+        
+        '<summary>
+        '  Returns the cached ResourceManager instance used by this class.
+        '</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("com.galdalor.pelnevan.synergy.licensing.Resources", GetType(Resources).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '<summary>
+        '  Overrides the current thread's CurrentUICulture property for all
+        '  resource lookups using this strongly typed resource class.
+        '</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Friend ReadOnly Property ERR_LICENSE_EXISTS() As String
+            Get
+                Return ResourceManager.GetString("ERR_LICENSE_EXISTS", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ERR_LICENSE_EXPIRED() As String
+            Get
+                Return ResourceManager.GetString("ERR_LICENSE_EXPIRED", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ERR_LICENSE_INVALID() As String
+            Get
+                Return ResourceManager.GetString("ERR_LICENSE_INVALID", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property ERR_REGISTRATION_MISSING() As String
+            Get
+                Return ResourceManager.GetString("ERR_REGISTRATION_MISSING", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property MSG_LICENSE_REQUEST_SENT() As String
+            Get
+                Return ResourceManager.GetString("MSG_LICENSE_REQUEST_SENT", resourceCulture)
+            End Get
+        End Property
+        
+    End Module
+End Namespace
