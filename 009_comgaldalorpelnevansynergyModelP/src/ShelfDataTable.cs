@@ -87,9 +87,9 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability
                 // The base handler runs first, then the handler field is invoked only when it is
                 // not null, wrapping the row in a ShelfRowChangeEvent.
                 base.OnRowChanged(e);
-                if (this.d != null)
+                if (this.ShelfRowChanged != null)
                 {
-                    this.d(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
+                    this.ShelfRowChanged(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
                 }
             }
 
@@ -97,9 +97,9 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability
             protected override void OnRowChanging(DataRowChangeEventArgs e)
             {
                 base.OnRowChanging(e);
-                if (this.c != null)
+                if (this.ShelfRowChanging != null)
                 {
-                    this.c(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
+                    this.ShelfRowChanging(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
                 }
             }
 
@@ -107,9 +107,9 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability
             protected override void OnRowDeleted(DataRowChangeEventArgs e)
             {
                 base.OnRowDeleted(e);
-                if (this.g != null)
+                if (this.ShelfRowDeleted != null)
                 {
-                    this.g(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
+                    this.ShelfRowDeleted(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
                 }
             }
 
@@ -117,9 +117,9 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability
             protected override void OnRowDeleting(DataRowChangeEventArgs e)
             {
                 base.OnRowDeleting(e);
-                if (this.f != null)
+                if (this.ShelfRowDeleting != null)
                 {
-                    this.f(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
+                    this.ShelfRowDeleting(this, new ShelfRowChangeEvent((ShelfRow)e.Row, e.Action));
                 }
             }
 

@@ -476,32 +476,32 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowChanged(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowChanged(e);
-                if ((this.b != null)) {
-                    this.b(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
+                if ((this.driveRowChanged != null)) {
+                    this.driveRowChanged(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
                 }
             }
             
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowChanging(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowChanging(e);
-                if ((this.a != null)) {
-                    this.a(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
+                if ((this.driveRowChanging != null)) {
+                    this.driveRowChanging(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
                 }
             }
             
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowDeleted(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowDeleted(e);
-                if ((this.d != null)) {
-                    this.d(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
+                if ((this.driveRowDeleted != null)) {
+                    this.driveRowDeleted(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
                 }
             }
             
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowDeleting(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowDeleting(e);
-                if ((this.c != null)) {
-                    this.c(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
+                if ((this.driveRowDeleting != null)) {
+                    this.driveRowDeleting(this, new DriveRowChangeEvent(((DriveRow)(e.Row)), e.Action));
                 }
             }
             

@@ -84,32 +84,32 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowChanged(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowChanged(e);
-                if ((this.ae != null)) {
-                    this.ae(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
+                if ((this.PlatformModelRowChanged != null)) {
+                    this.PlatformModelRowChanged(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
                 }
             }
             
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowChanging(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowChanging(e);
-                if ((this.ad != null)) {
-                    this.ad(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
+                if ((this.PlatformModelRowChanging != null)) {
+                    this.PlatformModelRowChanging(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
                 }
             }
             
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowDeleted(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowDeleted(e);
-                if ((this.ag != null)) {
-                    this.ag(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
+                if ((this.PlatformModelRowDeleted != null)) {
+                    this.PlatformModelRowDeleted(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
                 }
             }
             
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
             protected override void OnRowDeleting(global::System.Data.DataRowChangeEventArgs e) {
                 base.OnRowDeleting(e);
-                if ((this.af != null)) {
-                    this.af(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
+                if ((this.PlatformModelRowDeleting != null)) {
+                    this.PlatformModelRowDeleting(this, new PlatformModelRowChangeEvent(((PlatformModelRow)(e.Row)), e.Action));
                 }
             }
             
