@@ -429,7 +429,7 @@ namespace com.galdalor.pelnevan.synergy.activationCleanupTool.util
 			RestoreDataFile(strSourceFolder, strDestFolder, MetricsFileName);
 			RestoreDataFile(strSourceFolder, strDestFolder, ResponseFileName);
 
-			lfLogFile.WriteLine(1, "Backing up license file...");
+			lfLogFile.WriteLine(1, "Restoring license file...");
 			String strSourceFile = String.Format("{0}\\{1}", strSourceFolder, LicenseFileName);
 			if (File.Exists(strSourceFile))
 			{
