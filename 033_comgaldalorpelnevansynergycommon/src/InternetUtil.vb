@@ -75,7 +75,7 @@ Public Class InternetUtil
         'see also: didc.registerAWMCookies
         Try
             Return InternetSetCookie(strURL, strName, strData)
-        Catch ex As DllNotFoundException
+        Catch ex As TypeLoadException
             ' wininet is missing under Mono, and Mono's WebBrowser keeps no WinINet cookies.
             Return False
         End Try

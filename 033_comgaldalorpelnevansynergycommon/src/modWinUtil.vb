@@ -115,8 +115,8 @@ Public Module modWinUtil
         Dim bHaveInput As Boolean
         Try
             bHaveInput = GetLastInputInfo(lastInputInfo)
-        Catch ex As DllNotFoundException
-            ' user32 is missing under Mono: the tick count of the last key or mouse message
+        Catch ex As TypeLoadException
+            ' user32 is missing or lacks this call under Mono: the tick count of the last key or mouse message
             ' this application received stands in for the system's last input.
             If iwWatcher Is Nothing Then iwWatcher = New InputWatcher : Application.AddMessageFilter(iwWatcher)
             lastInputInfo.dwTime = iwWatcher.dwLastInput : bHaveInput = True
@@ -154,8 +154,8 @@ Public Module modWinUtil
             Dim foregroundWindowHandle As Integer
             Try
                 foregroundWindowHandle = GetForegroundWindow()
-            Catch ex As DllNotFoundException
-                ' user32 is missing under Mono: the active form of this application is taken
+            Catch ex As TypeLoadException
+                ' user32 is missing or lacks this call under Mono: the active form of this application is taken
                 ' as the foreground window.
                 If Form.ActiveForm Is Nothing Then Return False
                 foregroundWindowHandle = Form.ActiveForm.Handle

@@ -1,0 +1,87 @@
+Imports System.IO
+Imports com.galdalor.pelnevan.synergy.common
+
+Public Class CommonTests
+    <Fact>
+    Public Sub SettingsRoundTripThroughTheIniFileKeepsEachType()
+        Dim ss As SynergySettings = SynergySettings.Instance
+        ss.setValue("VbTests", "bFlag", True)
+        ss.setValue("VbTests", "nCount", 42)
+        ss.setValue("VbTests", "strName", "a=b c")
+        ss.setValue("VbTests", "strGone", "x")
+        ss.save()
+        ss.setValue("VbTests", "strGone", Nothing)
+        ss.save()
+        ss.load()
+        Assert.Equal(True, ss.getValue("VbTests", "bFlag"))
+        Assert.Equal(42, ss.getValue("VbTests", "nCount"))
+        Assert.Equal("a=b c", ss.getValue("VbTests", "strName"))
+        Assert.Null(ss.getValue("VbTests", "strGone"))
+        Assert.Contains("[VbTests]", File.ReadAllText(Path.Combine(ss.DataDirectory, "SynergySettings.ini")))
+    End Sub
+
+    <Fact>
+    Public Sub IniFileReadsNamesWithoutRegardToCase()
+        Dim strFile As String = Path.GetTempFileName()
+        File.WriteAllLines(strFile, {"; comment", "[Main]", "Size = 12", "Name=x"})
+        Dim ini As New IniFile(strFile)
+        Assert.Equal(12, ini.GetInteger("MAIN", "size", -1))
+        Assert.Equal(-1, ini.GetInteger("Main", "missing", -1))
+        Assert.Equal(New List(Of String) From {"Size", "Name"}, ini.GetSectionKeys("main"))
+        Assert.True(ini.DeleteSection("Main"))
+        Assert.Null(ini.GetSectionNames())
+        File.Delete(strFile)
+    End Sub
+
+    <Fact>
+    Public Sub UsageCounterAddsIdleStretchesOnly()
+        Dim uc As New UsageTimeCounter
+        Assert.False(uc.handleIdleChanged(True, 0))
+        uc.start(False)
+        Threading.Thread.Sleep(1200)
+        Assert.True(uc.handleIdleChanged(True, 1))
+        Assert.False(uc.handleIdleChanged(True, 1))
+        Assert.True(uc.handleIdleChanged(False))
+        Assert.InRange(uc.TotalIdleTime, 1L, 2L)
+        ' idle time reported from before the start counts only from the start
+        Assert.True(uc.handleIdleChanged(True, 100000))
+        Assert.True(uc.handleIdleChanged(False, 0))
+        Dim parts() As String = uc.getMetricsValue().Split(" "c)
+        Assert.True(CLng(parts(1)) >= 0, uc.getMetricsValue())
+    End Sub
+
+    <Fact>
+    Public Sub UnixTimeCountsFrom1970()
+        Dim nExpected As Long = CLng((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalSeconds)
+        Assert.InRange(CLng(TimeUtil.getUnixTime()), nExpected - 2, nExpected + 2)
+        Dim dt As New DateTime(2020, 5, 6, 7, 8, 9, DateTimeKind.Local)
+        Assert.Equal(dt, TimeUtil.convertFromUnixTime(TimeUtil.convertToUnixTime(dt)))
+    End Sub
+
+    <Fact>
+    Public Sub LicensingIdIsBuiltWithoutWmi()
+        Dim si As SystemInfo = SystemInfo.Instance
+        Assert.NotEqual("", CStr(si.ComputerId))
+        Assert.Equal(CStr(si.LicensingId), String.Format("{0}\{1}\{2}", si.ComputerId, si.HardDriveId, si.UserId).ToLower())
+    End Sub
+
+    <Fact>
+    Public Sub HtmlMessageBoxReturnsTheClickedButton()
+        Dim box As New HtmlMessageBox("Title", "<b>Text</b>", {"Yes", "No"}, 1)
+        AddHandler box.Shown, Sub() CType(box.AcceptButton, Button).PerformClick()
+        Assert.Equal(1, box.ShowDialog())
+        Assert.Equal(-1, HtmlMessageBoxClosedBy(Sub(f) f.Close()))
+    End Sub
+
+    Private Function HtmlMessageBoxClosedBy(ByVal closer As Action(Of Form)) As Integer
+        Dim box As New HtmlMessageBox("Title", "Text")
+        AddHandler box.Shown, Sub() closer(box)
+        Return box.ShowDialog()
+    End Function
+
+    <Fact>
+    Public Sub IdleTimeIsMeasuredUnderMono()
+        Assert.InRange(modWinUtil.GetSystemIdleTime(), 0L, Long.MaxValue)
+        Assert.False(modWinUtil.IsForegroundWindow(Nothing))
+    End Sub
+End Class

@@ -1,0 +1,29 @@
+Imports com.galdalor.pelnevan.synergy.licensing
+
+Public Class LicensingTests
+    Private Const CoreGuid As String = "24EAA3C1-3DD7-40E0-AEA3-D20AA17A6005"
+
+    <Fact>
+    Public Sub LicensingStartsButAddingAKeyIsRefused()
+        Assert.True(LicenseManager.initLicensing(CoreGuid))
+        Dim lm As LicenseManager = LicenseManager.getInstance()
+        Dim strOutcome As String = lm.AddLicense(" ABCD-1234-EFGH ")
+        Assert.Contains("is invalid.", strOutcome)
+        Assert.Contains("001", strOutcome)
+        Assert.Empty(lm.getLicenses())
+        Assert.False(lm.isKeyExists("ABCD-1234-EFGH"))
+        Assert.Null(lm.getSynergyCoreLicense().licenseKey)
+        Assert.False(LicenseManager.isSynergyActivated())
+    End Sub
+
+    <Fact>
+    Public Sub AProductGuidCannotBeRegisteredTwice()
+        LicenseManager.initLicensing(CoreGuid)
+        Dim lm As LicenseManager = LicenseManager.getInstance()
+        Dim strGuid As String = "{" & Guid.NewGuid().ToString() & "}"
+        Assert.Equal("", lm.addProduct("7", "Plugin A", New Version(2, 6), "k", strGuid, "7:1:A"))
+        Assert.Equal("", lm.addProduct("7", "Plugin A", New Version(2, 6), "k", strGuid, "7:2:B"))
+        Assert.Equal({"A", "B"}, lm.getFeatures("Plugin A").Cast(Of String)())
+        Assert.NotEqual("", lm.addProduct("8", "Plugin B", New Version(2, 6), "k", strGuid, "8:1:C"))
+    End Sub
+End Class
