@@ -142,7 +142,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnImportedModel);
                 this.columnImportedOperatingSystemVersion = new global::System.Data.DataColumn("ImportedOperatingSystemVersion", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnImportedOperatingSystemVersion);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("StorageSystemKey1", new global::System.Data.DataColumn[] {
                                 this.columnStorageSystemId}, true));
                 this.columnStorageSystemId.AutoIncrement = true;
                 this.columnStorageSystemId.AutoIncrementSeed = -1;
@@ -348,7 +348,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnImportedSystemID);
                 this.columnImportedSerialNumber = new global::System.Data.DataColumn("ImportedSerialNumber", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnImportedSerialNumber);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("ControllerKey1", new global::System.Data.DataColumn[] {
                                 this.columnControllerId}, true));
                 this.columnControllerId.AutoIncrement = true;
                 this.columnControllerId.AutoIncrementSeed = -1;
@@ -627,7 +627,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnImportedShelfNumber);
                 this.columnStorageSystemId = new global::System.Data.DataColumn("StorageSystemId", typeof(int), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnStorageSystemId);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("DiskDriveKey1", new global::System.Data.DataColumn[] {
                                 this.columnDiskDriveId}, true));
                 this.columnDiskDriveId.AutoIncrement = true;
                 this.columnDiskDriveId.AutoIncrementSeed = -1;
@@ -853,7 +853,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnSnapReserve);
                 this.columnSnapSched = new global::System.Data.DataColumn("SnapSched", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnSnapSched);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("AggregateKey1", new global::System.Data.DataColumn[] {
                                 this.columnAggregateId}, true));
                 this.columnAggregateId.AutoIncrement = true;
                 this.columnAggregateId.AutoIncrementSeed = -1;
@@ -1044,7 +1044,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnPlexNumber);
                 this.columnRaidGroupNumber = new global::System.Data.DataColumn("RaidGroupNumber", typeof(int), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnRaidGroupNumber);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("RaidGroupKey1", new global::System.Data.DataColumn[] {
                                 this.columnRaidGroupId}, true));
                 this.columnRaidGroupId.AutoIncrement = true;
                 this.columnRaidGroupId.AutoIncrementSeed = -1;
@@ -1206,7 +1206,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
             private void InitClass() {
                 this.columnDataManagerBasicsExtractId = new global::System.Data.DataColumn("DataManagerBasicsExtractId", typeof(int), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnDataManagerBasicsExtractId);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("DataManagerBasicsExtractKey1", new global::System.Data.DataColumn[] {
                                 this.columnDataManagerBasicsExtractId}, true));
                 this.columnDataManagerBasicsExtractId.AutoIncrement = true;
                 this.columnDataManagerBasicsExtractId.AutoIncrementSeed = -1;
@@ -1386,7 +1386,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnShelfId);
                 this.columnImportedSerialNumber = new global::System.Data.DataColumn("ImportedSerialNumber", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnImportedSerialNumber);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("ShelfModuleKey1", new global::System.Data.DataColumn[] {
                                 this.columnShelfModuleId}, true));
                 this.columnShelfModuleId.AutoIncrement = true;
                 this.columnShelfModuleId.AutoIncrementSeed = -1;
@@ -1577,7 +1577,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnSecurityStyle);
                 this.columnName = new global::System.Data.DataColumn("Name", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnName);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("QtreeKey1", new global::System.Data.DataColumn[] {
                                 this.columnQtreeId}, true));
                 this.columnQtreeId.AutoIncrement = true;
                 this.columnQtreeId.AutoIncrementSeed = -1;
@@ -1856,7 +1856,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnControllerId);
                 this.columnSnapSched = new global::System.Data.DataColumn("SnapSched", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnSnapSched);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("VolumeKey1", new global::System.Data.DataColumn[] {
                                 this.columnVolumeId}, true));
                 this.columnVolumeId.AutoIncrement = true;
                 this.columnVolumeId.AutoIncrementSeed = -1;
@@ -2080,7 +2080,7 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability {
                 base.Columns.Add(this.columnSpaceReservationIsEnabled);
                 this.columnSize_Bytes = new global::System.Data.DataColumn("Size_Bytes", typeof(long), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnSize_Bytes);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("LunKey1", new global::System.Data.DataColumn[] {
                                 this.columnLunId}, true));
                 this.columnLunId.AutoIncrement = true;
                 this.columnLunId.AutoIncrementSeed = -1;

@@ -670,7 +670,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnVendorId);
                 this.columnName = new global::System.Data.DataColumn("Name", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnName);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("VendorKey1", new global::System.Data.DataColumn[] {
                                 this.columnVendorId}, true));
                 this.columnVendorId.AllowDBNull = false;
                 this.columnVendorId.Unique = true;
@@ -848,7 +848,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnVendorId);
                 this.columnName = new global::System.Data.DataColumn("Name", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnName);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("OperatingSystemFamilyKey1", new global::System.Data.DataColumn[] {
                                 this.columnFamilyId}, true));
                 this.columnFamilyId.AllowDBNull = false;
                 this.columnFamilyId.Unique = true;
@@ -1027,7 +1027,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnVendorId);
                 this.columnName = new global::System.Data.DataColumn("Name", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnName);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("PlatformGroupKey1", new global::System.Data.DataColumn[] {
                                 this.columnPlatformGroupId}, true));
                 this.columnPlatformGroupId.AllowDBNull = false;
                 this.columnPlatformGroupId.Unique = true;
@@ -1216,7 +1216,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnPlatformGroupId);
                 this.columnEmbedsInShelf = new global::System.Data.DataColumn("EmbedsInShelf", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnEmbedsInShelf);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("PlatformFamilyKey1", new global::System.Data.DataColumn[] {
                                 this.columnPlatformFamilyId}, true));
                 this.columnPlatformFamilyId.AllowDBNull = false;
                 this.columnPlatformFamilyId.Unique = true;
@@ -1407,7 +1407,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnShelfId);
                 this.columnMaxShelfCount = new global::System.Data.DataColumn("MaxShelfCount", typeof(int), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnMaxShelfCount);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("BoundPlatformOSShelfKey1", new global::System.Data.DataColumn[] {
                                 this.columnBoundPlatformOSShelfId}, true));
                 this.columnBoundPlatformOSShelfId.AllowDBNull = false;
                 this.columnBoundPlatformOSShelfId.Unique = true;
@@ -1606,7 +1606,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnMaxDrives);
                 this.columnDrivePartNumber = new global::System.Data.DataColumn("DrivePartNumber", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnDrivePartNumber);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("BoundPlatformOSDriveKey1", new global::System.Data.DataColumn[] {
                                 this.columnBoundPlatformOSDriveId}, true));
                 this.columnBoundPlatformOSDriveId.AllowDBNull = false;
                 this.columnBoundPlatformOSDriveId.Unique = true;
@@ -1783,7 +1783,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnPlatformModelId);
                 this.columnShelfId = new global::System.Data.DataColumn("ShelfId", typeof(int), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnShelfId);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("EmbeddedPlatformShelfDetailKey1", new global::System.Data.DataColumn[] {
                                 this.columnBoundEmbeddedPlatformId}, true));
                 this.columnBoundEmbeddedPlatformId.AllowDBNull = false;
                 this.columnBoundEmbeddedPlatformId.Unique = true;
@@ -1993,7 +1993,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnShelfName);
                 this.columnShelfPartNumber = new global::System.Data.DataColumn("ShelfPartNumber", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnShelfPartNumber);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("BoundShelfDriveKey1", new global::System.Data.DataColumn[] {
                                 this.columnBoundShelfDriveId}, true));
                 this.columnBoundShelfDriveId.AllowDBNull = false;
                 this.columnBoundShelfDriveId.Unique = true;
@@ -2280,7 +2280,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnEOS);
                 this.columnSDS_ModelName = new global::System.Data.DataColumn("SDS_ModelName", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnSDS_ModelName);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("SwitchKey1", new global::System.Data.DataColumn[] {
                                 this.columnSwitchId}, true));
                 this.columnSwitchId.AllowDBNull = false;
                 this.columnSwitchId.Unique = true;
@@ -2446,7 +2446,7 @@ namespace com.galdalor.pelnevan.synergy.dbapi20 {
                 base.Columns.Add(this.columnSDSCardModelId);
                 this.columnSDSCardModel = new global::System.Data.DataColumn("SDSCardModel", typeof(string), null, global::System.Data.MappingType.Element);
                 base.Columns.Add(this.columnSDSCardModel);
-                this.Constraints.Add(new global::System.Data.UniqueConstraint("Constraint1", new global::System.Data.DataColumn[] {
+                this.Constraints.Add(new global::System.Data.UniqueConstraint("SDSCardModelKey1", new global::System.Data.DataColumn[] {
                                 this.columnSDSCardModelId}, true));
                 this.columnSDSCardModelId.AllowDBNull = false;
                 this.columnSDSCardModelId.Unique = true;
