@@ -12,5 +12,7 @@ Public Interface IMyPortfolioProvider
     ''' </summary>
     Function AddSolution(ByVal parentNode As MyPortfolioNode, ByVal parentWnd As IWin32Window) As MyPortfolioSolution
     Function AddFolder(ByVal parentNode As MyPortfolioNode, ByVal parentWnd As IWin32Window) As MyPortfolioFolder
+    Sub saveMyPortfolio()
+    Sub saveMyPortfolio(ByVal tv As Syncfusion.Windows.Forms.Tools.TreeViewAdv, ByVal filename As String)
 
 End Interface

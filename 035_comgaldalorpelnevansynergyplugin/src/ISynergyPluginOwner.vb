@@ -27,6 +27,11 @@ Public Interface ISynergyPluginOwner
         FAIL
         OVERWRITE
         DUPLICATE
+        ' Names the framework uses for the values above
+        NONE = PROMPT
+        Preserve = PROMPT
+        CREATE_NEW = DUPLICATE
+        CANCEL = FAIL
     End Enum
 
     ''' <summary>
@@ -230,6 +235,12 @@ Public Interface ISynergyPluginOwner
         ''' PARTNER.
         ''' </summary>
         CUSTOMER = 3
+        ' Names the framework and the plug-ins use for the values above
+        GaldaLor = INTERNAL
+        EMC = EXTERNAL
+        Synergy = INTERNAL
+        Installed = INTERNAL
+        SynergyContext = INTERNAL
     End Enum
 
     ' -----------------------------------

@@ -10,6 +10,14 @@ Public Class MyPortfolioNode
 #Region "Class Constants"
 
     ''' <summary>
+    ''' What a data node shows, passed by the plug-ins as its image index.
+    ''' </summary>
+    Public Enum DataContentType
+        DisplayLabelOnly = 0
+        IdOnly = 1
+    End Enum
+
+    ''' <summary>
     ''' Default element name that XmlTagName returns, used by toXML for the start and end tags and
     ''' matched by FindChildNodeByTagName unless a subclass overrides XmlTagName.
     ''' </summary>

@@ -6,4 +6,7 @@ Public Enum PluginCertificationLevel
     BRONZE = 1000
     SILVER = 2000
     GOLD = 3000
+    LEVEL_BRONZE = BRONZE
+    LEVEL_SILVER = SILVER
+    LEVEL_GOLD = GOLD
 End Enum

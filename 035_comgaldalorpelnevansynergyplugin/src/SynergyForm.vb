@@ -29,6 +29,22 @@ Public Class SynergyForm
     End Sub
 
     ''' <summary>
+    ''' Builds the form for plugin (Nothing for the framework's own windows) and, when cloneFrom is
+    ''' given, fills it from that My Portfolio data.
+    ''' </summary>
+    Public Sub New(ByVal plugin As SynergyPlugin, ByVal cloneFrom As MyPortfolioDataRootNode)
+        MyBase.New()
+        InitializeComponent()
+        myPlugin = plugin
+        usageCounter = New UsageTimeCounter()
+        If (plugin IsNot Nothing AndAlso plugin.isPluginSingleInstance()) Then
+            plugin.singleFormInstance = Me
+        End If
+        initializeForm()
+        cloneFromData(cloneFrom)
+    End Sub
+
+    ''' <summary>
     ''' Hook for subclasses; the base version does nothing.
     ''' </summary>
     Protected Overridable Sub initializeForm()

@@ -127,6 +127,10 @@ Public Class SynergyImages
         GreenCheck = 33
         Tree = 34
         SDS = 35
+        ' Names the plug-ins use for images above
+        SteradianGraph = PieChart
+        File = PencilDocument
+        SearchQueryString = Database
     End Enum
 
 End Class

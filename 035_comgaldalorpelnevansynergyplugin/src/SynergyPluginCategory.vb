@@ -16,4 +16,20 @@ Public Enum SynergyPluginCategory As ULong
     CAPACITY_MODELING = MODELING Or &H1
     ENV_MODELING = MODELING Or &H2
     PERF_MODELING = MODELING Or &H4
+
+    ' Names the framework and the plug-ins use for the categories above
+    MODELING_CAPACITY = CAPACITY_MODELING
+    MODELING_PERFORMANCE = PERF_MODELING
+    MODELING_ENVIRONMETAL = ENV_MODELING
+    CapacityModeling = CAPACITY_MODELING
+    PerformanceModeling = PERF_MODELING
+    EnvironmentalModeling = ENV_MODELING
+    TOOL = TOOLS
+    ToolBar = TOOLS
+    GENERAL = TOOLS
+    COMMUNITY = TOOLS
+    GALDALOR_SOLUTIONS_TOOLS = TOOLS
+    CMD_LINK_CAT_CONFIG_MANAGEMENT_INFO = TOOLS
+    CAPACITY_PLANNING = PLANNING
+    sfdcRoi = ENV_MODELING
 End Enum
