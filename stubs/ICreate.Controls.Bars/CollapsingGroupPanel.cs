@@ -1,6 +1,6 @@
 // Stand-in for ICreate.Controls.Bars' CollapsingGroupPanel: a panel with a header that opens and
-// closes it (Expand/Collapse/Collapsed, to ExpandedHeight), painted with the designer's brushes
-// and pens, an optional footer, and per-control flags: SetInvisible hides a control,
+// closes it (Expand/Collapse/Collapsed: the header only, or ExpandedHeight), painted with the
+// designer's brushes and pens, a footer while open (ShowFooter), and per-control flags: SetInvisible hides a control,
 // SetLabel gives it a tip, SetTextOnFooter the footer text shown while the mouse is over it.
 using System;
 using System.Collections.Generic;
@@ -44,6 +44,7 @@ namespace ICreate.Controls.Bars
         public PenDefinition BorderPen { get; set; }
 
         public string FooterText { get; set; } = "";
+        /// <summary>Kept for the designers; the footer shows only while the panel is open.</summary>
         public string FooterTextCollapsed { get; set; } = "";
         public Font FooterFont { get; set; }
         public Image FooterImage { get; set; }
@@ -66,12 +67,10 @@ namespace ICreate.Controls.Bars
         public void BeginInit() { initializing = true; }
         public void EndInit() { initializing = false; ApplyHeight(); }
 
-        private int CollapsedHeight => HeaderHeight + (showFooter ? FooterHeight : 0);
-
         private void ApplyHeight()
         {
             if (initializing) return;
-            Height = collapsed ? CollapsedHeight : expandedHeight;
+            Height = collapsed ? HeaderHeight : expandedHeight;
         }
 
         public void SetInvisible(Control control, bool value)
@@ -109,7 +108,7 @@ namespace ICreate.Controls.Bars
 
         private void ChildMouseLeave(object sender, EventArgs e) { hoverFooter = null; InvalidateFooter(); }
 
-        private void InvalidateFooter() { if (showFooter) Invalidate(FooterRect); }
+        private void InvalidateFooter() { if (showFooter && !collapsed) Invalidate(FooterRect); }
 
         private Rectangle HeaderRect => new Rectangle(0, 0, Width, HeaderHeight);
         private Rectangle FooterRect => new Rectangle(0, Height - FooterHeight, Width, FooterHeight);
@@ -129,7 +128,8 @@ namespace ICreate.Controls.Bars
         protected override void OnPaint(PaintEventArgs e)
         {
             var g = e.Graphics;
-            var body = new Rectangle(0, HeaderHeight, Width, Math.Max(0, Height - HeaderHeight - (showFooter ? FooterHeight : 0)));
+            bool footer = showFooter && !collapsed;
+            var body = new Rectangle(0, HeaderHeight, Width, Math.Max(0, Height - HeaderHeight - (footer ? FooterHeight : 0)));
             BodyBrush?.Fill(g, body);
             BodyBorderPen?.Draw(g, body);
 
@@ -149,16 +149,16 @@ namespace ICreate.Controls.Bars
                 TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
             DrawChevron(g, new Rectangle(Width - 20, (HeaderHeight - 12) / 2, 12, 12));
 
-            if (showFooter)
+            if (footer)
             {
-                var footer = FooterRect;
-                FooterBrush?.Fill(g, footer);
-                FooterLineBrush?.Fill(g, new Rectangle(0, footer.Y, Width, 1));
-                FooterBorderPen?.Draw(g, footer);
+                var fr = FooterRect;
+                FooterBrush?.Fill(g, fr);
+                FooterLineBrush?.Fill(g, new Rectangle(0, fr.Y, Width, 1));
+                FooterBorderPen?.Draw(g, fr);
                 int fx = 4;
-                if (FooterImage != null) { g.DrawImage(FooterImage, new Rectangle(fx, footer.Y + 2, FooterHeight - 4, FooterHeight - 4)); fx += FooterHeight; }
-                string text = hoverFooter ?? (collapsed ? FooterTextCollapsed : FooterText);
-                TextRenderer.DrawText(g, text ?? "", FooterFont ?? Font, new Rectangle(fx, footer.Y, Width - fx - 4, FooterHeight), ForeColor,
+                if (FooterImage != null) { g.DrawImage(FooterImage, new Rectangle(fx, fr.Y + 2, FooterHeight - 4, FooterHeight - 4)); fx += FooterHeight; }
+                string text = hoverFooter ?? FooterText;
+                TextRenderer.DrawText(g, text ?? "", FooterFont ?? Font, new Rectangle(fx, fr.Y, Width - fx - 4, FooterHeight), ForeColor,
                     TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
             }
             BorderPen?.Draw(g, ClientRectangle);

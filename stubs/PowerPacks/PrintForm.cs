@@ -20,22 +20,50 @@ namespace Microsoft.VisualBasic.PowerPacks.Printing
         /// <summary>The file written with PrintToFile.</summary>
         public string PrintFileName { get; set; }
 
-        /// <summary>Prints the whole client area of Form, scaled down to the page if it is larger.</summary>
+        /// <summary>
+        /// The form's client area as it shows on screen: its back colour, then each visible control
+        /// drawn with DrawToBitmap at its place, children over their parents.
+        /// </summary>
+        private static Bitmap CaptureClientArea(Form form)
+        {
+            Rectangle client = form.ClientRectangle;
+            var image = new Bitmap(Math.Max(1, client.Width), Math.Max(1, client.Height));
+            using (var g = Graphics.FromImage(image))
+            {
+                g.Clear(form.BackColor);
+                DrawChildren(form, g, Point.Empty);
+            }
+            return image;
+        }
+
+        private static void DrawChildren(Control parent, Graphics g, Point origin)
+        {
+            for (int i = parent.Controls.Count - 1; i >= 0; i--)
+            {
+                Control c = parent.Controls[i];
+                if (!c.Visible || c.Width <= 0 || c.Height <= 0) continue;
+                var at = new Point(origin.X + c.Left, origin.Y + c.Top);
+                using (var bmp = new Bitmap(c.Width, c.Height))
+                {
+                    c.DrawToBitmap(bmp, new Rectangle(Point.Empty, c.Size));
+                    g.DrawImage(bmp, at);
+                }
+                Point clientAt = c.PointToScreen(Point.Empty), screenAt = parent.PointToScreen(new Point(c.Left, c.Top));
+                DrawChildren(c, g, new Point(at.X + clientAt.X - screenAt.X, at.Y + clientAt.Y - screenAt.Y));
+            }
+        }
+
+        /// <summary>Prints the form's client area, scaled down to the page if it is larger.</summary>
         public void Print()
         {
             if (Form == null) throw new InvalidOperationException("PrintForm.Form is not set.");
-            Rectangle client = Form.ClientRectangle;
-            using (var image = new Bitmap(Math.Max(1, Form.Width), Math.Max(1, Form.Height)))
+            using (var image = CaptureClientArea(Form))
             using (var doc = new PrintDocument())
             {
-                Form.DrawToBitmap(image, new Rectangle(0, 0, Form.Width, Form.Height));
-                Point origin = Form.PointToScreen(Point.Empty);
-                var src = new Rectangle(origin.X - Form.Left, origin.Y - Form.Top, client.Width, client.Height);
-                src.Intersect(new Rectangle(Point.Empty, image.Size));
-                if (src.Width <= 0 || src.Height <= 0) src = new Rectangle(Point.Empty, image.Size);
-
+                var src = new Rectangle(Point.Empty, image.Size);
                 doc.DocumentName = DocumentName;
-                if (PrinterSettings != null) doc.PrinterSettings = PrinterSettings;
+                // A copy, so that printing to a file leaves the caller's settings as they were.
+                if (PrinterSettings != null) doc.PrinterSettings = (PrinterSettings)PrinterSettings.Clone();
                 if (PrintAction == PrintAction.PrintToFile)
                 {
                     doc.PrinterSettings.PrintToFile = true;
