@@ -457,6 +457,11 @@ Public Module modXmlUtil
             cdat = cdat.Replace(">", "&gt;")
 
             wbViewer.Navigate("about:blank")
+            If wbViewer.Document Is Nothing Then
+                ' Mono's WebBrowser has no Document: the same page goes in through DocumentText.
+                wbViewer.DocumentText = String.Format("<HTML>{0}<BODY>{0}<PRE>{0}{1}{0}</PRE>{0}</BODY>{0}</HTML>{0}", Environment.NewLine, cdat)
+                Return
+            End If
             wbViewer.Document.Write(String.Format("<HTML>{0}<BODY>{0}<PRE>{0}", Environment.NewLine))
             wbViewer.Document.Write(cdat)
             wbViewer.Document.Write(String.Format("{0}</PRE>{0}</BODY>{0}</HTML>{0}", Environment.NewLine))

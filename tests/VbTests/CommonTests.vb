@@ -84,4 +84,27 @@ Public Class CommonTests
         Assert.InRange(modWinUtil.GetSystemIdleTime(), 0L, Long.MaxValue)
         Assert.False(modWinUtil.IsForegroundWindow(Nothing))
     End Sub
+
+    <Fact>
+    Public Sub FileAssociationIsSetAndThenFound()
+        Assert.True(RegistryUtil.setFileAssociations())
+        Assert.True(RegistryUtil.checkFileAssociations())
+    End Sub
+
+    <Fact>
+    Public Sub PortfolioTreeSurvivesExportAndImport()
+        Dim tv As New TreeView
+        Dim root As TreeNode = tv.Nodes.Add("My Portfolio")
+        root.Tag = "nodeRoot"
+        root.Nodes.Add(New TreeNode("Site <A>") With {.Tag = "nodeFolder", .ImageIndex = 3})
+        Dim strFile As String = Path.GetTempFileName()
+        modXmlExport.saveTreeViewAsXML(tv, strFile, "portfolio.xsd")
+        Dim tv2 As New TreeView
+        modXmlImport.loadTreeViewFromXML(tv2, strFile)
+        Assert.Equal("My Portfolio", tv2.Nodes(0).Text)
+        Assert.Equal("Site <A>", tv2.Nodes(0).Nodes(0).Text)
+        Assert.Equal("nodeFolder", tv2.Nodes(0).Nodes(0).Tag)
+        Assert.Equal(3, tv2.Nodes(0).Nodes(0).ImageIndex)
+        File.Delete(strFile)
+    End Sub
 End Class
