@@ -26,4 +26,15 @@ Public Class LicensingTests
         Assert.Equal({"A", "B"}, lm.getFeatures("Plugin A").Cast(Of String)())
         Assert.NotEqual("", lm.addProduct("8", "Plugin B", New Version(2, 6), "k", strGuid, "8:1:C"))
     End Sub
+
+    <Fact>
+    Public Sub StoredKeysAreNotTakenForValid()
+        LicenseManager.initLicensing(CoreGuid)
+        Dim lm As LicenseManager = LicenseManager.getInstance()
+        lm.getLicenseKeys().Add("STORED-KEY-1")
+        lm.LoadLicenses()
+        lm.getLicenseKeys().Remove("STORED-KEY-1")
+        Assert.False(lm.isKeyExists("STORED-KEY-1"))
+        Assert.Empty(lm.getProductLicenseKeys("{" & CoreGuid & "}", False))
+    End Sub
 End Class
