@@ -179,6 +179,8 @@ Public Class PluginApiTests
             Assert.Same(plugin, frm.PluginAtInit)
             Assert.Same(data, frm.ClonedFrom)
         End Using
+        SynergyImages.init()
+        Assert.Equal(36, SynergyImages.myPortfolioImages.Images.Count)
     End Sub
 
 End Class
