@@ -41,6 +41,20 @@ Public Class PluginApiTests
         End Sub
     End Class
 
+    ' Host stand-in: records the forms it is asked to show, answers every other call with Nothing.
+    Private Class OwnerProxy
+        Inherits System.Runtime.Remoting.Proxies.RealProxy
+        Public Shown As New List(Of Form)
+        Public Sub New()
+            MyBase.New(GetType(ISynergyPluginOwner))
+        End Sub
+        Public Overrides Function Invoke(msg As System.Runtime.Remoting.Messaging.IMessage) As System.Runtime.Remoting.Messaging.IMessage
+            Dim call1 = CType(msg, System.Runtime.Remoting.Messaging.IMethodCallMessage)
+            If call1.MethodName = "showForm" Then Shown.Add(CType(call1.Args(0), Form))
+            Return New System.Runtime.Remoting.Messaging.ReturnMessage(Nothing, Nothing, 0, Nothing, call1)
+        End Function
+    End Class
+
     Private Shared ReadOnly Factory As MyPortfolioNodeFactory = MyPortfolioNodeFactory.Instance
 
     Private Shared Function Reload(node As MyPortfolioNode) As MyPortfolioNode
@@ -181,6 +195,24 @@ Public Class PluginApiTests
         End Using
         SynergyImages.init()
         Assert.Equal(36, SynergyImages.myPortfolioImages.Images.Count)
+    End Sub
+
+    ' Opening a plug-in's saved data builds its form through the (plugin, data) constructor, titles
+    ' it with the plug-in's name and hands it to the host.
+    <Fact>
+    Public Sub OpenMyPortfolioDataOpensPluginForm()
+        Dim owner As New OwnerProxy()
+        Dim plugin As New TestPlugin()
+        plugin.startPlugin(CType(owner.GetTransparentProxy(), ISynergyPluginOwner))
+        Dim data As MyPortfolioDataRootNode = NewData(Nothing)
+
+        plugin.openMyPortfolioData(data)
+
+        Dim frm As TestForm = CType(Assert.Single(owner.Shown), TestForm)
+        Assert.Same(data, frm.ClonedFrom)
+        Assert.StartsWith("Test Plugin v", frm.Text)
+        Assert.EndsWith(" (1) - Copied from My Portfolio", frm.Text)
+        frm.Dispose()
     End Sub
 
 End Class
