@@ -107,4 +107,31 @@ Public Class CommonTests
         Assert.Equal(3, tv2.Nodes(0).Nodes(0).ImageIndex)
         File.Delete(strFile)
     End Sub
+
+    <Fact>
+    Public Sub ContextIsExternalWhenOnlyThePublicSiteAnswers()
+        Dim nPort As Integer = New Random().Next(30000, 40000)
+        Dim listener As New Net.HttpListener
+        listener.Prefixes.Add(String.Format("http://*:{0}/", nPort))
+        listener.Start()
+        Dim server = Threading.Tasks.Task.Run(Sub()
+                                                   For i As Integer = 1 To 2
+                                                       Dim ctx As Net.HttpListenerContext = listener.GetContext()
+                                                       Dim bPublic As Boolean = ctx.Request.Url.Host = "synergy.vendor.example"
+                                                       ctx.Response.StatusCode = If(bPublic, 200, 404)
+                                                       Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("<SynergyVersion />")
+                                                       ctx.Response.OutputStream.Write(reply, 0, reply.Length)
+                                                       ctx.Response.Close()
+                                                   Next
+                                               End Sub)
+        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", nPort), True)
+        Try
+            Assert.Equal(LoginUtil.LoginContext.EXTERNAL, CType(LoginUtil.Instance, LoginUtil).detectContext())
+            Assert.Equal("External, not signed in", LoginUtil.Instance.ContextString)
+        Finally
+            Net.WebRequest.DefaultWebProxy = oldProxy
+            listener.Stop()
+        End Try
+    End Sub
 End Class
