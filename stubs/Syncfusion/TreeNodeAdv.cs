@@ -1,6 +1,6 @@
 // Stand-in for Syncfusion's TreeNodeAdv: a Windows Forms TreeNode with the extra members the code
 // calls. The open/closed/leaf image indexes pick the node's image as it expands and collapses;
-// TextColor, LeftImageIndices and the per-node check box are drawn by the TreeViewAdv stand-in.
+// TextColor and LeftImageIndices are drawn by the TreeViewAdv stand-in.
 using System.Drawing;
 using System.Windows.Forms;
 
@@ -92,7 +92,7 @@ namespace Syncfusion.Windows.Forms.Tools
         public bool ShowCheckBox
         {
             get { return showCheckBox; }
-            set { showCheckBox = value; Repaint(); }
+            set { showCheckBox = value; if (TreeView != null) TreeView.UpdateCheckBoxes(); }
         }
 
         /// <summary>A disabled node is drawn greyed; the code decides what it may do with it.</summary>
@@ -100,6 +100,16 @@ namespace Syncfusion.Windows.Forms.Tools
         {
             get { return enabled; }
             set { enabled = value; Repaint(); }
+        }
+
+        /// <summary>Takes the node out of its tree or parent node.</summary>
+        public new void Remove()
+        {
+            TreeViewAdv tree = TreeView;
+            if (tree != null) tree.NoteRemoved(this);
+            TreeNodeAdv parent = Parent;
+            base.Remove();
+            if (parent != null) parent.UpdateImage();
         }
 
         public new void Expand() { base.Expand(); UpdateImage(); }

@@ -42,9 +42,7 @@ namespace Syncfusion.Windows.Forms.Tools
 
         public void Remove(TreeNodeAdv node)
         {
-            if (node.TreeView != null) node.TreeView.NoteRemoved(node);
-            inner.Remove(node);
-            if (owner != null) owner.UpdateImage();
+            if (inner.Contains(node)) node.Remove();
         }
 
         public void RemoveAt(int index) { Remove(this[index]); }

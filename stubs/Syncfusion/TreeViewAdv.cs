@@ -1,7 +1,8 @@
 // Stand-in for Syncfusion's TreeViewAdv: a Windows Forms TreeView holding TreeNodeAdv nodes. It draws
-// each node itself (background, left images, text colour, greyed disabled nodes, no check box where
-// a node hides it) and raises the paint events the code hooks; it keeps the checked nodes in the
-// order they were checked; and it raises AfterSelect and ShowContextMenu as plain events.
+// each node's text itself (background, left images, text colour, greyed disabled nodes) and raises
+// the paint events the code hooks; it keeps the checked nodes in the order they were checked; and it
+// raises AfterSelect and ShowContextMenu as plain events. Check boxes show while ShowCheckBoxes is set
+// and some node wants one (the Windows Forms tree shows them on all nodes or none).
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -75,7 +76,23 @@ namespace Syncfusion.Windows.Forms.Tools
         public bool ShowCheckBoxes
         {
             get { return showCheckBoxes; }
-            set { showCheckBoxes = value; CheckBoxes = value; }
+            set { showCheckBoxes = value; UpdateCheckBoxes(); }
+        }
+
+        internal void UpdateCheckBoxes()
+        {
+            bool show = showCheckBoxes && AnyShowsCheckBox(base.Nodes);
+            if (CheckBoxes != show) CheckBoxes = show;
+        }
+
+        private static bool AnyShowsCheckBox(TreeNodeCollection collection)
+        {
+            foreach (TreeNode node in collection)
+            {
+                TreeNodeAdv adv = node as TreeNodeAdv;
+                if ((adv == null || adv.ShowCheckBox) || AnyShowsCheckBox(node.Nodes)) return true;
+            }
+            return false;
         }
 
         /// <summary>Images drawn left of a node's text (TreeNodeAdv.LeftImageIndices).</summary>
@@ -113,6 +130,7 @@ namespace Syncfusion.Windows.Forms.Tools
 
         internal void NoteAdded(TreeNodeAdv node)
         {
+            if (showCheckBoxes && node.ShowCheckBox && !CheckBoxes) CheckBoxes = true;
             if (node.Checked) checkedNodes.Note(node);
             foreach (TreeNodeAdv child in node.Nodes) NoteAdded(child);
         }
