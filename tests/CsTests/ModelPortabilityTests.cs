@@ -78,5 +78,17 @@ namespace CsTests
             Assert.Equal("X274B", drives[0].DriveModel.PartNumber);
             Assert.Equal(11, drives.Count(d => d.DriveModel.PartNumber == "X278A"));
         }
+        [Fact]
+        public void SanityCheckReportsRowsWhoseParentIsMissing()
+        {
+            var model = PortableModelFactory.MakePortableModel(Catalogue);
+            var controller = model.AddNewSystem("FAS2020").GetControllerRows()[0];
+            model.EnforceConstraints = false;
+            var volume = model.Volume.NewVolumeRow();
+            volume.Name = "vol0"; volume.ControllerId = controller.ControllerId; volume.AggregateId = 42;
+            model.Volume.AddVolumeRow(volume);
+            var failure = Assert.Throws<PortableModelSanityCheckFailure>(() => model.SanityCheck());
+            Assert.Contains("Volume", failure.Message);
+        }
     }
 }
