@@ -115,7 +115,7 @@ Public Class IniFile
 
     ''' <summary>
     ''' Stores the path only; nothing is opened or checked here. A path without a directory is
-    ''' resolved by the API, which looks in the Windows directory.
+    ''' resolved against the current directory.
     ''' </summary>
     Public Sub New(ByVal theFilename As String)
         strFilename = theFilename
@@ -264,9 +264,8 @@ Public Class IniFile
     End Function
 
     ''' <summary>
-    ''' Passing zero for section, key and value through the Integer-typed alias sends null pointers.
-    ''' The API treats this as a request to flush its cached copy of the file. The return value is
-    ''' ignored.
+    ''' Passing zero for section, key and value is the API's request to flush its cached copy of
+    ''' the file; the managed functions keep none. The return value is ignored.
     ''' </summary>
     Private Sub Flush()
         'pattern taken from page 160 of Win32 Programmer's Reference Appendix C, this seems to flush the system cache
