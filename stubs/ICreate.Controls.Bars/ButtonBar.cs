@@ -1,7 +1,7 @@
 // Stand-in for ICreate.Controls.Bars' ButtonBar: a panel that lines up the ButtonBarButtons and
 // ButtonBarSeparators whose Parent it is, in Index order, left-aligned (right-aligned with
 // ButtonBarPosition.Right). Buttons that do not fit go to a "»" menu that lists their MenuText.
-// Other controls added to it keep their own places.
+// Other controls added to it keep their own places; the buttons use the room beside them.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -66,6 +66,13 @@ namespace ICreate.Controls.Bars
             if (initializing) return;
             var items = Items.Where(c => !(c is ButtonBarButton b) || b.ShownInBar).ToList();
             Rectangle r = Rectangle.Inflate(ClientRectangle, -2, -2);
+            // Other controls on the bar (a search box, say) keep their places; the buttons use the room beside them.
+            var others = Controls.Cast<Control>().Where(c => c.Visible && c != overflow && !(c is ButtonBarButton) && !(c is ButtonBarSeparator)).ToList();
+            if (others.Count > 0)
+            {
+                if (position == ButtonBarPosition.Right) { int left = Math.Max(r.X, others.Max(c => c.Right) + 4); r = new Rectangle(left, r.Y, Math.Max(0, r.Right - left), r.Height); }
+                else r.Width = Math.Max(0, Math.Min(r.Right, others.Min(c => c.Left) - 4) - r.X);
+            }
             int h = Math.Max(0, r.Height);
             var widths = items.Select(c => c is ButtonBarButton b ? b.GetContentSize(h).Width : 8).ToList();
             int total = widths.Sum() + 2 * Math.Max(0, items.Count - 1);

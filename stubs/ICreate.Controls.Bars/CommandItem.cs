@@ -184,7 +184,6 @@ namespace ICreate.Controls.Bars
         {
             BackColor = Color.Transparent;
             Cursor = Cursors.Hand;
-            TextAlign = ContentAlignment.MiddleLeft;
         }
 
         public bool Animate { get; set; }
