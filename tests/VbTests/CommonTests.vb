@@ -82,7 +82,10 @@ Public Class CommonTests
     <Fact>
     Public Sub IdleTimeIsMeasuredUnderMono()
         Assert.InRange(modWinUtil.GetSystemIdleTime(), 0L, Long.MaxValue)
-        Assert.False(modWinUtil.IsForegroundWindow(Nothing))
+        Using f As New Form
+            f.Show()
+            Assert.Equal(Form.ActiveForm Is f, modWinUtil.IsForegroundWindow(f))
+        End Using
     End Sub
 
     <Fact>
