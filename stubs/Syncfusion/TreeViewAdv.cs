@@ -29,6 +29,8 @@ namespace Syncfusion.Windows.Forms.Tools
         private ImageList nodeStateImageList;
         private ImageList stateImageList;
         private bool showCheckBoxes;
+        private bool ownerDrawNodes;
+        private bool ownerDrawNodesBackground;
 
         public TreeViewAdv()
         {
@@ -69,8 +71,10 @@ namespace Syncfusion.Windows.Forms.Tools
         public StyleNamePairCollection BaseStylePairs { get { return baseStylePairs; } }
         public Label HelpTextControl { get { return helpTextControl; } }
         public Label ToolTipControl { get { return toolTipControl; } }
-        public bool OwnerDrawNodes { get; set; }
-        public bool OwnerDrawNodesBackground { get; set; }
+        /// <summary>Raise BeforeNodePaint for each node drawn.</summary>
+        public bool OwnerDrawNodes { get { return ownerDrawNodes; } set { ownerDrawNodes = value; Invalidate(); } }
+        /// <summary>Raise NodeBackgroundPaint for each node drawn.</summary>
+        public bool OwnerDrawNodesBackground { get { return ownerDrawNodesBackground; } set { ownerDrawNodesBackground = value; Invalidate(); } }
 
         /// <summary>Shows check boxes on the nodes whose ShowCheckBox is set.</summary>
         public bool ShowCheckBoxes
@@ -184,17 +188,6 @@ namespace Syncfusion.Windows.Forms.Tools
             base.OnAfterCollapse(e);
         }
 
-        protected override void OnMouseDown(MouseEventArgs e)
-        {
-            // A right click selects the node under the mouse, as a left click does.
-            if (e.Button == MouseButtons.Right)
-            {
-                TreeNode node = GetNodeAt(e.Location);
-                if (node != null) base.SelectedNode = node;
-            }
-            base.OnMouseDown(e);
-        }
-
         protected override void OnMouseUp(MouseEventArgs e)
         {
             base.OnMouseUp(e);
@@ -238,7 +231,7 @@ namespace Syncfusion.Windows.Forms.Tools
             BrushInfo background = null;
             if (!node.BackColor.IsEmpty) background = new BrushInfo(node.BackColor);
             TreeNodeAdvPaintBackgroundEventHandler backgroundPaint = NodeBackgroundPaint;
-            if (backgroundPaint != null)
+            if (backgroundPaint != null && OwnerDrawNodesBackground)
             {
                 TreeNodeAdvPaintBackgroundEventArgs args = new TreeNodeAdvPaintBackgroundEventArgs(node, g, textBounds, selected, background);
                 backgroundPaint(this, args);
@@ -246,7 +239,7 @@ namespace Syncfusion.Windows.Forms.Tools
             }
             Color foreColor = !node.Enabled ? SystemColors.GrayText : node.TextColor.IsEmpty ? ForeColor : node.TextColor;
             TreeNodeAdvPaintEventHandler beforePaint = BeforeNodePaint;
-            if (beforePaint != null)
+            if (beforePaint != null && OwnerDrawNodes)
             {
                 TreeNodeAdvPaintEventArgs args = new TreeNodeAdvPaintEventArgs(node, g, textBounds, selected, foreColor);
                 beforePaint(this, args);
