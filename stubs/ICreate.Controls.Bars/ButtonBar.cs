@@ -106,7 +106,7 @@ namespace ICreate.Controls.Bars
             foreach (var b in Items.OfType<ButtonBarButton>().Where(b => b.ShownInBar && !((Control)b).Visible))
             {
                 var button = b;
-                var item = new ToolStripMenuItem(string.IsNullOrEmpty(b.MenuText) ? b.Text : b.MenuText, b.Image, (s, e) => button.PerformClick()) { Enabled = b.Enabled };
+                var item = new ToolStripMenuItem(string.IsNullOrEmpty(b.MenuText) ? b.Text : b.MenuText, b.Image, (s, e) => button.RaiseClick()) { Enabled = b.Enabled };
                 overflowMenu.Items.Add(item);
             }
             var at = MenuPosition == Position.Top ? new Point(0, 0) : new Point(0, overflow.Height);
@@ -152,6 +152,9 @@ namespace ICreate.Controls.Bars
         internal bool ShownInBar => shown;
 
         private ButtonBar Bar => Parent as ButtonBar;
+
+        /// <summary>Click from the bar's overflow menu, where the button itself is hidden.</summary>
+        internal void RaiseClick() => OnClick(EventArgs.Empty);
 
         protected override void OnParentChanged(EventArgs e)
         {
