@@ -10,10 +10,8 @@ using System.Windows.Forms;
 
 namespace Syncfusion.Windows.Forms.Tools
 {
-    public class ComboBoxAdv : ComboBox, ISupportInitialize
+    public class ComboBoxAdv : ComboBox
     {
-        public void BeginInit() { }
-        public void EndInit() { }
     }
 
     public class TextBoxExt : TextBox

@@ -18,12 +18,7 @@ namespace Syncfusion.Windows.Forms.Tools
         {
             base.OnControlAdded(e);
             TabPageAdv page = e.Control as TabPageAdv;
-            if (page != null && page.Image != null && page.ImageIndex < 0)
-            {
-                if (ImageList == null) ImageList = new ImageList();
-                ImageList.Images.Add(page.Image);
-                page.ImageIndex = ImageList.Images.Count - 1;
-            }
+            if (page != null) page.ShowImage();
         }
     }
 
@@ -32,6 +27,22 @@ namespace Syncfusion.Windows.Forms.Tools
         public bool ThemesEnabled { get; set; }
         public Font TabFont { get; set; }
         public Color TabForeColor { get; set; }
-        public Image Image { get; set; }
+        private Image image;
+
+        public Image Image
+        {
+            get { return image; }
+            set { image = value; ShowImage(); }
+        }
+
+        /// <summary>Shows the Image on the tab through the owning control's ImageList.</summary>
+        internal void ShowImage()
+        {
+            TabControl owner = Parent as TabControl;
+            if (owner == null || image == null) return;
+            if (owner.ImageList == null) owner.ImageList = new ImageList();
+            owner.ImageList.Images.Add(image);
+            ImageIndex = owner.ImageList.Images.Count - 1;
+        }
     }
 }
