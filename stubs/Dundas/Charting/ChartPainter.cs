@@ -50,7 +50,8 @@ namespace Dundas.Charting.WinControl
             g.SmoothingMode = SmoothingMode.AntiAlias;
             var state = g.Save();
             g.SetClip(bounds);
-            using (var back = new SolidBrush(chart.BackColor.A == 0 ? Color.White : chart.BackColor)) g.FillRectangle(back, bounds);
+            if (chart.BackColor.A > 0)
+                using (var back = new SolidBrush(chart.BackColor)) g.FillRectangle(back, bounds);
             if (!chart.BorderLineColor.IsEmpty)
                 using (var pen = new Pen(chart.BorderLineColor)) g.DrawRectangle(pen, bounds.X, bounds.Y, bounds.Width - 1, bounds.Height - 1);
 
@@ -195,28 +196,33 @@ namespace Dundas.Charting.WinControl
                 g.DrawEllipse(Pens.Silver, pie);
                 return;
             }
+            float hole = d * 0.45f;
+            var inner = new RectangleF(pie.X + (d - hole) / 2, pie.Y + (d - hole) / 2, hole, hole);
             float start = -90;
             for (int i = 0; i < s.Points.Count; i++)
             {
                 DataPoint p = s.Points[i];
                 if (p.Empty || p.YValues.Length == 0) continue;
                 float sweep = (float)(360 * Math.Abs(p.YValues[0]) / total);
-                using (var b = new SolidBrush(PaletteColor(i))) g.FillPie(b, pie.X, pie.Y, pie.Width, pie.Height, start, sweep);
-                using (var pen = new Pen(p.BorderColor.IsEmpty ? Color.White : p.BorderColor)) g.DrawPie(pen, pie.X, pie.Y, pie.Width, pie.Height, start, sweep);
+                using (var slice = new GraphicsPath())
+                {
+                    slice.AddArc(pie, start, sweep);
+                    slice.AddArc(inner, start + sweep, -sweep);
+                    slice.CloseFigure();
+                    using (var b = new SolidBrush(PaletteColor(i))) g.FillPath(b, slice);
+                    using (var pen = new Pen(p.BorderColor.IsEmpty ? Color.White : p.BorderColor)) g.DrawPath(pen, slice);
+                }
                 if (p.ShowLabelAsValue || s.ShowLabelAsValue)
                 {
                     double mid = (start + sweep / 2) * Math.PI / 180;
                     float r = d * 0.38f;
                     string text = FormatValue(p.YValues[0], "");
                     SizeF ts = g.MeasureString(text, p.Font ?? font);
-                    using (var b = new SolidBrush(p.FontColor))
+                    using (var b = new SolidBrush(p.FontColor.IsEmpty ? s.FontColor : p.FontColor))
                         g.DrawString(text, p.Font ?? font, b, pie.X + d / 2 + (float)Math.Cos(mid) * r - ts.Width / 2, pie.Y + d / 2 + (float)Math.Sin(mid) * r - ts.Height / 2);
                 }
                 start += sweep;
             }
-            float hole = d * 0.45f;
-            using (var b = new SolidBrush(chart.BackColor.A == 0 ? Color.White : chart.BackColor))
-                g.FillEllipse(b, pie.X + (d - hole) / 2, pie.Y + (d - hole) / 2, hole, hole);
         }
 
         private static bool Stacked(SeriesChartType t) { return t != SeriesChartType.Column; }
@@ -324,7 +330,7 @@ namespace Dundas.Charting.WinControl
                         if (!border.IsEmpty && s.BorderWidth > 0)
                             using (var pen = new Pen(border, s.BorderWidth)) g.DrawRectangle(pen, bar.X, bar.Y, bar.Width, bar.Height);
                         if (s.ShowLabelAsValue || s.Points[i].ShowLabelAsValue)
-                            DrawValueLabel(g, FormatValue(Y(s, i), ""), s.Points[i], bar, horizontal, Stacked(s.Type));
+                            DrawValueLabel(g, FormatValue(Y(s, i), ""), s.Points[i], s.FontColor, bar, horizontal, Stacked(s.Type));
                     }
                 }
                 string label = CategoryLabel(series, i);
@@ -361,14 +367,14 @@ namespace Dundas.Charting.WinControl
             }
         }
 
-        private void DrawValueLabel(Graphics g, string text, DataPoint p, RectangleF bar, bool horizontal, bool inside)
+        private void DrawValueLabel(Graphics g, string text, DataPoint p, Color seriesColor, RectangleF bar, bool horizontal, bool inside)
         {
             Font f = p.Font ?? font;
             SizeF ts = g.MeasureString(text, f);
             PointF at = horizontal
                 ? new PointF(inside ? bar.X + (bar.Width - ts.Width) / 2 : bar.Right + 2, bar.Y + (bar.Height - ts.Height) / 2)
                 : new PointF(bar.X + (bar.Width - ts.Width) / 2, inside ? bar.Y + (bar.Height - ts.Height) / 2 : bar.Y - ts.Height);
-            using (var b = new SolidBrush(p.FontColor)) g.DrawString(text, f, b, at);
+            using (var b = new SolidBrush(p.FontColor.IsEmpty ? seriesColor : p.FontColor)) g.DrawString(text, f, b, at);
         }
 
         private static string CategoryLabel(List<Series> series, int i)

@@ -143,7 +143,8 @@ namespace Dundas.Charting.WinControl
         public string ToolTip { get; set; } = "";
         public Color BorderColor { get; set; } = Color.Empty;
         public Font Font { get; set; }
-        public Color FontColor { get; set; } = Color.Black;
+        /// <summary>Empty means the series' font colour.</summary>
+        public Color FontColor { get; set; } = Color.Empty;
         public bool ShowInLegend { get; set; } = true;
         public bool ShowLabelAsValue { get; set; }
     }
