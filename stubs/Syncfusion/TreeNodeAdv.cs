@@ -67,10 +67,14 @@ namespace Syncfusion.Windows.Forms.Tools
             }
         }
 
-        /// <summary>The colour of the node's text; empty means the tree's ForeColor.</summary>
+        /// <summary>The colour of the node's text; the tree's ForeColor until one is set.</summary>
         public Color TextColor
         {
-            get { return ForeColor; }
+            get
+            {
+                if (!ForeColor.IsEmpty) return ForeColor;
+                return base.TreeView != null ? base.TreeView.ForeColor : SystemColors.WindowText;
+            }
             set { ForeColor = value; }
         }
 

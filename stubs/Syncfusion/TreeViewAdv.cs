@@ -154,8 +154,9 @@ namespace Syncfusion.Windows.Forms.Tools
 
         protected override void OnItemDrag(ItemDragEventArgs e)
         {
-            // The dragged item is handed on as an array of the dragged nodes.
+            // The dragged node becomes the selected one, and is handed on as an array of the dragged nodes.
             TreeNodeAdv node = e.Item as TreeNodeAdv;
+            if (node != null && base.SelectedNode != node) base.SelectedNode = node;
             base.OnItemDrag(node != null ? new ItemDragEventArgs(e.Button, new TreeNodeAdv[] { node }) : e);
         }
 
@@ -237,13 +238,13 @@ namespace Syncfusion.Windows.Forms.Tools
                 backgroundPaint(this, args);
                 background = args.BrushInfo;
             }
-            Color foreColor = !node.Enabled ? SystemColors.GrayText : node.TextColor.IsEmpty ? ForeColor : node.TextColor;
+            Color foreColor = node.Enabled ? node.TextColor : SystemColors.GrayText;
             TreeNodeAdvPaintEventHandler beforePaint = BeforeNodePaint;
             if (beforePaint != null && OwnerDrawNodes)
             {
                 TreeNodeAdvPaintEventArgs args = new TreeNodeAdvPaintEventArgs(node, g, textBounds, selected, foreColor);
                 beforePaint(this, args);
-                foreColor = args.ForeColor;
+                if (!args.ForeColor.IsEmpty) foreColor = args.ForeColor;
             }
             if (selected)
             {
@@ -255,7 +256,7 @@ namespace Syncfusion.Windows.Forms.Tools
             TextRenderer.DrawText(g, node.Text, font, textBounds, foreColor, TextFormatFlags.VerticalCenter | TextFormatFlags.Left | TextFormatFlags.NoPrefix);
             if (node == DragHighlightNode)
                 using (Pen pen = new Pen(SystemColors.Highlight, 2)) g.DrawRectangle(pen, textBounds.X + 1, textBounds.Y + 1, textBounds.Width - 2, textBounds.Height - 2);
-            DrawNodeExtras(g, node, textBounds, node.Enabled ? (node.TextColor.IsEmpty ? ForeColor : node.TextColor) : SystemColors.GrayText);
+            DrawNodeExtras(g, node, textBounds, node.Enabled ? node.TextColor : SystemColors.GrayText);
             base.OnDrawNode(e);
         }
     }
