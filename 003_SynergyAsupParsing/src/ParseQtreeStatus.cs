@@ -10,9 +10,8 @@ using System.Text.RegularExpressions;
 
 using Synergy.AsupParsing.Expressions;
 
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 
-using dsk=com.galdalor.pelnevan.synergy.DiskSupportedDatabase;
 
 namespace Synergy.AsupParsing
 {

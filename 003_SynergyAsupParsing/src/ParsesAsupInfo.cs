@@ -8,7 +8,7 @@
  */
 using System;
 using System.Collections.Generic;
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 
 namespace Synergy.AsupParsing
 {

@@ -7,9 +7,7 @@
  */
 using System;
 using System.Text.RegularExpressions;
-using GaldaLor.Synergy.DAL.PortableModelDataSetTableAdapters;
-using GaldaLor.Synergy.Model;
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 using System.Linq;
 
 namespace Synergy.AsupParsing

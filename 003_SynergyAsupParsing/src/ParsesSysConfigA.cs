@@ -10,7 +10,7 @@
 using System;
 using System.Collections.Generic;
 using System.Text.RegularExpressions;
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 using Group = System.Text.RegularExpressions.Group;
 
 namespace Synergy.AsupParsing

@@ -12,9 +12,8 @@ using System.Text.RegularExpressions;
 using Synergy.AsupParsing.Expressions;
 
 using com.galdalor.pelnevan.synergy.dbapi20;
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 
-using dsk=com.galdalor.pelnevan.synergy.DiskSupportedDatabase;
 using dmb=com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 
 namespace Synergy.AsupParsing

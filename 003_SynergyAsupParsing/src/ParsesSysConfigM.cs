@@ -11,8 +11,7 @@ using System.Text.RegularExpressions;
 
 using Synergy.AsupParsing.Expressions;
 
-using dsk=com.galdalor.pelnevan.synergy.DiskSupportedDatabase;
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 using dmb=com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 using com.galdalor.pelnevan.synergy.dbapi20;
 

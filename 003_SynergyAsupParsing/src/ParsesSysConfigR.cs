@@ -9,8 +9,7 @@
 using System;
 using System.Collections.Generic;
 using System.Text.RegularExpressions;
-using GaldaLor.Synergy.Model;
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 using System.Linq;
 using Group = System.Text.RegularExpressions.Group;
 using Match = System.Text.RegularExpressions.Match;

@@ -10,7 +10,7 @@
 using System;
 using System.Linq;
 using System.Text.RegularExpressions;
-using com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
+using static com.galdalor.pelnevan.synergy.ModelPortability.PortableModel;
 
 namespace Synergy.AsupParsing
 {
@@ -67,6 +67,8 @@ namespace Synergy.AsupParsing
             _volumeState = match.Groups["state"].ToString().Trim();
             _volumeStatus = match.Groups["status"].ToString().Trim();
             _volumeOptions = match.Groups["options"].ToString().Trim();
+            _volumeAutoDeleteSettings = null;
+            _volumeAutoSizeSettings = null;
 
             // Any state other than online, compared case-insensitively, only adds a warning;
             // parsing of the volume goes on.

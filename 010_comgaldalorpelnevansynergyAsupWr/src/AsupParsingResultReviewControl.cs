@@ -145,18 +145,18 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
 			// ElementAt on a non-indexed sequence walks from the start for every formatted cell.
 			switch (this.messages.ElementAt(e.RowIndex).Level)
 			{
-				case AsupParsingMessage.WarningLevel.Informational:
+				case AsupParsingMessage.WarningLevel.Info:
 					break;
-				case AsupParsingMessage.WarningLevel.Notable:
+				case AsupParsingMessage.WarningLevel.Warning:
 					e.CellStyle.ForeColor = Color.Orange;
 					break;
-				case AsupParsingMessage.WarningLevel.Important:
+				case AsupParsingMessage.WarningLevel.Refusal:
 					e.CellStyle.ForeColor = Color.OrangeRed;
 					break;
 				case AsupParsingMessage.WarningLevel.Error:
 					e.CellStyle.ForeColor = Color.OrangeRed;
 					break;
-				case AsupParsingMessage.WarningLevel.Critical:
+				case AsupParsingMessage.WarningLevel.Crash:
 					e.CellStyle.ForeColor = Color.Red;
 					break;
 				default:

@@ -285,25 +285,25 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
                 // cannot be accepted.
                 NextButton.Enabled = true;
                 parser.Messenger.AddMessage(
-                    AsupParsingMessage.WarningLevel.ConfirmationOnly,
+                    AsupParsingMessage.WarningLevel.Info,
                     "Parsing complete."
                 );
                 statusLabel.Text = "Parsing complete.";
             }
             catch (ParsingFailureException e)
             {
-                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Danger, "Parsing failed: {0}", e.ShortMessage);
+                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Error, "Parsing failed: {0}", e.ShortMessage);
                 statusLabel.Text = "Parsing failed.";
             }
             catch (ParsingRefusalException e)
             {
-                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Impossible, "Parsing refused: {0}", e.ShortMessage);
+                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Refusal, "Parsing refused: {0}", e.ShortMessage);
                 statusLabel.Text = "Parsing was refused.";
             }
             catch (Exception e)
             {
-                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Upsetting, "Parser crashed: {0}", e.Message);
-                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Upsetting, "Stack trace: {0}", e.StackTrace);
+                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Crash, "Parser crashed: {0}", e.Message);
+                parser.Messenger.AddMessage(AsupParsingMessage.WarningLevel.Crash, "Stack trace: {0}", e.StackTrace);
                 statusLabel.Text = "Parsing crashed.";
             }
         }
