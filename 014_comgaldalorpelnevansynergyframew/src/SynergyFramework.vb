@@ -112,7 +112,7 @@ Public Class SynergyFramework
         Dim strMetricData As String = Nothing
         ' With no main form, the record holds elapsed seconds, zero, and elapsed seconds again,
         ' separated by tabs. Example: 95 seconds gives "95", tab, "0", tab, "95".
-        If frmMainSynergy.Instance Is Nothing Then
+        If frmMainSynergy.frmInstance Is Nothing Then
             Dim nElapsed As Long = TimeUtil.getElapsedSeconds(timeStarted)
             strMetricData = String.Format("{1}{0}{2}{0}{3}", ControlChars.Tab, _
                                                        nElapsed, _

@@ -19,7 +19,7 @@ Partial Public Class frmMainSynergy
     ''' Holds the single main window; it is set only by Instance, because the constructor is
     ''' private.
     ''' </summary>
-    Private Shared frmInstance As frmMainSynergy = Nothing
+    Friend Shared frmInstance As frmMainSynergy = Nothing
     ''' <summary>
     ''' Creates the form on first access and returns the same object every time after that. Other
     ''' code reaches the main window only through this property.
@@ -245,8 +245,8 @@ Partial Public Class frmMainSynergy
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim strNewLocation As String = SaveFileDialog1.FileName
             ' This points the portfolio window at the new file only if it has not been opened yet.
-            ' When it is already open, its Tag keeps the old path, and the current tree is still
-            ' written to the new file below.
+            ' When it is already open, its Tag is pointed at the new file below, so later saves
+            ' go there too.
             Me.ShowMyPortfolio(strNewLocation)
             Me.Refresh()
 
@@ -255,6 +255,8 @@ Partial Public Class frmMainSynergy
                 ' Writes the tree that is currently loaded to the chosen path, so Save As copies
                 ' the open portfolio's contents.
                 .saveMyPortfolio(.tvProjects, Trim(strNewLocation))
+                .Tag = strNewLocation
+                .Text = "My Portfolio -- " & .Tag
             End With
 
             ' Give a change for the user to set it to default since they changed it thus
@@ -421,6 +423,8 @@ Partial Public Class frmMainSynergy
         ' shown. From then on, ShowForm and closeTabs take their docking branches.
         pnlMainWnd.DocumentStyle = DocumentStyle.DockingMdi
         pnlMainWnd.ShowDocumentIcon = True
+        ' Mono keeps the form's MDI client above the docking panel; with docked documents it is not used, so it is hidden.
+        For Each ctlMdiClient As MdiClient In Me.Controls.OfType(Of MdiClient)() : ctlMdiClient.Visible = False : Next
 
         'start up all the plugins registered with the system
         Dim pluginManager As pluginAPI.SynergyPluginManager = pluginAPI.SynergyPluginManager.getInstance()

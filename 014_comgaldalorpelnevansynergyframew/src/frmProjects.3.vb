@@ -516,11 +516,11 @@ Partial Public Class frmProjects
                     ' Button1 makes Yes the default answer, and Yes always maps to CREATE_NEW.
                     rslt = MessageBox.Show(Me, sMessage, sTitle, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                     Select Case rslt
-                        Case Windows.Forms.DialogResult.Yes
+                        Case DialogResult.Yes
                             behavior = com.galdalor.pelnevan.synergy.pluginAPI.ISynergyPluginOwner.CopyBehavior.CREATE_NEW
-                        Case Windows.Forms.DialogResult.No
+                        Case DialogResult.No
                             behavior = com.galdalor.pelnevan.synergy.pluginAPI.ISynergyPluginOwner.CopyBehavior.OVERWRITE
-                        Case Windows.Forms.DialogResult.Cancel
+                        Case DialogResult.Cancel
                             'user cancels out
                             behavior = com.galdalor.pelnevan.synergy.pluginAPI.ISynergyPluginOwner.CopyBehavior.CANCEL
                     End Select
