@@ -1,8 +1,10 @@
 // Stand-in for Dundas Chart for Windows Forms: the chart control. It holds its areas, series,
 // legends and titles and paints them simply (columns, bars, areas, doughnuts); Printing paints the
 // same picture onto any Graphics or a PrintDocument.
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
+using System.Drawing.Drawing2D;
 using System.Drawing.Printing;
 using System.Windows.Forms;
 
@@ -35,10 +37,32 @@ namespace Dundas.Charting.WinControl
         public void BeginInit() { }
         public void EndInit() { Invalidate(); }
 
+        /// <summary>Where each point was drawn on screen, for its tooltip.</summary>
+        internal readonly List<KeyValuePair<GraphicsPath, DataPoint>> DrawnPoints = new List<KeyValuePair<GraphicsPath, DataPoint>>();
+        private ToolTip toolTip;
+        private string shownTip = "";
+
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
-            new ChartPainter(this).Paint(e.Graphics, ClientRectangle);
+            foreach (var drawn in DrawnPoints) drawn.Key.Dispose();
+            DrawnPoints.Clear();
+            new ChartPainter(this) { Drawn = DrawnPoints }.Paint(e.Graphics, ClientRectangle);
+        }
+
+        /// <summary>Shows the ToolTip of the point under the mouse.</summary>
+        protected override void OnMouseMove(MouseEventArgs e)
+        {
+            string tip = "";
+            foreach (var drawn in DrawnPoints)
+                if (!string.IsNullOrEmpty(drawn.Value.ToolTip) && drawn.Key.IsVisible(e.Location)) tip = drawn.Value.ToolTip;
+            if (tip != shownTip)
+            {
+                if (toolTip == null) toolTip = new ToolTip();
+                toolTip.SetToolTip(this, tip);
+                shownTip = tip;
+            }
+            base.OnMouseMove(e);
         }
     }
 

@@ -22,6 +22,21 @@ namespace Dundas.Charting.WinControl
 
         private readonly Chart chart;
         private readonly Font font;
+        /// <summary>When set, receives the outline of every point drawn (for tooltips).</summary>
+        internal List<KeyValuePair<GraphicsPath, DataPoint>> Drawn;
+
+        private void Record(GraphicsPath outline, DataPoint p)
+        {
+            if (Drawn != null) Drawn.Add(new KeyValuePair<GraphicsPath, DataPoint>((GraphicsPath)outline.Clone(), p));
+        }
+
+        private void Record(RectangleF r, DataPoint p)
+        {
+            if (Drawn == null) return;
+            var path = new GraphicsPath();
+            path.AddRectangle(r);
+            Drawn.Add(new KeyValuePair<GraphicsPath, DataPoint>(path, p));
+        }
 
         public ChartPainter(Chart chart)
         {
@@ -188,7 +203,7 @@ namespace Dundas.Charting.WinControl
 
         private void DrawDoughnut(Graphics g, Series s, RectangleF cell)
         {
-            double total = s.Points.Where(p => !p.Empty).Sum(p => Math.Abs(p.YValues.Length > 0 ? p.YValues[0] : 0));
+            double total = s.Points.Where(p => !p.Empty).Sum(p => Math.Abs(p.Y.Length > 0 ? p.Y[0] : 0));
             float d = Math.Min(cell.Width, cell.Height) - 4;
             var pie = new RectangleF(cell.X + (cell.Width - d) / 2, cell.Y + (cell.Height - d) / 2, d, d);
             if (total <= 0)
@@ -202,21 +217,22 @@ namespace Dundas.Charting.WinControl
             for (int i = 0; i < s.Points.Count; i++)
             {
                 DataPoint p = s.Points[i];
-                if (p.Empty || p.YValues.Length == 0) continue;
-                float sweep = (float)(360 * Math.Abs(p.YValues[0]) / total);
+                if (p.Empty || p.Y.Length == 0) continue;
+                float sweep = (float)(360 * Math.Abs(p.Y[0]) / total);
                 using (var slice = new GraphicsPath())
                 {
                     slice.AddArc(pie, start, sweep);
                     slice.AddArc(inner, start + sweep, -sweep);
                     slice.CloseFigure();
                     using (var b = new SolidBrush(PaletteColor(i))) g.FillPath(b, slice);
+                    Record(slice, p);
                     using (var pen = new Pen(p.BorderColor.IsEmpty ? Color.White : p.BorderColor)) g.DrawPath(pen, slice);
                 }
                 if (p.ShowLabelAsValue || s.ShowLabelAsValue)
                 {
                     double mid = (start + sweep / 2) * Math.PI / 180;
                     float r = d * 0.38f;
-                    string text = FormatValue(p.YValues[0], "");
+                    string text = FormatValue(p.Y[0], "");
                     SizeF ts = g.MeasureString(text, p.Font ?? font);
                     using (var b = new SolidBrush(p.FontColor.IsEmpty ? s.FontColor : p.FontColor))
                         g.DrawString(text, p.Font ?? font, b, pie.X + d / 2 + (float)Math.Cos(mid) * r - ts.Width / 2, pie.Y + d / 2 + (float)Math.Sin(mid) * r - ts.Height / 2);
@@ -234,7 +250,7 @@ namespace Dundas.Charting.WinControl
             return s.Type + "|" + s["StackedGroupName"];
         }
 
-        private static double Y(Series s, int i) { return i < s.Points.Count && !s.Points[i].Empty && s.Points[i].YValues.Length > 0 ? s.Points[i].YValues[0] : 0; }
+        private static double Y(Series s, int i) { return i < s.Points.Count && !s.Points[i].Empty && s.Points[i].Y.Length > 0 ? s.Points[i].Y[0] : 0; }
 
         private void DrawCartesian(Graphics g, ChartArea area, RectangleF cell, List<Series> series)
         {
@@ -255,7 +271,7 @@ namespace Dundas.Charting.WinControl
             if (!double.IsNaN(area.AxisY.Maximum)) max = area.AxisY.Maximum;
             if (max <= min) max = min + 1;
             double step = NiceStep((max - min) / 5);
-            if (double.IsNaN(area.AxisY.Maximum)) max = Math.Ceiling(max / step) * step;
+            if (double.IsNaN(area.AxisY.Maximum)) max = Math.Ceiling(max * 1.05 / step) * step;   // room for value labels
             min = Math.Floor(min / step) * step;
 
             string format = area.AxisY.LabelStyle.Format;
@@ -326,11 +342,12 @@ namespace Dundas.Charting.WinControl
                             ? new RectangleF(Math.Min(a, b), plot.Y + offset, Math.Abs(b - a), barW)
                             : new RectangleF(plot.X + offset, Math.Min(a, b), barW, Math.Abs(b - a));
                         using (var brush = new SolidBrush(SeriesColor(s))) g.FillRectangle(brush, bar);
+                        Record(bar, s.Points[i]);
                         Color border = !s.Points[i].BorderColor.IsEmpty ? s.Points[i].BorderColor : s.BorderColor;
                         if (!border.IsEmpty && s.BorderWidth > 0)
                             using (var pen = new Pen(border, s.BorderWidth)) g.DrawRectangle(pen, bar.X, bar.Y, bar.Width, bar.Height);
                         if (s.ShowLabelAsValue || s.Points[i].ShowLabelAsValue)
-                            DrawValueLabel(g, FormatValue(Y(s, i), ""), s.Points[i], s.FontColor, bar, horizontal, Stacked(s.Type));
+                            DrawValueLabel(g, FormatValue(Y(s, i), ""), s.Points[i], s.FontColor, bar, plot.Y, horizontal, Stacked(s.Type));
                     }
                 }
                 string label = CategoryLabel(series, i);
@@ -367,13 +384,13 @@ namespace Dundas.Charting.WinControl
             }
         }
 
-        private void DrawValueLabel(Graphics g, string text, DataPoint p, Color seriesColor, RectangleF bar, bool horizontal, bool inside)
+        private void DrawValueLabel(Graphics g, string text, DataPoint p, Color seriesColor, RectangleF bar, float top, bool horizontal, bool inside)
         {
             Font f = p.Font ?? font;
             SizeF ts = g.MeasureString(text, f);
             PointF at = horizontal
                 ? new PointF(inside ? bar.X + (bar.Width - ts.Width) / 2 : bar.Right + 2, bar.Y + (bar.Height - ts.Height) / 2)
-                : new PointF(bar.X + (bar.Width - ts.Width) / 2, inside ? bar.Y + (bar.Height - ts.Height) / 2 : bar.Y - ts.Height);
+                : new PointF(bar.X + (bar.Width - ts.Width) / 2, inside || bar.Y - ts.Height < top ? bar.Y + (bar.Height - ts.Height) / 2 : bar.Y - ts.Height);
             using (var b = new SolidBrush(p.FontColor.IsEmpty ? seriesColor : p.FontColor)) g.DrawString(text, f, b, at);
         }
 

@@ -57,12 +57,17 @@ namespace Dundas.Charting.WinControl
         {
             var y = new double[yValue.Length];
             for (int i = 0; i < y.Length; i++) y[i] = Convert.ToDouble(yValue[i]);
-            var point = new DataPoint { XValue = Count + 1, YValues = y };
+            var point = new DataPoint(Count + 1, 0) { Y = y };
             Add(point);
             return Count - 1;
         }
 
-        protected override void InsertItem(int index, DataPoint item) { base.InsertItem(index, item); Series?.Chart?.Invalidate(); }
+        protected override void InsertItem(int index, DataPoint item)
+        {
+            item.Series = Series;
+            base.InsertItem(index, item);
+            Series?.Chart?.Invalidate();
+        }
         protected override void ClearItems() { base.ClearItems(); Series?.Chart?.Invalidate(); }
     }
 

@@ -15,10 +15,18 @@ namespace Dundas.Charting.WinControl
 
     public class ChartArea : ChartElement
     {
-        public Axis AxisX { get; } = new Axis();
-        public Axis AxisY { get; } = new Axis();
-        public Axis AxisX2 { get; } = new Axis();
-        public Axis AxisY2 { get; } = new Axis();
+        public ChartArea()
+        {
+            AxisX = new Axis { Area = this };
+            AxisY = new Axis { Area = this };
+            AxisX2 = new Axis { Area = this };
+            AxisY2 = new Axis { Area = this };
+        }
+
+        public Axis AxisX { get; }
+        public Axis AxisY { get; }
+        public Axis AxisX2 { get; }
+        public Axis AxisY2 { get; }
         public ChartArea3DStyle Area3DStyle { get; } = new ChartArea3DStyle();
         public Color BackColor { get; set; } = Color.Empty;
         public Color BackGradientEndColor { get; set; } = Color.Empty;
@@ -50,8 +58,11 @@ namespace Dundas.Charting.WinControl
         public bool Margin { get; set; } = true;
         public StringAlignment TitleAlignment { get; set; } = StringAlignment.Center;
         public Color TitleColor { get; set; } = Color.Black;
+        private double maximum = double.NaN;
+        internal ChartArea Area;
+
         /// <summary>NaN means "from the data".</summary>
-        public double Maximum { get; set; } = double.NaN;
+        public double Maximum { get { return maximum; } set { maximum = value; Area?.Chart?.Invalidate(); } }
     }
 
     public class LabelStyle
@@ -132,14 +143,25 @@ namespace Dundas.Charting.WinControl
 
     public class DataPoint
     {
-        public DataPoint() { }
-        public DataPoint(double xValue, double yValue) { XValue = xValue; YValues = new[] { yValue }; }
+        private double xValue;
+        private bool empty;
+        internal double[] Y = { 0 };
+        internal Series Series;
 
-        public double XValue { get; set; }
-        public double[] YValues { get; set; } = new double[] { 0 };
+        public DataPoint() { }
+        public DataPoint(double xValue, double yValue) { this.xValue = xValue; Y = new[] { yValue }; }
+
+        private void Changed() { Series?.Chart?.Invalidate(); }
+
+        public double XValue { get { return xValue; } set { xValue = value; Changed(); } }
+
+        /// <summary>The Y values; the code writes into this array (YValues(0) = v), so handing it out
+        /// repaints the chart.</summary>
+        public double[] YValues { get { Changed(); return Y; } set { Y = value ?? new double[] { 0 }; Changed(); } }
+
         public string AxisLabel { get; set; } = "";
         /// <summary>An empty point keeps its place but is not drawn.</summary>
-        public bool Empty { get; set; }
+        public bool Empty { get { return empty; } set { empty = value; Changed(); } }
         public string ToolTip { get; set; } = "";
         public Color BorderColor { get; set; } = Color.Empty;
         public Font Font { get; set; }
@@ -177,7 +199,8 @@ namespace Dundas.Charting.WinControl
 
     public class Title : ChartElement
     {
-        public string Text { get; set; } = "";
+        private string text = "";
+        public string Text { get { return text; } set { text = value ?? ""; Chart?.Invalidate(); } }
         public Font Font { get; set; } = new Font("Microsoft Sans Serif", 8f);
         public Color Color { get; set; } = Color.Black;
         public ContentAlignment Alignment { get; set; } = ContentAlignment.MiddleCenter;
