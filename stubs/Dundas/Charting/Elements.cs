@@ -148,7 +148,6 @@ namespace Dundas.Charting.WinControl
         internal double[] Y = { 0 };
         internal Series Series;
 
-        public DataPoint() { }
         public DataPoint(double xValue, double yValue) { this.xValue = xValue; Y = new[] { yValue }; }
 
         private void Changed() { Series?.Chart?.Invalidate(); }

@@ -8,11 +8,11 @@ using System.Drawing;
 namespace Dundas.Gauges.WinControl
 {
     public enum GradientType { None, TopBottom, HorizontalCenter }
-    public enum BackFrameShape { Rectangular = 0, Circular = 1, CustomCircular4 = 1003, CustomSemiCircularN2 = 2001 }
+    public enum BackFrameShape { Rectangular = 0, CustomCircular4 = 1003, CustomSemiCircularN2 = 2001 }
     public enum BackFrameStyle { None, Simple, Edged }
     public enum GaugeOrientation { Auto, Horizontal, Vertical }
     public enum KnobStyle { Style1, Style2 }
-    public enum LinearPointerType { Marker, Bar, Thermometer }
+    public enum LinearPointerType { Marker, Thermometer }
     public enum MarkerStyle { None, Triangle }
     public enum NeedleStyle { Style1, Style2, Style3, Style4 }
     public enum NumericIndicatorStyle { Mechanical, LedStyle }
