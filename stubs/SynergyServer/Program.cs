@@ -2,13 +2,19 @@
 // One HttpListener answers every host: the program reaches it through http_proxy, so a request
 // arrives with its original host and path. GET serves www/<host>/<path>; a file asked for as
 // <name>.egp that is kept plain is sent in the .egp form the updater reads (gzip, then Rijndael keyed
-// by the URL, as bootstrap.Crypto does). The licence service always refuses.
+// by the URL, as bootstrap.Crypto does). The licence service always refuses. A metrics post is
+// decrypted with the project's own MCL private key (keys/), kept under <folder>/received/metrics/,
+// and answered with a response signed by the CCL private key. The Environments Library proxy
+// answers ping and keeps each published solution under <folder>/received/envlib/.
 using System;
 using System.IO;
 using System.IO.Compression;
 using System.Net;
 using System.Security.Cryptography;
+using System.Security;
 using System.Text;
+using System.Web;
+using System.Xml;
 using com.galdalor.pelnevan.synergy.bootstrap;
 
 namespace SynergyServer
@@ -16,6 +22,7 @@ namespace SynergyServer
     public static class Program
     {
         static string root;
+        static string keys = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "keys");
 
         public static void Main(string[] args)
         {
@@ -44,13 +51,63 @@ namespace SynergyServer
                 Send(context, 403, "text/plain", Encoding.UTF8.GetBytes("The licence service accepts no request."));
                 return;
             }
+            if (path.EndsWith("PostMetrics.ashx"))
+            {
+                Send(context, 200, "text/xml", Encoding.UTF8.GetBytes(Metrics(Body(context))));
+                return;
+            }
+            if (path.EndsWith("elproxy"))
+            {
+                string service = context.Request.QueryString["service"];
+                if (service == "publish")
+                    Keep("envlib", ".xml", HttpUtility.ParseQueryString(Body(context))["data"]);
+                string status = service == "publish" ? "SUCCESS" : "TRUE";
+                Send(context, 200, "text/xml", Encoding.UTF8.GetBytes($"<Response><Data><Service name=\"{service}\" status=\"{status}\"/></Data></Response>"));
+                return;
+            }
             string file = Path.Combine(root, host, path.Replace('\\', '/'));
             if (File.Exists(file))
                 Send(context, 200, ContentType(file), File.ReadAllBytes(file));
+            else if (AsupRest.Answer(context, host, path, file)) { }
             else if (file.EndsWith(".egp", StringComparison.OrdinalIgnoreCase) && File.Exists(file.Substring(0, file.Length - 4)))
                 Send(context, 200, "application/octet-stream", EncodeEgp(File.ReadAllBytes(file.Substring(0, file.Length - 4)), "http://" + host + "/" + path));
             else
                 Send(context, 404, "text/plain", Encoding.UTF8.GetBytes("not found"));
+        }
+
+        static string Body(HttpListenerContext context)
+        {
+            using (var reader = new StreamReader(context.Request.InputStream, Encoding.UTF8))
+                return reader.ReadToEnd();
+        }
+
+        static void Keep(string kind, string extension, string text)
+        {
+            string folder = Path.Combine(root, "received", kind);
+            Directory.CreateDirectory(folder);
+            File.WriteAllText(Path.Combine(folder, DateTime.UtcNow.ToString("yyyyMMddHHmmssfff") + extension), text);
+        }
+
+        // The metrics arrive as three Base64 lines: the IV and the key, each under RSA, then the data.
+        static string Metrics(string post)
+        {
+            var doc = new XmlDocument();
+            doc.LoadXml(post);
+            string[] parts = HttpUtility.UrlDecode(doc.DocumentElement["Metrics"].InnerText).Split(new[] { "\r\n" }, StringSplitOptions.None);
+            string privateKey = File.ReadAllText(Path.Combine(keys, "MCL_PRIVATE_KEY.xml"));
+            var alg = Rijndael.Create();
+            alg.IV = Crypto.Instance.decryptBytes(Convert.FromBase64String(parts[0]), privateKey);
+            alg.Key = Crypto.Instance.decryptBytes(Convert.FromBase64String(parts[1]), privateKey);
+            byte[] data = Convert.FromBase64String(parts[2]);
+            Keep("metrics", ".dat", Encoding.UTF8.GetString(alg.CreateDecryptor().TransformFinalBlock(data, 0, data.Length)));
+
+            string activation = doc.DocumentElement["ActivationKey"]?.InnerText ?? "";
+            string answer = $"<Data><ActivationKey>{SecurityElement.Escape(activation)}</ActivationKey><StatusCode>0</StatusCode>"
+                + $"<StatusMessage>Metrics received</StatusMessage><TimeStamp>{(long)(DateTime.UtcNow - new DateTime(1970, 1, 1)).TotalSeconds}</TimeStamp></Data>";
+            var rsa = new RSACryptoServiceProvider();
+            rsa.FromXmlString(File.ReadAllText(Path.Combine(keys, "CCL_PRIVATE_KEY.xml")));
+            byte[] signature = rsa.SignHash(new SHA1CryptoServiceProvider().ComputeHash(Encoding.UTF8.GetBytes(answer)), CryptoConfig.MapNameToOID("SHA1"));
+            return $"<SynergyMetricsResponse><Hash>{HttpUtility.UrlEncode(signature)}</Hash><Data>{HttpUtility.UrlEncode(answer)}</Data></SynergyMetricsResponse>";
         }
 
         static byte[] EncodeEgp(byte[] data, string url)
