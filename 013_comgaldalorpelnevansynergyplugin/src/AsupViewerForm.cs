@@ -87,9 +87,9 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
             }
 
             // Because import creates a copy of the row, we need to find the imported copy in the results table
-            DataRow[] copyOfSelectedAsup = results.FoundAsup.Select(string.Format("AsupIdentifier = {0}", selectedAsup.AsupIdentifier));
-            // For example, identifier 42 gives the filter "AsupIdentifier = 42", which matches the
-            // copy that was just imported.
+            DataRow[] copyOfSelectedAsup = results.FoundAsup.Select(string.Format("AsupIdentifier = '{0}'", selectedAsup.AsupIdentifier));
+            // For example, identifier AE42 gives the filter "AsupIdentifier = 'AE42'", which matches
+            // the copy that was just imported.
             currentAsup = (AsupSearchResults.FoundAsupRow) copyOfSelectedAsup[0];
             // Removing the tab before adding it keeps a single view tab, whether or not one was
             // already shown.
