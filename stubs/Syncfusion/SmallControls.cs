@@ -85,7 +85,7 @@ namespace Syncfusion.Windows.Forms.Tools
     public class BorderLayout : Component, ISupportInitialize
     {
         public BorderLayout() { }
-        public BorderLayout(IContainer container) { container.Add(this); }
+        public BorderLayout(IContainer container) { if (container != null) container.Add(this); }
 
         public int HGap { get; set; }
         public int VGap { get; set; }
