@@ -26,7 +26,7 @@ Public Class frmDatabaseHardwareXML
         modXmlImport.loadTreeViewFromXML(Me.tvHardware, xmlSynergy, xpathString)
     End Sub
 
-    Protected Overrides Sub bbExportToXML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbExportToXML.Click
+    Protected Overrides Sub bbExportToXML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         modXmlExport.exportPortfolioToXml(tvHardware, "Export Hardware Portfolio to XML", "./SynergyHardwareDatabase.xsd")
     End Sub
 
