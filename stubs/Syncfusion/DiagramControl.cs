@@ -1,7 +1,7 @@
 // Stand-in for Syncfusion's Diagram control and property editor (Syncfusion.Windows.Forms.Diagram.Controls):
 // a control drawing its Model at the view's zoom, with the tools the code activates by name: select
-// and move (double-click a text to edit it), pan, and drawing links between nodes, lines, rectangles
-// and rounded rectangles. It saves and loads the model (binary and SOAP), prints it and exports it.
+// and move (double-click a text to edit it, Delete removes), pan, links between nodes (directed or
+// orthogonal), lines, rectangles and rounded rectangles. It saves and loads the model (binary and SOAP), prints it and exports it.
 using System;
 using System.Collections;
 using System.ComponentModel;
@@ -257,12 +257,15 @@ namespace Syncfusion.Windows.Forms.Diagram.Controls
             switch (activeTool)
             {
                 case "DirectedLineLinkTool":
+                case "OrthogonalLinkTool":
                 case "LineTool":
                     if (Math.Abs(end.X - dragModelStart.X) + Math.Abs(end.Y - dragModelStart.Y) < 4) break;
                     LineConnector link = new LineConnector(dragModelStart, end);
-                    if (activeTool == "DirectedLineLinkTool")
+                    if (activeTool != "LineTool")
                     {
-                        link.HeadDecorator.DecoratorShape = DecoratorShape.ArrowHead;
+                        // Links join the nodes under their ends; the directed one points at its head.
+                        if (activeTool == "DirectedLineLinkTool") link.HeadDecorator.DecoratorShape = DecoratorShape.ArrowHead;
+                        else link.Orthogonal = true;
                         Node from = model.NodeAt(dragModelStart), to = model.NodeAt(end);
                         if (from != null && !(from is LineConnector)) from.CentralPort.TryConnect(link.TailEndPoint);
                         if (to != null && !(to is LineConnector) && to != from) to.CentralPort.TryConnect(link.HeadEndPoint);
@@ -300,7 +303,10 @@ namespace Syncfusion.Windows.Forms.Diagram.Controls
         protected override void OnMouseWheel(MouseEventArgs e)
         {
             base.OnMouseWheel(e);
-            origin = new PointF(origin.X, Math.Max(0, origin.Y - e.Delta / Zoom / 2));
+            // The wheel scrolls up and down, with Shift held left and right.
+            float step = e.Delta / Zoom / 2;
+            if ((ModifierKeys & Keys.Shift) != 0) origin = new PointF(Math.Max(0, origin.X - step), origin.Y);
+            else origin = new PointF(origin.X, Math.Max(0, origin.Y - step));
             Invalidate();
         }
 

@@ -203,7 +203,7 @@ namespace Syncfusion.Windows.Forms.Diagram
     /// <summary>The editing commands of the diagram control, acting on its selected nodes.</summary>
     public class Controller
     {
-        private static readonly string[] toolNames = { "SelectTool", "PanTool", "DirectedLineLinkTool", "LineTool", "RectangleTool", "RoundRectTool" };
+        private static readonly string[] toolNames = { "SelectTool", "PanTool", "DirectedLineLinkTool", "OrthogonalLinkTool", "LineTool", "RectangleTool", "RoundRectTool" };
         private readonly Controls.Diagram diagram;
         private readonly Hashtable tools = new Hashtable();
         private static byte[] clipboard;
