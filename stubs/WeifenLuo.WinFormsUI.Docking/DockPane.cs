@@ -65,6 +65,7 @@ namespace WeifenLuo.WinFormsUI.Docking
             }
             page.Controls.Add(content);
             tabs.TabPages.Add(page);
+            tabs.SelectedTab = page; // page first, so under Mono the content gets its handle and Load before Shown
             content.Visible = true;
             Activate(content);
         }
