@@ -152,7 +152,28 @@ Public Class frmEnterNumber
     ''' </summary>
     Private Sub handleKey(ByVal keyCode As Keys, ByVal bDown As Boolean)
 
-        Select Case ConvertVirtualKeyToCharacter(CUInt(keyCode))
+        Dim keyChar As Char
+        Try
+            keyChar = ConvertVirtualKeyToCharacter(CUInt(keyCode))
+        Catch ex As TypeLoadException
+            ' user32 is missing under Mono: the character is read from the key code and Shift.
+            Dim bShift As Boolean = (ModifierKeys And Keys.Shift) = Keys.Shift
+            Select Case keyCode
+                Case Keys.D0 To Keys.D9 : keyChar = If(Not bShift, ChrW(keyCode), If(keyCode = Keys.D8, "*"c, ChrW(0)))
+                Case Keys.NumPad0 To Keys.NumPad9 : keyChar = ChrW(keyCode - Keys.NumPad0 + AscW("0"c))
+                Case Keys.Back, Keys.Return : keyChar = ChrW(keyCode)
+                Case Keys.Oemplus : keyChar = If(bShift, "+"c, "="c)
+                Case Keys.Add : keyChar = "+"c
+                Case Keys.Subtract : keyChar = "-"c
+                Case Keys.Multiply : keyChar = "*"c
+                Case Keys.Divide : keyChar = "/"c
+                Case Keys.Decimal : keyChar = "."c
+                Case Keys.OemMinus : If Not bShift Then keyChar = "-"c
+                Case Keys.OemQuestion : If Not bShift Then keyChar = "/"c
+                Case Keys.OemPeriod : If Not bShift Then keyChar = "."c
+            End Select
+        End Try
+        Select Case keyChar
             Case "0"c : bt0.Checked = bDown
             Case "1"c : bt1.Checked = bDown
             Case "2"c : bt2.Checked = bDown

@@ -79,6 +79,24 @@ Public Class CommonFormsTests
     End Sub
 
     <Fact>
+    Public Sub EnterNumberTakesTypedKeysAndEnterAcceptsThem()
+        Using f As New frmEnterNumber(0, 100)
+            f.Show()
+            Dim gauge As Control = C(f, "gcNumber")
+            Dim raise = Sub(name As String, e As EventArgs) GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(gauge, {e})
+            raise("OnKeyDown", New KeyEventArgs(Windows.Forms.Keys.NumPad4))
+            Assert.True(CType(C(f, "bt4"), CheckBox).Checked)
+            raise("OnKeyPress", New KeyPressEventArgs("4"c))
+            raise("OnKeyUp", New KeyEventArgs(Windows.Forms.Keys.NumPad4))
+            Assert.False(CType(C(f, "bt4"), CheckBox).Checked)
+            raise("OnKeyPress", New KeyPressEventArgs("2"c))
+            raise("OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.False(f.Visible)
+            Assert.Equal("42", f.getValue())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EnterNumberKeypadWorksOutSumsAndBackspace()
         Using f As New frmEnterNumber(0, 100)
             f.Show()
