@@ -138,7 +138,8 @@ namespace Aspose.Slides
         public static void Use()
         {
             lock (gate)
-                if (!(GlobalFontSettings.FontResolver is SystemFonts)) GlobalFontSettings.FontResolver = new SystemFonts();
+                if (GlobalFontSettings.FontResolver == null || GlobalFontSettings.FontResolver.GetType().Name != "SystemFonts")
+                    GlobalFontSettings.FontResolver = new SystemFonts();
         }
 
         private SystemFonts()
