@@ -77,7 +77,7 @@ Partial Public Class frmCUA
         Dim executingAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly
         name = executingAssembly.Location.ToString
         Dim pos As Integer
-        pos = name.LastIndexOf("\")
+        pos = name.LastIndexOfAny(New Char() {"\"c, "/"c})
         name = Mid(name, 1, pos)
         Return name
 

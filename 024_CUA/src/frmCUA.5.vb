@@ -47,10 +47,10 @@ Partial Public Class frmCUA
         ' A trailing "C" or "HA" is removed so that clustered platform names match the base model
         ' keys in systems. For example, a name ending "...C" loses one character and one ending
         ' "...HA" loses two. A name ending in neither is used as is.
-        If Right(systemConfiguration.platform, 1) = "C" Then
-            platform = Left(systemConfiguration.platform, Len(systemConfiguration.platform) - 1)
-        ElseIf Right(systemConfiguration.platform, 2) = "HA" Then
-            platform = Left(systemConfiguration.platform, Len(systemConfiguration.platform) - 2)
+        If Strings.Right(systemConfiguration.platform, 1) = "C" Then
+            platform = Strings.Left(systemConfiguration.platform, Len(systemConfiguration.platform) - 1)
+        ElseIf Strings.Right(systemConfiguration.platform, 2) = "HA" Then
+            platform = Strings.Left(systemConfiguration.platform, Len(systemConfiguration.platform) - 2)
         Else
             platform = systemConfiguration.platform
         End If
@@ -599,7 +599,7 @@ Partial Public Class frmCUA
         Dim loadOpts As New SectionLoadOptions(e.ChosenAsup)
         loadOpts.SpecifiedSections = New String() {"SYSCONFIG-A"}
 
-        loadOpts.SkipOptions = SectionSkipOptions.SkipNone
+        loadOpts.SkipOptions = SectionSkipOptions.SkipNothing
 
         'Load specified sections from the AsupSection table
         AsupSectionLoader1.LoadAsupSections(loadOpts)

@@ -57,7 +57,7 @@ Module sysconfigImport
                 MsgBox("This file does not appear to contain sysconfig output.")
                 Return 0
             End If
-        Loop Until Left(currentLine, 14) = "GaldaLor Release"
+        Loop Until Left(currentLine, 16) = "GaldaLor Release"
         currentLineNum = 1
         ' On return currentLine holds the first line starting with "slot", so the main loop begins
         ' on a slot line without reading another.
@@ -240,12 +240,12 @@ Module sysconfigImport
         Return 0
     End Function
     ''' <summary>
-    ''' Position 16 is the first character after the 14-character banner prefix matched by the
+    ''' Position 18 is the first character after the 16-character banner prefix matched by the
     ''' caller plus its space. Characters are collected until ':' or 'P', so a banner continuing
     ''' "7.2.1P1: ..." gives "7.2.1". The first character is always taken before any check.
     ''' </summary>
     Public Function getDOT(ByVal currentLine As String) As String
-        Dim i As Integer = 16
+        Dim i As Integer = 18
         Dim DOT As String = ""
         Do
             DOT = DOT + Mid(currentLine, i, 1)
@@ -390,7 +390,7 @@ Module sysconfigImport
             Return "FC Host Adapter"
         ElseIf Left(tempString, 16) = "SAS Host Adapter" Then
             Return "SAS Host Adapter"
-        ElseIf Left(tempString, 22) = "GaldaLor ATA/IDE Adapter" Then
+        ElseIf Left(tempString, 24) = "GaldaLor ATA/IDE Adapter" Then
             Return "ATA/IDE Adapter"
         ElseIf Left(tempString, 5) = "NVRAM" Then
             Return "NVRAM"
@@ -529,8 +529,8 @@ Module sysconfigImport
     End Function
     ''' <summary>
     ''' Finds the drive's line by its address, followed by two spaces or none before ": " and the
-    ''' fixed vendor column. For a two-digit address the patterns are 15 and 13 characters, so +14
-    ''' and +12 land on their last space; a three-digit address adds one. The loop steps forward
+    ''' fixed vendor column. For a two-digit address the patterns are 17 and 15 characters, so +16
+    ''' and +14 land on their last space; a three-digit address adds one. The loop steps forward
     ''' before appending, so text up to and including the first "_" is collected, and that "_" is
     ''' then dropped: "ab12_cd" gives "AB12". The result is empty when no line matches.
     ''' </summary>
@@ -538,9 +538,9 @@ Module sysconfigImport
         Dim i As Integer = 0
         Dim partNumber As String = ""
         If InStr(slotText, driveAddress & "  : GALDALOR   ") > 0 Then
-            i = InStr(slotText, driveAddress & "  : GALDALOR   ") + 14
+            i = InStr(slotText, driveAddress & "  : GALDALOR   ") + 16
         ElseIf InStr(slotText, driveAddress & ": GALDALOR   ") > 0 Then
-            i = InStr(slotText, driveAddress & ": GALDALOR   ") + 12
+            i = InStr(slotText, driveAddress & ": GALDALOR   ") + 14
         End If
         If i > 0 Then
             If driveAddress >= 100 Then i = i + 1
@@ -561,9 +561,9 @@ Module sysconfigImport
         Dim i As Integer = 0
         Dim serialNumber As String = ""
         If InStr(slotText, driveAddress & "  : GALDALOR   ") > 0 Then
-            i = InStr(slotText, driveAddress & "  : GALDALOR   ") + 14
+            i = InStr(slotText, driveAddress & "  : GALDALOR   ") + 16
         ElseIf InStr(slotText, driveAddress & ": GALDALOR   ") > 0 Then
-            i = InStr(slotText, driveAddress & ": GALDALOR   ") + 12
+            i = InStr(slotText, driveAddress & ": GALDALOR   ") + 14
         End If
         If i > 0 Then
             If driveAddress >= 100 Then i = i + 1
