@@ -1,0 +1,15 @@
+// Stand-in for Aspose.Words.License: there is no licence to set here, and none is accepted.
+using System;
+using System.IO;
+
+namespace Aspose.Words
+{
+    public class License
+    {
+        /// <summary>Accepts no licence: always throws, and nothing changes.</summary>
+        public void SetLicense(Stream stream)
+        {
+            throw new InvalidOperationException("Aspose.Words stand-in: no licence is accepted.");
+        }
+    }
+}
