@@ -1,0 +1,94 @@
+Imports System.Collections.ObjectModel
+Imports com.galdalor.pelnevan.synergy.common
+Imports com.galdalor.pelnevan.synergy.framework
+Imports com.galdalor.pelnevan.synergy.pluginAPI
+
+' The framework (014): start and shutdown, Options, My Portfolio files.
+Public Class FrameworkTests
+
+    ' Answers every modal dialog the code opens (message boxes, NoKeyFoundDialog) with the given result.
+    Private Shared Function AnswerDialogs(answer As DialogResult, asked As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Modal Then asked.Add(f.GetType().Name) : f.DialogResult = answer
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function TempClv(name As String) As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), name & Guid.NewGuid().ToString("N") & ".clv")
+        modXmlUtil.Save_Zipped_XML(path, MyPortfolioNodeFactory.Instance.createNewPortfolio().toXML(""))
+        Return path
+    End Function
+
+    <Fact>
+    Public Sub Start_OpensMainWindowWithHomePage_AndCloseSavesLayoutAndShutsDown()
+        Dim asked As New List(Of String)
+        Dim t As Timer = AnswerDialogs(DialogResult.OK, asked)
+        Dim fw As New SynergyFramework()
+        fw.onInitialize(New ReadOnlyCollection(Of String)(New String() {"-nodev"}))
+        SynergySettings.Instance.setValue("Startup", "bShowTips", True)
+        Dim main As Form = fw.createMainForm()
+        Assert.Same(main, fw.createMainForm())
+        main.Show()
+        Application.DoEvents()
+        Assert.True(main.Visible)
+        Assert.NotNull(Application.OpenForms.OfType(Of frmTips)().FirstOrDefault())
+        main.Close()
+        t.Stop()
+        Assert.Matches("^\d+,\d+,\d+,\d+$", SynergySettings.Instance.getValue("Startup", "Position", ""))
+        fw.shutdown(Nothing, EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub Options_SaveWritesSettingsFile_AndMissingKeyIsAsked()
+        Dim asked As New List(Of String)
+        Dim t As Timer = AnswerDialogs(DialogResult.No, asked)
+        Dim f As New frmOptions()
+        f.Show()
+        Dim cb As CheckBox = CType(f.Controls.Find("cbShowNews", True)(0), CheckBox)
+        cb.Checked = Not CBool(SynergySettings.Instance.getValue("Startup", "bShowNews", True))
+        Dim expected As Boolean = cb.Checked
+        GetType(frmOptions).GetMethod("bbSave_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Nothing, EventArgs.Empty})
+        t.Stop()
+        Assert.True(f.IsDisposed OrElse Not f.Visible)
+        ' No core licence key: closing asks through NoKeyFoundDialog, and No turns the result into Cancel.
+        Assert.Contains("NoKeyFoundDialog", asked)
+        Assert.Equal(DialogResult.Cancel, f.DialogResult)
+        SynergySettings.Instance.load()
+        Assert.Equal(expected, CBool(SynergySettings.Instance.getValue("Startup", "bShowNews", Not expected)))
+    End Sub
+
+    <Fact>
+    Public Sub MyPortfolio_OpensClvAddsFolderSavesAndImportsSolutionFile()
+        Dim asked As New List(Of String)
+        Dim t As Timer = AnswerDialogs(DialogResult.Yes, asked)
+        Dim path As String = TempClv("portfolio")
+        Dim frm As frmProjects = frmProjects.Instance
+        frm.Tag = path
+        frm.Show()
+        Dim root As MyPortfolioRoot = frm.GetMyPortfolioRootNode()
+        Assert.Equal(3, root.Children.Count)
+        Dim folder As New MyPortfolioFolder(root.Children(0), False)
+        folder.Label = "Customer A"
+        frm.saveMyPortfolio()
+
+        ' A solution file given on the command line lands under Modeling.
+        Dim sol As New MyPortfolioSolution(Nothing)
+        sol.Label = "Imported solution"
+        Dim eldata As String = IO.Path.ChangeExtension(path, ".eldata")
+        IO.File.WriteAllText(eldata, sol.toXML(""))
+        frm.processCommandLineFile(eldata)
+        frm.saveMyPortfolio()
+        frm.Close()
+        t.Stop()
+
+        Dim reloaded As MyPortfolioRoot = MyPortfolioNodeFactory.Instance.createFromXmlDocument(path)
+        Assert.Contains(reloaded.Children(0).Children.Cast(Of MyPortfolioNode)(), Function(n) n.Label = "Customer A")
+        Dim modeling As MyPortfolioNode = reloaded.Children.Cast(Of MyPortfolioNode)().First(Function(n) n.Label = "Modeling")
+        Assert.Contains(modeling.Children.Cast(Of MyPortfolioNode)(), Function(n) TypeOf n Is MyPortfolioSolution AndAlso n.Label = "Imported solution")
+    End Sub
+End Class
