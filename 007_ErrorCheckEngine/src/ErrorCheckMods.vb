@@ -367,7 +367,7 @@ Friend Module ErrorCheck_SAN
                         cnt += 1
                         ' Each target port's switch is resolved through the switch port it is
                         ' connected to, with the node type given as a target port.
-                        currentSwitchID = personal_DBHelper.GetSwitchIDByConnectedPortID(targetPortID, CalreRix.SDS_Globals.NodeType.PortTarget)
+                        currentSwitchID = personal_DBHelper.GetSwitchIDByConnectedPortID(targetPortID, CalreRix.SDS_Globals.NodeType.FCPort_Target)
                         If cnt >= 2 Then
                             If previousSwitchID <> currentSwitchID Then
                                 'Good  

@@ -63,7 +63,7 @@ Module ErrorCheck_Disks
         Dim RecommendedSpareNumber As Long
         Ratio = 28
         Select Case ASPEN_Util.GetDiskConnectivityType(DiskType)
-            Case DiskConnectivityType.SATA
+            Case DiskConnectivityType.ATA
 
                 Ratio = ASPEN_Util.getApplicationSetting("SparesRatioSATA")
             Case DiskConnectivityType.FC
@@ -189,8 +189,8 @@ Module ErrorCheck_Disks
                 Dim ConnectedItemID As Long
                 For Each portrow As FilerDataSet.FCSwitchPortRow In fcsw.GetFCSwitchPortRows()
                     If Not portrow.IsConnectedItemTypeNull Then
-                        If portrow.ConnectedItemType = ConnectedItemType.DiskShelf Then
-                            ' For a port whose type is DiskShelf, ConnectedItemID is used as a
+                        If portrow.ConnectedItemType = NodeType.ShelfStack Then
+                            ' For a port whose type is ShelfStack, ConnectedItemID is used as a
                             ' shelf-stack ID. The Disks of every shelf in that stack are added to
                             ' the switch total.
                             For Each ss As FilerDataSet.DiskShelfRow In FilerDS.ShelfStack.FindByStackID(portrow.ConnectedItemID).GetDiskShelfRows

@@ -95,6 +95,7 @@ Module CLI_LUNs
 					If Not row.IsIDNull AndAlso row.ID >= 0 Then
 						command = command & row.ID
 					End If
+					print_to_file(fName, command)
 
 					' In the case of LUNs mapped to B2D groups there can be multiple, so we
 					'   put this inside a loop.

@@ -73,7 +73,11 @@ Public Module CLI_Output_Engine
     MsgBox(msg, , "Validate Output")
 
     If System.IO.Directory.Exists(myproject.OutputDir) Then
-      System.Diagnostics.Process.Start("explorer.exe", myproject.OutputDir)
+      Try
+        System.Diagnostics.Process.Start("explorer.exe", myproject.OutputDir)
+      Catch ex As System.ComponentModel.Win32Exception
+        ' No explorer.exe here (Mono on Linux): the files are written, the folder is not shown.
+      End Try
     End If
     Try
       ' A MissingMethodException from the metrics call becomes a message instead of ending the

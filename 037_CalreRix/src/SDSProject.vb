@@ -73,6 +73,14 @@ Public Class SDSProject
         ' Runs after ReadXml because the repairs work on the loaded data and may depend on the
         ' plugin passed in.
         Call DataSet_Fixes.DoDataSetFixes(FilerDS, plugin)
+        ' Only the first Project row supplies the names; with no Project row the previous
+        ' customerName and projectName stay as they were.
+        If FilerDS.Project.Rows.Count > 0 Then
+            Dim row As FilerDataSet.ProjectRow
+            row = CType(FilerDS.Project.Rows(0), FilerDataSet.ProjectRow)
+            customerName = row.CompanyName
+            projectName = row.ProjectName
+        End If
         ' Writes back to the file being loaded, so the repaired data replaces the file on disk;
         ' Save_Project_File backs up the old file first.
         Save_Project_File(filename)
@@ -97,14 +105,6 @@ Public Class SDSProject
         FilerDS.AcceptChanges()
         'stop stopwatch when function exits
         stpWatch.Stop()
-        ' Only the first Project row supplies the names; with no Project row the previous
-        ' customerName and projectName stay as they were.
-        If FilerDS.Project.Rows.Count > 0 Then
-            Dim row As FilerDataSet.ProjectRow
-            row = CType(FilerDS.Project.Rows(0), FilerDataSet.ProjectRow)
-            customerName = row.CompanyName
-            projectName = row.ProjectName
-        End If
         initializing = False
     End Sub
 

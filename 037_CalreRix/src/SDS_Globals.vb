@@ -247,6 +247,12 @@ Public Module SDS_Globals
         Other = 999
 
     End Enum
+    ' The types a switch port takes when it is cabled to a controller's own FC port (DataSet_Fixes).
+    Public Enum ItemTypeConstants
+        Filer = NodeType.FCPort_Initiator
+        OntapSystem = NodeType.FCPort_Target
+        Controller = NodeType.FCPort
+    End Enum
 
     ''' <summary>
     ''' Starts at 1, so the default value 0 of an unassigned variable is not a named connectivity
