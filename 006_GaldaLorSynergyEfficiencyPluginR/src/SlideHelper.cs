@@ -16,7 +16,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Reporting
 			Bitmap bitmap = new Bitmap(10, 10); //Bitmap is a System.Drawing.Image. Any Image would work to grab image.VerticalResolution.
 
 			Func<int, float, int> convertPowerPointSizeToPixelsGivenResolution = (pptsize, resolution) =>
-				(int)(Math.Round((float)pptsize / 572.0) * resolution);
+				(int)Math.Round((float)pptsize / 572.0 * resolution);
 			return new Size
 			(
 				convertPowerPointSizeToPixelsGivenResolution(shape.Width, bitmap.HorizontalResolution),

@@ -25,6 +25,11 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Reporting
 		{
 		}
 
+		public SlideSubstitutions(string key, string value)
+		{
+			Add(key, value);
+		}
+
 		public string PerformSubstitutions(string text)
 		{
 			//replace all occurrences of keys in "text" with their values ("Value"s) from our dictionary

@@ -10,11 +10,8 @@ using System;
 using System.Collections.Generic;
 using System.Collections.ObjectModel;
 using System.Linq;
-using com.galdalor.pelnevan.synergy.dbapi20.DataProvider;
-using com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
-using com.galdalor.pelnevan.synergy.dbapi20.DataManager;
+using static com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 using System.ComponentModel;
-using com.galdalor.pelnevan.synergy.dbapi20.Model2.Generic;
 
 namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
 {

@@ -157,7 +157,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 
 		/// <summary>
 		/// False while a sense is in progress, which stops the nested call from recursing. Also
-		/// false once a sensed result exists, which is never cleared by InvalidateResults. If
+		/// false once a sensed result exists, until InvalidateResults clears it. If
 		/// sensing failed and stored null, the next fresh calculation senses again.
 		/// </summary>
 		private bool ShouldSenseHardware() {
@@ -197,7 +197,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 
 		/// <summary>
 		/// Sorts ascending by MaxRawCapacity_GB and then reverses, so First gives the largest
-		/// model. First throws if no system has a non-null tag, and the cast throws if a tag has
+		/// model, or null (no hint) if no system has a non-null tag; the cast throws if a tag has
 		/// another type.
 		/// </summary>
 		private BoundPlatformOSRow FindBiggestModelInUseInSensedHardware() {
@@ -207,7 +207,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 				where bp != null
 				orderby bp.MaxRawCapacity_GB
 				select bp)
-				.Reverse().First();
+				.Reverse().FirstOrDefault();
 		}
 
 		private void OnCalculateResultsStarting() {
@@ -235,6 +235,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 		private void InvalidateResults() {
 			oldResults.Clear();
 			vendorSpecificOldResults.Clear();
+			sensedEndOfYear3 = null;
 			OnPropertyChanged("Results");
 		}
 

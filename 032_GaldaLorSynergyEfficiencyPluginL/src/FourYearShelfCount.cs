@@ -7,6 +7,7 @@
 using System.Collections.Generic;
 using System.Linq;
 using GaldaLor.Synergy.EfficiencyPlugin.Reporting;
+using GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific;
 
 #endregion
 

@@ -10,11 +10,8 @@
 using System.Collections.Generic;
 using System.Collections.ObjectModel;
 using com.galdalor.pelnevan.synergy.dbapi20;
-using com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
-using com.galdalor.pelnevan.synergy.dbapi20.ExtensionIntentManager;
-using com.galdalor.pelnevan.synergy.PluginUtilities.Extensions;
+using static com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 using com.galdalor.pelnevan.synergy.ModelPortability;
-using com.galdalor.pelnevan.synergy.coreEngine.util;
 
 namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
     public class GaldaLorSingleSystemSolutionDetails : IGaldaLorSiteSolutionDetails {

@@ -4,8 +4,7 @@
  */
 using System.Collections.Generic;
 using com.galdalor.pelnevan.synergy.dbapi20;
-using com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
-using com.galdalor.pelnevan.synergy.dbapi20.ExtensionIntentManager;
+using static com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 
 namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
     public class GaldaLorSolutionFactory : IDeterminesSiteHardware {

@@ -13,7 +13,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
     using System.Collections.Generic;
     using System.Collections.ObjectModel;
     using System.Linq;
-    using com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
+    using static com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
     using com.galdalor.pelnevan.synergy.ModelPortability;
 
     /// <summary>

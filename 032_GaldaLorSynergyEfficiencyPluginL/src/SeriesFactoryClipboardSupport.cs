@@ -9,6 +9,7 @@
 using System.Linq;
 using System.Text;
 using GaldaLor.Synergy.EfficiencyPlugin.Reporting;
+using GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific;
 
 #endregion
 

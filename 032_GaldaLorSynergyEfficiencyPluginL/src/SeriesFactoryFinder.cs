@@ -10,6 +10,7 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using GaldaLor.Synergy.EfficiencyPlugin.Reporting;
+using GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific;
 
 #endregion
 

@@ -1,7 +1,5 @@
-using com.galdalor.pelnevan.synergy.dbapi20.DataProvider;
-using com.galdalor.pelnevan.synergy.dbapi20.DataManager;
 
-using com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
+using static com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 
 namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
 {

@@ -10,5 +10,5 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
     /// </summary>
     public delegate void SiteHardwareDeterminationFailedHandler(object sender, SiteHardwareDeterminationFailedEventArgs e);
 
-    public delegate com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics.BoundPlatformOSRow GetsModelHint(com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics.Site site, com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics.StoragePool pool);
+    public delegate com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics.BoundPlatformOSRow GetsModelHint(Site site, StoragePool pool);
 }

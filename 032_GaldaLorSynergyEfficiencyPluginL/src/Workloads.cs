@@ -328,6 +328,11 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
             get { return UseCase.Name + " logs"; }
         }
 
+        public DerivedMediaRequirement DeriveMediaRequirementForVendorForSite(IVendor vendor, SiteBasis siteBasis)
+        {
+            return ExchangeMediaRequirement.Derive(this, vendor, siteBasis);
+        }
+
         #endregion
         
         /// <summary>
@@ -392,6 +397,11 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
         {
             get { return UseCase.Name + " data"; }
         }
+
+        public DerivedMediaRequirement DeriveMediaRequirementForVendorForSite(IVendor vendor, SiteBasis siteBasis)
+        {
+            return ExchangeMediaRequirement.Derive(this, vendor, siteBasis);
+        }
         #endregion
         
         private ExchangeUseCase MyUseCase
@@ -426,6 +436,28 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
                 }
             }
         
+        }
+    }
+
+    /// <summary>
+    /// The Exchange workloads' disk need at one site: their data size on double-parity RAID at
+    /// production and, when an offsite mirror is kept, at its recovery site; null elsewhere.
+    /// </summary>
+    internal static class ExchangeMediaRequirement
+    {
+        internal static DerivedMediaRequirement Derive(IAtomicWorkload workload, IVendor vendor, SiteBasis siteBasis)
+        {
+            var options = workload.UseCase.WorkloadProvisioningOptions;
+            if (siteBasis != SiteBasis.Production && !(siteBasis == SiteBasis.ProductionRecovery && options.OffsiteMirrorKept))
+                return null;
+            var useSata = vendor is UnOptimizedGaldaLorVendor ? options.DiskChoice.StatusQuo_UseSata : options.DiskChoice.GaldaLor_UseSata;
+            var slow = useSata || (siteBasis == SiteBasis.ProductionRecovery && !options.OffsiteMirrorHasMatchingPerformance);
+            return new DerivedMediaRequirement(workload, new MediaRequirementSize_GiB { DataSize_GiB = workload.DataSize_GiB })
+            {
+                SiteBasis = siteBasis,
+                ExpectedDriveSpeed = slow ? RoughDriveSpeed.Slow : RoughDriveSpeed.Fast,
+                ExpectedRaidType = RoughRaidType.DoubleParityRaid
+            };
         }
     }
     #endregion

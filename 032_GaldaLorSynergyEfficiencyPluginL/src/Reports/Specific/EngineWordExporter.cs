@@ -22,7 +22,6 @@ using com.galdalor.pelnevan.synergy.plugin.util.dundas;
 
 using Dundas.Charting.WinControl;
 
-using GaldaLor.Synergy.EfficiencyPlugin.Logic.Compare2;
 using GaldaLor.Synergy.EfficiencyPlugin.Reporting;
 
 using System.Drawing; 

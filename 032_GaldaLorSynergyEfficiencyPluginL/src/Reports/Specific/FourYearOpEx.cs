@@ -6,7 +6,6 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 
-using GaldaLor.Synergy.EfficiencyPlugin.Logic.Compare2;
 using re = GaldaLor.Synergy.EfficiencyPlugin.Reporting;
 
 namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific

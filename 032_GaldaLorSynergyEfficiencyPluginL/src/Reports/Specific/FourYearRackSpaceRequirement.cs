@@ -7,7 +7,6 @@
 using System.Collections.Generic;
 using System.Linq;
 
-using GaldaLor.Synergy.EfficiencyPlugin.Logic.Compare2;
 using re = GaldaLor.Synergy.EfficiencyPlugin.Reporting;
 using db = com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 

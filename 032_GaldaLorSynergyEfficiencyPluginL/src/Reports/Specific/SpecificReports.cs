@@ -11,10 +11,8 @@ using System.Collections;
 using System.Collections.Generic;
 using System.Linq;
 using com.galdalor.pelnevan.synergy.dbapi20;
-using com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
-using com.galdalor.pelnevan.synergy.PluginUtilities.Extensions;
+using static com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics;
 using Dundas.Charting.WinControl;
-using com.galdalor.pelnevan.synergy.coreEngine.util;
 using com.galdalor.pelnevan.synergy.ModelPortability;
 using GaldaLor.Synergy.EfficiencyPlugin.Reporting;
 
