@@ -79,7 +79,14 @@ namespace Aspose.Words
         }
 
         /// <summary>Sets the result of each DOCPROPERTY field to the value of that custom property.</summary>
-        public void UpdateFields() { FieldWork.UpdateDocProperties(this); }
+        public void UpdateFields()
+        {
+            FieldWork.UpdateDocProperties(this);
+            fieldsUpdated = true;
+        }
+
+        // headers and footers are updated on Save, where their WordprocessingML is at hand
+        private bool fieldsUpdated;
 
         /// <summary>The number of pages the document takes when laid out for printing or PDF.</summary>
         public int PageCount { get { return Layout.Pages(this).Count; } }
@@ -93,6 +100,7 @@ namespace Aspose.Words
                 using (var doc = WordprocessingDocument.Open(ms, true))
                 {
                     new Writer(this, doc.MainDocumentPart).WriteBody();
+                    if (fieldsUpdated) HeaderFooterFields.Update(this, doc.MainDocumentPart);
                     if (doc.CustomFilePropertiesPart != null) doc.DeletePart(doc.CustomFilePropertiesPart);
                     if (CustomDocumentProperties.Count > 0)
                     {

@@ -12,6 +12,7 @@ using System.Text;
 using Aspose.Words.Drawing;
 using Aspose.Words.Fields;
 using Aspose.Words.Tables;
+using Wp = DocumentFormat.OpenXml.Wordprocessing;
 
 namespace Aspose.Words.Reporting
 {
@@ -181,7 +182,7 @@ namespace Aspose.Words
             return all.Where(f => f.End != null).ToList();
         }
 
-        private static string[] Words(string code)
+        internal static string[] Words(string code)
         {
             var words = new List<string>();
             var s = code.Trim();
@@ -263,6 +264,58 @@ namespace Aspose.Words
                 var run = new Run(doc, value) { Props = props.Value == null ? null : props.Value.CloneNode(true) };
                 parent.InsertBefore(run, f.End);
             }
+        }
+    }
+
+    /// <summary>DOCPROPERTY fields in headers and footers, which stay as WordprocessingML (not nodes).</summary>
+    internal static class HeaderFooterFields
+    {
+        public static void Update(Document doc, DocumentFormat.OpenXml.Packaging.MainDocumentPart part)
+        {
+            var roots = part.HeaderParts.Select(h => (DocumentFormat.OpenXml.OpenXmlPartRootElement)h.Header)
+                .Concat(part.FooterParts.Select(f => (DocumentFormat.OpenXml.OpenXmlPartRootElement)f.Footer)).ToList();
+            foreach (var root in roots)
+            {
+                foreach (var f in root.Descendants<Wp.SimpleField>())
+                {
+                    var value = Value(doc, f.Instruction == null ? "" : f.Instruction.Value);
+                    if (value != null) SetTexts(f.Descendants<Wp.Text>().ToList(), value);
+                }
+                var open = new Stack<Tuple<StringBuilder, List<Wp.Text>, bool[]>>();
+                foreach (var e in root.Descendants())
+                {
+                    var ch = e as Wp.FieldChar;
+                    if (ch != null && ch.FieldCharType != null)
+                    {
+                        if (ch.FieldCharType.Value == Wp.FieldCharValues.Begin) open.Push(Tuple.Create(new StringBuilder(), new List<Wp.Text>(), new bool[1]));
+                        else if (ch.FieldCharType.Value == Wp.FieldCharValues.Separate && open.Count > 0) open.Peek().Item3[0] = true;
+                        else if (ch.FieldCharType.Value == Wp.FieldCharValues.End && open.Count > 0)
+                        {
+                            var f = open.Pop();
+                            var value = Value(doc, f.Item1.ToString());
+                            if (value != null) SetTexts(f.Item2, value);
+                        }
+                    }
+                    else if (e is Wp.FieldCode && open.Count > 0 && !open.Peek().Item3[0]) open.Peek().Item1.Append(e.InnerText);
+                    else if (e is Wp.Text && open.Count == 1 && open.Peek().Item3[0]) open.Peek().Item2.Add((Wp.Text)e);
+                }
+                root.Save();
+            }
+        }
+
+        private static string Value(Document doc, string code)
+        {
+            var w = FieldWork.Words(code);
+            if (w.Length < 2 || !w[0].Equals("DOCPROPERTY", StringComparison.OrdinalIgnoreCase)) return null;
+            return doc.CustomDocumentProperties.Text(w[1]);
+        }
+
+        private static void SetTexts(List<Wp.Text> texts, string value)
+        {
+            if (texts.Count == 0) return;
+            texts[0].Text = value;
+            texts[0].Space = DocumentFormat.OpenXml.SpaceProcessingModeValues.Preserve;
+            foreach (var t in texts.Skip(1)) t.Text = "";
         }
     }
 
