@@ -474,7 +474,7 @@ Partial Public Class frmProjects
     ''' </summary>
     Public Sub BrowseEnviromentsLibraryURL()
         Dim strURL As String = EnvLibSearchURL
-        System.Diagnostics.Process.Start(strURL)
+        openURL(strURL)
 
     End Sub
 

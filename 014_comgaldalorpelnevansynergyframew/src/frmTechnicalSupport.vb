@@ -32,27 +32,27 @@ Public Class frmTechnicalSupport
     Private Sub btnSEWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSEWeb.Click
         ' With the .NET Framework default of shell execution, Process.Start opens the address in
         ' the default browser; any exception it raises is not caught in these handlers.
-        Process.Start("http://se-web.corp.example/se_tools/synergy/index.html")
+        openURL("http://se-web.corp.example/se_tools/synergy/index.html")
     End Sub
 
     Private Sub btnPartnerCenterForums_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPartnerCenterForums.Click
         ' This button sits in the panel titled as needing Partner Center authentication.
-        Process.Start("http://communities.example/index.jspa")
+        openURL("http://communities.example/index.jspa")
     End Sub
 
     Private Sub btnSynergyWebSite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSynergyWebSite.Click
-        Process.Start("http://synergy.example")
+        openURL("http://synergy.example")
     End Sub
 
     Private Sub btnOnlineSupport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOnlineSupport.Click
-        Process.Start("https://tools-support.example/")
+        openURL("https://tools-support.example/")
     End Sub
 
 
     Private Sub btnSupportRegistrationHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSupportRegistrationHelp.Click
         ' The address names a PDF, so whichever program handles it decides how the document is
         ' shown.
-        Process.Start("http://synergy.example/ToolsOnlineSupportUserRegistration.pdf")
+        openURL("http://synergy.example/ToolsOnlineSupportUserRegistration.pdf")
     End Sub
 #End Region 'button click
 End Class
