@@ -157,8 +157,6 @@ namespace Aspose.Cells
         /// <summary>Zero-based row index in the sheet.</summary>
         public int Row { get { return row; } }
 
-        public int Column { get { return column; } }
-
         internal ICell Existing
         {
             get

@@ -107,10 +107,6 @@ namespace Aspose.Slides
             }
         }
 
-        public int Count { get { return List.Count; } }
-
-        public Slide this[int index] { get { return List[index]; } }
-
         internal int PositionOf(Slide slide) { return List.IndexOf(slide) + 1; }
 
         public void Remove(Slide slide)

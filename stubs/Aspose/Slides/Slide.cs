@@ -59,8 +59,6 @@ namespace Aspose.Slides
             }
         }
 
-        public int Count { get { return list.Count; } }
-        public Shape this[int index] { get { return list[index]; } }
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 

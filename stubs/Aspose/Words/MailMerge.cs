@@ -27,10 +27,10 @@ namespace Aspose.Words.Reporting
             FieldValue = fieldValue;
         }
 
-        public Document Document { get; private set; }
+        internal Document Document { get; private set; }
 
         /// <summary>The field's name without its "Image:" prefix.</summary>
-        public string FieldName { get; private set; }
+        internal string FieldName { get; private set; }
 
         public object FieldValue { get; private set; }
 

@@ -16,7 +16,7 @@ namespace Aspose.Words
         FieldStart, FieldSeparator, FieldEnd, Table, Row, Cell, Shape
     }
 
-    public enum ImportFormatMode { UseDestinationStyles, KeepSourceFormatting }
+    public enum ImportFormatMode { UseDestinationStyles }
 
     public abstract class Node
     {
@@ -45,7 +45,7 @@ namespace Aspose.Words
             }
         }
 
-        public Node PreviousSibling
+        internal Node PreviousSibling
         {
             get
             {
@@ -126,10 +126,6 @@ namespace Aspose.Words
         /// <summary>The child nodes; enumeration goes over the children as they were when it began.</summary>
         public NodeCollection ChildNodes { get { return new NodeCollection(this); } }
 
-        public Node FirstChild { get { return Children.FirstOrDefault(); } }
-
-        public Node LastChild { get { return Children.LastOrDefault(); } }
-
         /// <summary>Moves the node (out of any parent it has) to the end of this node's children.</summary>
         public Node AppendChild(Node newChild)
         {
@@ -178,10 +174,6 @@ namespace Aspose.Words
 
         internal NodeCollection(CompositeNode parent) { this.parent = parent; }
 
-        public int Count { get { return parent.Children.Count; } }
-
-        public Node this[int index] { get { return parent.Children[index]; } }
-
         public IEnumerator GetEnumerator() { return parent.Children.ToList().GetEnumerator(); }
     }
 
@@ -191,10 +183,6 @@ namespace Aspose.Words
         private readonly List<Node> nodes;
 
         internal NodeList(List<Node> nodes) { this.nodes = nodes; }
-
-        public int Count { get { return nodes.Count; } }
-
-        public Node this[int index] { get { return nodes[index]; } }
 
         public IEnumerator GetEnumerator() { return nodes.GetEnumerator(); }
     }
@@ -226,8 +214,6 @@ namespace Aspose.Words
         internal SectionCollection(DocumentBase doc) { this.doc = doc; }
 
         private List<Section> List { get { return doc.Children.OfType<Section>().ToList(); } }
-
-        public int Count { get { return List.Count; } }
 
         public Section this[int index] { get { return List[index]; } }
 
@@ -316,10 +302,6 @@ namespace Aspose.Words
                     .Where(b => b.BookmarkEnd != null).ToList();
             }
         }
-
-        public int Count { get { return List.Count; } }
-
-        public Bookmark this[string name] { get { return List.FirstOrDefault(b => b.Name == name); } }
 
         public IEnumerator GetEnumerator() { return List.GetEnumerator(); }
     }

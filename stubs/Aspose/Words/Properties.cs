@@ -18,16 +18,16 @@ namespace Aspose.Words.Properties
             Value = value;
         }
 
-        public string Name { get; private set; }
+        internal string Name { get; private set; }
 
         public object Value { get; set; }
     }
 
-    public class CustomDocumentProperties : IEnumerable
+    public class CustomDocumentProperties
     {
         private readonly List<DocumentProperty> list = new List<DocumentProperty>();
 
-        public int Count { get { return list.Count; } }
+        internal int Count { get { return list.Count; } }
 
         /// <summary>The property of that name (any case), or null.</summary>
         public DocumentProperty this[string name]
@@ -43,8 +43,6 @@ namespace Aspose.Words.Properties
             list.Add(p);
             return p;
         }
-
-        public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
 
         internal void Read(CP.Properties props)
         {
