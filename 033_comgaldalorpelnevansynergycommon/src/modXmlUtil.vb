@@ -103,6 +103,7 @@ Public Module modXmlUtil
 
                 doc = New XmlDocument()
                 doc.Load(unpack)
+                unpack.Close()
 
             End If
         End If
