@@ -59,13 +59,16 @@ Public Class frmAddHardware
 
         'Set default save/cancel buttons so they always work on Enter/Esc
         Dim saveBtn As New Button
-        ' These buttons are never added to Controls. They only bind Enter and Esc to the same
-        ' handlers as the bar buttons.
+        ' These buttons only bind Enter and Esc to the same handlers as the bar buttons. The save
+        ' button sits on the form at zero size: Mono makes the accept button active before clicking it.
         Dim cancelBtn As New Button
 
         With saveBtn
             AddHandler .Click, AddressOf bbSave_Click
+            .Size = New Size(0, 0)
+            .TabStop = False
         End With
+        Me.Controls.Add(saveBtn)
 
         With cancelBtn
             AddHandler .Click, AddressOf bbCancel_Click

@@ -30,7 +30,7 @@ Public Class CommonFormsTests
             f.cbPlatform.SelectedIndex = f.cbPlatform.FindStringExact("CLARiiON-CX3-20")
             Assert.Equal("EMC.CLARiiON-CX3-20", f.tbHardwareName.Text)
             Assert.True(CType(C(f, "pbPlatformImage"), PictureBox).Visible)
-            Click(C(f, "bbSave"))
+            GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Windows.Forms.Keys.Enter})
             Assert.Equal(DialogResult.OK, f.DialogResult)
             Assert.Equal("EMC.CLARiiON-CX3-20", f.tbHardwareName.Text)
             Assert.Equal("FLARE 26", f.getOperatingSystem().SelectSingleNode("text").InnerText)
