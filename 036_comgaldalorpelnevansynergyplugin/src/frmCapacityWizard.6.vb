@@ -103,8 +103,8 @@ Partial Public Class frmCapacityWizard
 
   Private Sub clPrintResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clPrintResults.Click
     ' The text is pushed into the print form before it is shown modally.
-    frmCapacityWizardPrint.tbNumbers.Text = StringToPrint
-    frmCapacityWizardPrint.ShowDialog()
+    n.tbNumbers.Text = StringToPrint
+    n.ShowDialog()
   End Sub
 
   Private Sub chartDriveAllocations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chartDriveAllocations.Click

@@ -67,3 +67,18 @@ Public Class DeduplicationVisualizerTests
         End Using
     End Sub
 End Class
+
+' 030: the industry comparison fills its bars, efficiency gauges and pies when it opens.
+Public Class IndustryComparativeCapacityVisualizerTests
+    <Fact>
+    Public Sub OpeningShowsTheComparisonFigures()
+        Using f As New com.galdalor.pelnevan.synergy.plugins.industryComparativeCapacityVisualizer.frmIndustryComparativeCapacityVisualizer(
+                New com.galdalor.pelnevan.synergy.plugins.industryComparativeCapacityVisualizer.IndustryComparativeCapacityVisualizerPlugin())
+            f.Show()
+            Assert.Equal(8.66, C(f, "chartBestPracticesGaldaLor").Series("Net Usable").Points(0).YValues(0))
+            Assert.Equal(51.57, Math.Round(C(f, "gcBestPracticesGaldaLorNetUsableEfficiencyMarketing").NumericIndicators("Indicator1").Value, 2))
+            Dim pie = C(f, "chartBestPracticesCompetitionNetUsableEfficiencyRightSized").Series("Default")
+            Assert.Equal({62.5, 37.5}, {pie.Points(0).YValues(0), pie.Points(1).YValues(0)})
+        End Using
+    End Sub
+End Class
