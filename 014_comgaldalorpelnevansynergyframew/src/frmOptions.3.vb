@@ -146,7 +146,7 @@ Partial Public Class frmOptions
         SaveFileDialog1.Filter = "CLV files (*.clv)|*.clv"
         SaveFileDialog1.AddExtension = True
         SaveFileDialog1.OverwritePrompt = True
-        SaveFileDialog1.FileName = tbMyPortfolioDefault.Text
+        SaveFileDialog1.FileName = tbMyPortfolioBackupDirectory.Text
 
         If SaveFileDialog1.ShowDialog(Me) = DialogResult.OK Then
             tbMyPortfolioBackupDirectory.Text = SaveFileDialog1.FileName
