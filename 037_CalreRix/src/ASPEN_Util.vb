@@ -812,7 +812,8 @@ Public Module ASPEN_Util
         ' the string unchanged when there is nothing to replace. Each "/" becomes two underscores,
         ' so "vol/share" gives "vol__share".
         Dim mymatch As Match = Regex.Match(filename, "/")
-        If Not mymatch Is Nothing Then
+        ' Where "/" is the directory separator (Mono on Linux) it is part of the path and stays.
+        If Not mymatch Is Nothing AndAlso IO.Path.DirectorySeparatorChar <> "/"c Then
             filename = filename.Replace("/", "__")
         End If
         mymatch = Regex.Match(filename, "\\")

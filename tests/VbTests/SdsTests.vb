@@ -1,0 +1,122 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Remoting.Messaging
+Imports CalreRix
+Imports com.galdalor.pelnevan.synergy.pluginAPI
+Imports StorageDesignStudio
+
+' Storage Design Studio (037 CalreRix with its plug-in, 007 error check, 022 CLI output).
+Public Class SdsTests
+
+    ' Host stand-in: profile reads answer their default, copies to My Portfolio are kept.
+    Private Class Owner
+        Inherits System.Runtime.Remoting.Proxies.RealProxy
+        Public Copied As MyPortfolioDataRootNode
+        Public Sub New()
+            MyBase.New(GetType(ISynergyPluginOwner))
+        End Sub
+        Public Overrides Function Invoke(msg As IMessage) As IMessage
+            Dim c = CType(msg, IMethodCallMessage)
+            Dim ret As Object = Nothing
+            If c.MethodName.StartsWith("getProfile") Then ret = c.Args(2)
+            If c.MethodName = "copyDataToMyPortfolio" Then Copied = CType(c.Args(0), MyPortfolioDataRootNode)
+            If CType(c.MethodBase, MethodInfo).ReturnType Is GetType(Boolean) Then ret = True
+            Return New ReturnMessage(ret, Nothing, 0, Nothing, c)
+        End Function
+    End Class
+
+    Private ReadOnly host As New Owner()
+    Private ReadOnly plugin As New StorageDesignStudioPlugin()
+    Private ReadOnly outDir As String = Path.Combine(Path.GetTempPath(), "sds" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        plugin.startPlugin(CType(host.GetTransparentProxy(), ISynergyPluginOwner))
+        SDS_Globals.ASPEN_Settings("OutputPath") = outDir.Replace("/", "\")
+    End Sub
+
+    ' Closes every modal box the code opens (its MsgBoxes and the ExceptionDialog), noting their text.
+    Private Shared Function AnswerDialogs(seen As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Modal Then seen.Add(f.Text) : f.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ' Acme/Lab: one FAS3070 pair member fas1 with a 14-disk RAID-DP aggregate, a volume, a qtree and a LUN.
+    Private Function NewDesign(Optional volGB As Integer = 100) As frmSDSProject
+        Dim f As New frmSDSProject(plugin, Nothing)
+        f.NewProject("Acme", "Lab")
+        Dim ds As FilerDataSet = f.project.FilerDS
+        Dim ss = ds.StorageSystem.NewStorageSystemRow() : ds.StorageSystem.AddStorageSystemRow(ss)
+        Dim fr = ds.Filer.NewFilerRow()
+        fr.ClusterID = ss.ClusterID : fr.Hostname = "fas1" : fr.Model = "FAS3070" : fr.ONTAPVersion = "7.3" : fr.CFMode = "single_image"
+        ds.Filer.AddFilerRow(fr)
+        Dim ag = ds.Aggregate.NewAggregateRow()
+        ag.FilerID = fr.FilerID : ag.Name = "aggr1" : ag.Disks = 14 : ag.DiskType = "300FC15K" : ag.RAIDType = "RAID-DP"
+        ag.RGSize = 16 : ag.SnapReserve = 5 : ag.SyncMirrored = False : ag.RootAggr = False : ag.ExistingObject = False : ag.AdvRGLayout = False
+        ds.Aggregate.AddAggregateRow(ag)
+        Dim v = ds.FlexVol.NewFlexVolRow()
+        v.FilerID = fr.FilerID : v.AggregateID = ag.AggregateID : v.Name = "vol1" : v.Size = volGB : v.Unit = "GB" : v.Guarantee = "volume" : v.AutoSize = False
+        ds.FlexVol.AddFlexVolRow(v)
+        Dim q = ds.Qtree.NewQtreeRow()
+        q.FilerID = fr.FilerID : q.VolumeID = v.FlexVolID : q.Name = "q1"
+        ds.Qtree.AddQtreeRow(q)
+        Dim l = ds.LUN.NewLUNRow()
+        l.FilerID = fr.FilerID : l.VolumeID = v.FlexVolID : l.Name = "lun1" : l.Size = 10 : l.PresetValue = "iGroup" : l.MappedTo = "ig1" : l.ID = 3
+        ds.LUN.AddLUNRow(l)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub NewProject_SavedAndReopened_BackupGoesToItsOwnFolder()
+        Dim f = NewDesign()
+        f.SaveProject()
+        Dim g As New frmSDSProject(plugin, Nothing)
+        g.OpenProject(f.projectFile)
+        Assert.Equal("Lab", g.project.projectName)
+        Assert.Equal("aggr1", g.project.FilerDS.Aggregate(0).Name)
+        ' Loading rewrites the file and keeps the old one under the loaded project's RecentSaveFiles.
+        Assert.Single(Directory.GetFiles(Path.Combine(outDir, "Acme", "Lab", "RecentSaveFiles"), "Acme_Lab_*.bak.ads"))
+    End Sub
+
+    <Fact>
+    Public Sub SpaceCalculator_AggregateUsableSizeFromCatalogueDrives()
+        Dim f = NewDesign()
+        ' 14 disks RAID-DP: 12 data disks of 278,528 MB right-sized, less WAFL and snap reserves.
+        Dim usable As ULong = New SpaceCalculator(f.project.FilerDS).AggrUsableSize(f.project.FilerDS.Aggregate(0))
+        Assert.InRange(usable, CULng(12 * 278528 * 0.8), CULng(12 * 278528))
+    End Sub
+
+    <Fact>
+    Public Sub ErrorCheck_FindsOverfullAggregate()
+        Dim f = NewDesign(volGB:=10000)
+        Dim seen As New List(Of String)
+        Dim t = AnswerDialogs(seen)
+        f.CheckErrors()
+        t.Stop()
+        Dim errs = f.project.ErrDS.List.Select("ErrorWarning = 'Error'").Select(Function(r) CStr(r("Description"))).ToList()
+        Assert.Contains("Aggregate aggr1 100+% full.", errs)
+        Assert.Empty(seen)
+    End Sub
+
+    <Fact>
+    Public Sub CliOutput_WritesControllerScript()
+        Dim f = NewDesign()
+        Dim seen As New List(Of String)
+        Dim t = AnswerDialogs(seen)
+        f.WriteCLIScripts()
+        t.Stop()
+        Dim lines = File.ReadAllLines(Path.Combine(outDir, "Acme", "Lab", "CLI Scripts", "fas1_cmds.txt"))
+        Assert.Contains("aggr create aggr1 -t raid_dp -r 16 14", lines)
+        Assert.Contains("snap reserve -A aggr1 5", lines)
+        Assert.Contains("fcp set cfmode single_image", lines)
+        Assert.Contains("qtree create /vol/vol1/q1", lines)
+        ' The LUN's own mapping is written even with no further iGroup mappings.
+        Assert.Contains(lines, Function(s) s.StartsWith("lun map /vol/vol1/") AndAlso s.EndsWith(" ig1 3"))
+        Assert.Contains("Validate Output", seen)
+    End Sub
+End Class
