@@ -116,7 +116,11 @@ Public Class ExcelEngine
         End Try
 
         objWorkbook = Nothing
-        System.Diagnostics.Process.Start("explorer.exe", fd)
+        Try
+            System.Diagnostics.Process.Start("explorer.exe", fd)
+        Catch noExplorer As System.ComponentModel.Win32Exception
+            ' No explorer.exe here (Mono on Linux): the workbook is saved, the folder is not shown.
+        End Try
     End Sub
 
     Private Sub GeneareValidationCells()

@@ -148,7 +148,11 @@ Module GenerateQuestionaire
             wb.Save(savedir & "\" & savename)
         End If
 
-        Process.Start("explorer.exe", savedir)
+        Try
+            Process.Start("explorer.exe", savedir)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' No explorer.exe here (Mono on Linux): the questionnaire is saved, the folder is not shown.
+        End Try
     End Sub
 
 End Module

@@ -55,7 +55,7 @@ Public Class frmQuestionaireOptions
 
             If w.Name = "Site Info" Then
             Else
-                If w.Name = "Title" Then
+                If w.Name = "Title and Contents" Then
                     ' Do Nothing
                 Else
                     If w.IsVisible Then

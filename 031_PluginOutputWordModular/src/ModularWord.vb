@@ -145,7 +145,11 @@ Public Module ModularWord
                 BigDocument.Save(OutputFile)
             End If
 
-            Process.Start("explorer.exe", OutputDirectory)
+            Try
+                Process.Start("explorer.exe", OutputDirectory)
+            Catch noExplorer As System.ComponentModel.Win32Exception
+                ' No explorer.exe here (Mono on Linux): the document is saved, the folder is not shown.
+            End Try
         Catch ex As IO.IOException
             ' Any IOException raised inside the Try gets this message, including one from creating
             ' the folder.

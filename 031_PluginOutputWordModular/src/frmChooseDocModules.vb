@@ -98,7 +98,7 @@ Public Class frmChooseDocModules
         Dim allFiles As String() = IO.Directory.GetFiles(DocModuleDir & "\" & ComboBox_Language.SelectedItem, "*.doc", IO.SearchOption.AllDirectories)
         For Each file As String In allFiles
             'Select the directory from "Tier4\CLP4_Comp_Health.doc"
-            Dim FilePieces As String() = file.Split("\")
+            Dim FilePieces As String() = file.Split("\"c, "/"c)
             ' For "Tier4\CLP4_Comp_Health.doc", the module name becomes "CLP4_Comp_Health" and the
             ' group becomes "Tier4". Only the text before the first dot is kept.
             Dim PageInfo As String() = FilePieces(FilePieces.Length - 1).Split(".")
@@ -139,7 +139,7 @@ Public Class frmChooseDocModules
     Public Sub getAvailableLanguages()
         Dim allLanguages As String() = IO.Directory.GetDirectories(DocModuleDir)
         For Each file As String In allLanguages
-            Dim Pieces As String() = file.Split("\")
+            Dim Pieces As String() = file.Split("\"c, "/"c)
             Dim Language As String = Pieces(Pieces.Length - 1)
             ' Folders whose names begin with a dot are skipped.
             If Not Language.StartsWith(".") Then
