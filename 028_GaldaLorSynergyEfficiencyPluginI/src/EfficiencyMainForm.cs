@@ -13,14 +13,12 @@ using System.Windows.Forms;
 using System.IO;
 using System.Drawing;
 using com.galdalor.pelnevan.synergy.pluginAPI;
-using ChartDataTableHelper;
+using ChartDataTableHelper = Dundas.Charting.Utilities.ChartDataTableHelper;
 using Dundas.Charting.WinControl;
 using GaldaLor.Synergy.Wizard;
 using GaldaLor.Synergy.EfficiencyPlugin.Logic;
-using GaldaLor.Synergy.EfficiencyPlugin.Logic.LookupTable;
 using GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports;
 using GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific;
-using GaldaLor.Synergy.EfficiencyPlugin.Logic.Common;
 using GaldaLor.Synergy.EfficiencyPlugin.Reporting;
 using System.ComponentModel;
 

@@ -66,7 +66,7 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.print {
                 if (btnPrev != null) {
                     btnPrint.Image = btnPrev.Image;
                     btnPrint.DisplayStyle = btnPrev.DisplayStyle;
-                    btnPrint.Visible = false;
+                    btnPrev.Visible = false;
                 }
             }
         }

@@ -1,0 +1,47 @@
+/*
+ * A two-column list of labelled inputs for a wizard page; EndCurrentEdit writes each input's
+ * bound values to their sources and CancelCurrentEdit reads them back.
+ */
+using System.Windows.Forms;
+
+namespace GaldaLor.Synergy.Wizard
+{
+    public class WizardEditControl : UserControl
+    {
+        private readonly TableLayoutPanel table;
+
+        public WizardEditControl()
+        {
+            table = new TableLayoutPanel { Dock = DockStyle.Fill, ColumnCount = 2, AutoScroll = true };
+            table.ColumnStyles.Add(new ColumnStyle(SizeType.Percent, 60));
+            table.ColumnStyles.Add(new ColumnStyle(SizeType.Percent, 40));
+            Controls.Add(table);
+        }
+
+        public Padding ControlMargin { get; set; }
+
+        public void AddItem(string label, Control control)
+        {
+            int row = table.RowCount++;
+            table.RowStyles.Add(new RowStyle(SizeType.AutoSize));
+            table.Controls.Add(new Label { Text = label, AutoSize = true, Margin = ControlMargin, Anchor = AnchorStyles.Left }, 0, row);
+            control.Margin = ControlMargin;
+            control.Anchor = AnchorStyles.Left | AnchorStyles.Right;
+            table.Controls.Add(control, 1, row);
+        }
+
+        public void EndCurrentEdit()
+        {
+            foreach (Control control in table.Controls)
+                foreach (Binding binding in control.DataBindings)
+                    binding.WriteValue();
+        }
+
+        public void CancelCurrentEdit()
+        {
+            foreach (Control control in table.Controls)
+                foreach (Binding binding in control.DataBindings)
+                    binding.ReadValue();
+        }
+    }
+}
