@@ -82,3 +82,74 @@ Public Class IndustryComparativeCapacityVisualizerTests
         End Using
     End Sub
 End Class
+
+' 036: capacity and drive choice give a platform and its disk counts; the report prints.
+Public Class CapacityWizardTests
+    Private Shared Function Wizard(ByVal tb As Integer) As Form
+        Dim f As New com.galdalor.pelnevan.synergy.plugins.capacityWizard.frmCapacityWizard(New com.galdalor.pelnevan.synergy.plugins.capacityWizard.CapacityWizardPlugin())
+        f.Show()
+        C(f, "gcCapacity").NumericIndicators("Indicator1").Value = tb
+        Click(C(f, "clNextStep")) : Click(C(f, "clNextStep"))
+        Return f
+    End Function
+
+    Private Shared Function Disks(ByVal f As Form) As Double()
+        Return {"gcStep5DataDisks", "gcStep5ParityDisks", "gcStep5SpareDisks", "gcStep5TotalDisks", "gcStep5Raw"}.Select(Function(g) CDbl(C(f, g).NumericIndicators("Indicator1").Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub GaldaLorPlatformGivesDualParityDisksAndPrintsTheReport()
+        Using f = Wizard(50)
+            Assert.Equal("GaldaLor.FAS3040", C(f, "lbPlatforms").Text)
+            Click(C(f, "clNextStep")) : Click(C(f, "clNextStep")) : Click(C(f, "clNextStep"))
+            ' 300 GB FC drives (272 right-sized): 203 data, 2 x 15 parity, 9 spares, 72.6 TB raw
+            Assert.Equal({203, 30, 9, 242, 72.6}, Disks(f))
+            Assert.Equal("49.69 TB", C(f, "lblNetUsable").Text)
+            Dim report As String = Nothing
+            WhenShown(Of com.galdalor.pelnevan.synergy.plugins.capacityWizard.frmCapacityWizardPrint)(Sub(p)
+                                                                                                      report = C(p, "tbNumbers").Text
+                                                                                                      p.Close()
+                                                                                                  End Sub)
+            Click(C(f, "clPrintResults"))
+            Assert.Contains("Total Disks: 242", report)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmcPlatformGivesRaid5ParityAndSpares()
+        Using f = Wizard(20)
+            Dim lb As ListBox = C(f, "lbPlatforms")
+            lb.SelectedIndex = lb.FindStringExact("EMC.CLARiiON-CX500")
+            Click(C(f, "clNextStep")) : Click(C(f, "clNextStep"))
+            ' 500 GB SATA: parity = ceil(50 / 7), spares = ceil(58 / 30)
+            Assert.Equal({50, 8, 2, 60, 30}, Disks(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CapacityNoPlatformMeetsIsRefused()
+        Using f = Wizard(400)
+            Assert.Equal(0, C(f, "lbPlatforms").Items.Count)
+            Assert.True(C(f, "pbNoPlatformFoundWarning").Visible)
+            Assert.False(C(f, "clNextStep").Enabled)
+        End Using
+    End Sub
+End Class
+
+' 023: shelves, disks and ratios give the VTL's RAID groups, usable capacity and tapes.
+Public Class VTLCapacityTests
+    <Fact>
+    Public Sub ShelvesAndDisksGiveUsableCapacityAndTapes()
+        Using f As New VTLCapacityPlugin.frmVTLCapacity(New VTLCapacityPlugin.VTLCapacityPlugin())
+            f.Show()
+            C(f, "cbDiskMod").SelectedIndex = 2      ' 500 GB: logical disks of 2000 \ 500 + 1 = 5 disks
+            C(f, "cbTapeModel").SelectedIndex = 2    ' LTO-3, 400 GB
+            C(f, "nUpDnNumShelves").Value = 2        ' 28 disks, 1 spare
+            C(f, "nUpDnCustCompr").Value = 3
+            ' 27 disks: three 4+1 and three 3+1 groups = 21 data disks, 10.5 TB less 5 %
+            Assert.Equal({3.0, 3.0}, {C(f, "gcRgLargeNum").NumericIndicators("Indicator1").Value, C(f, "gcRgSmallNum").NumericIndicators("Indicator1").Value})
+            Assert.Equal({"9.98", "19.95", "29.93"}, {C(f, "lblVal1to1").Text, C(f, "lblVal2to1").Text, C(f, "lblValCustTo1").Text})
+            Assert.Equal({"24", "48"}, {C(f, "lblNumTapes1to1").Text, C(f, "lblNumTapes2to1").Text})
+        End Using
+    End Sub
+End Class
