@@ -17,10 +17,11 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Reporting
 
 			Func<int, float, int> convertPowerPointSizeToPixelsGivenResolution = (pptsize, resolution) =>
 				(int)Math.Round((float)pptsize / 572.0 * resolution);
+			// Mono's new bitmaps report a resolution of 0; Windows gives 96 dpi, which stands in there.
 			return new Size
 			(
-				convertPowerPointSizeToPixelsGivenResolution(shape.Width, bitmap.HorizontalResolution),
-				convertPowerPointSizeToPixelsGivenResolution(shape.Height, bitmap.VerticalResolution)
+				convertPowerPointSizeToPixelsGivenResolution(shape.Width, bitmap.HorizontalResolution > 0 ? bitmap.HorizontalResolution : 96),
+				convertPowerPointSizeToPixelsGivenResolution(shape.Height, bitmap.VerticalResolution > 0 ? bitmap.VerticalResolution : 96)
 			);
 		}
 	}

@@ -1,8 +1,15 @@
+using System;
+using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using GaldaLor.Synergy.EfficiencyPlugin.Interface;
 using GaldaLor.Synergy.EfficiencyPlugin.Logic;
+using GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific;
+using GaldaLor.Synergy.EfficiencyPlugin.Reporting;
+using com.galdalor.pelnevan.synergy.pluginAPI;
+using DocumentFormat.OpenXml.Packaging;
+using Syncfusion.Windows.Forms.Tools.MultiColumnTreeView;
 using GaldaLor.Synergy.Wizard;
 using Xunit;
 
@@ -69,6 +76,111 @@ namespace CsTests
                 Assert.Equal("Database 1", added.Name);
                 Assert.True(Drives(form.EfficiencyEngine, 0) > 0);
                 Assert.NotNull(Find<WorkbenchControl>(form));
+            }
+        }
+            [Fact]
+        public void EditingAUseCaseInTheWizardChangesItsResults()
+        {
+            using (var form = OpenForm())
+            {
+                var db = Database(form.EfficiencyEngine, "Orders", 5m);
+                int before = Drives(form.EfficiencyEngine, 0);
+                Find<WelcomePanel>(form).Controls.OfType<FlowLayoutPanel>().Single().Controls.OfType<Button>().Last().PerformClick();
+                var list = Find<UseCaseWorkbenchPanel>(form);
+                list.SelectedUseCase = db;
+                Find<UseCaseWorkbenchPanel>(form).Controls.Cast<Control>().SelectMany(c => c.Controls.Cast<Control>()).SelectMany(c => c.Controls.OfType<Button>()).Single().PerformClick();
+                var wizard = Find<UseCaseWizard>(form);
+                Assert.Empty(form.EfficiencyEngine.UseCases);
+                BoundTo(wizard.ActivePage, "DataSize_TiB").Text = "50";
+                Finish(wizard);
+                Assert.Equal(50m, ((GenericUseCase)form.EfficiencyEngine.UseCases.Single()).DataSize_TiB);
+                Assert.True(Drives(form.EfficiencyEngine, 0) > before);
+            }
+        }
+
+        [Fact]
+        public void PoolsAndSitesShowTheSitesComputedFromTheUseCases()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            Database(engine, "Orders", 5m).WorkloadProvisioningOptions.OffsiteMirrorKept = true;
+            using (var form = new Form())
+            {
+                var panel = new PoolsSitesWorkbenchPanel { Dock = DockStyle.Fill };
+                form.Controls.Add(panel);
+                form.Show();
+                panel.EfficiencyEngine = engine;
+                var bySite = AllControls(panel).OfType<MultiColumnTreeView>().Single(t => t.Name == "treePoolsBySite");
+                Assert.Equal(2, bySite.Nodes[0].Nodes.Count);
+            }
+        }
+
+        static System.Collections.Generic.IEnumerable<Control> AllControls(Control c)
+        {
+            return new[] { c }.Concat(c.Controls.Cast<Control>().SelectMany(AllControls));
+        }
+
+        [Fact]
+        public void EachGraphChartsFiguresFromTheUseCasesAndCopiesThem()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            Database(engine, "Orders", 20m);
+            var factories = SeriesFactoryFinder.FindAutomaticSeriesFactories().ToList();
+            Assert.Equal(10, factories.Count);
+            foreach (var factory in factories)
+            {
+                var series = factory.GetSeries(engine).ToList();
+                Assert.NotEmpty(series);
+                var text = factory.GetClipboardTextForExcel(engine);
+                Assert.StartsWith("Name:\t" + factory.Name, text);
+                Assert.True(text.Split('\n').Length >= 3 + series.Count - 1);
+            }
+            using (var chart = new GaldaLor.Synergy.EfficiencyPlugin.Interface.Workbench.Graphs.Controls.SeriesFactoryChartControl(new FourYearDiskType()) { EfficiencyEngine = engine })
+            {
+                chart.ConsumeNewSiteHardware();
+                var chartControl = AllControls(chart).OfType<Dundas.Charting.WinControl.Chart>().Single();
+                Assert.Contains(chartControl.Series.Cast<Dundas.Charting.WinControl.Series>(), s => s.Points.Cast<Dundas.Charting.WinControl.DataPoint>().Any(p => p.YValues[0] > 0));
+            }
+        }
+
+        [Fact]
+        public void SavingToMyPortfolioHoldsTheYear3HardwareAndUseCases()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            Database(engine, "Orders", 5m);
+            var selections = MyPortfolioNodeFactory.Instance.createDataNode(null);
+            new MyPortfolioExporter(engine).PopulateUserSelectionsNode(selections);
+            Assert.Contains("Orders", selections.toXML());
+            var builder = new GaldaLorModelBuilder();
+            foreach (GaldaLorSiteSolution site in engine.GetResultsForYearForGaldaLor(3).SiteHardwareForAllSites)
+                builder.AddSolution(site.GaldaLorSolutionDetails);
+            Assert.True(builder.Model.StorageSystem.Count > 0);
+        }
+
+        [Fact]
+        public void ReportsGoToWordPdfAndPowerPoint()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            Database(engine, "Orders", 5m);
+            string dir = Path.Combine(Path.GetTempPath(), "efficiency-reports");
+            Directory.CreateDirectory(dir);
+            string doc = Path.Combine(dir, "r.doc"), pdf = Path.Combine(dir, "r.pdf"), ppt = Path.Combine(dir, "r.ppt");
+            new EngineWordExporter(engine, "StorEffTemplate.doc").ExportToWord(doc);
+            new EngineWordExporter(engine, "StorEffTemplate.doc").ExportToPDF(pdf);
+            new EngineSlideExporter(engine, "StorEffTemplate.ppt", new SlideSubstitutions { { "<_CopyrightYear>", "2026" }, { "<_PluginName>", "Storage Efficiency" }, { "<_PluginVersion>", "2.6" }, { "<_DateGenerated>", "today" } }).ExportToPowerPoint(ppt);
+            using (var word = WordprocessingDocument.Open(doc, false))
+            {
+                string text = word.MainDocumentPart.Document.Body.InnerText;
+                Assert.Contains("Orders", text);
+                Assert.DoesNotContain("«", text);
+                Assert.Equal(9, word.MainDocumentPart.ImageParts.Count());
+            }
+            Assert.Equal("%PDF", File.ReadAllText(pdf).Substring(0, 4));
+            using (var slides = PresentationDocument.Open(ppt, false))
+            {
+                var texts = slides.PresentationPart.SlideParts.Select(s => s.Slide.InnerText).ToList();
+                Assert.Equal(10, texts.Count(t => SeriesFactoryFinder.FindAutomaticSeriesFactories().Any(f => t.Contains(f.Name))));
+                Assert.Contains(texts, t => t.Contains("Orders"));
+                Assert.DoesNotContain(texts, t => t.Contains("<_"));
             }
         }
     }
