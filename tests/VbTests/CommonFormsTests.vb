@@ -29,7 +29,8 @@ Public Class CommonFormsTests
             f.cbOperatingSystem.SelectedIndex = 1
             f.cbPlatform.SelectedIndex = f.cbPlatform.FindStringExact("CLARiiON-CX3-20")
             Assert.Equal("EMC.CLARiiON-CX3-20", f.tbHardwareName.Text)
-            Assert.True(CType(C(f, "pbPlatformImage"), PictureBox).Visible)
+            Dim picture As PictureBox = C(f, "pbPlatformImage")
+            Assert.True(picture.Visible AndAlso picture.Image IsNot Nothing)
             GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Windows.Forms.Keys.Enter})
             Assert.Equal(DialogResult.OK, f.DialogResult)
             Assert.Equal("EMC.CLARiiON-CX3-20", f.tbHardwareName.Text)
