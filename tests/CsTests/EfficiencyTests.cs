@@ -183,5 +183,85 @@ namespace CsTests
                 Assert.DoesNotContain(texts, t => t.Contains("<_"));
             }
         }
+            [Fact]
+        public void DataGrowsByItsRateCompoundedEachYear()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            var db = Database(engine, "Orders", 10m);
+            Assert.Equal(10m * 1024 * 1.69m, db.YieldAtomicWorkloadsForYear(2).Sum(w => w.DataSize_GiB));
+            Assert.True(Drives(engine, 3) > Drives(engine, 0));
+        }
+
+        [Fact]
+        public void DedupeLowersAndThinProvisioningShrinksTheReservedFreeSpace()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            var db = Database(engine, "Orders", 1m);
+            var options = db.WorkloadProvisioningOptions;
+            options.GaldaLor_SnapshotsEnabled = false;
+            options.GaldaLor_UseDeDuplication = true;
+            db.InternalDuplication_Percent = 20m;
+            options.ThinProvisioning.ExpectedFreeSpace_Pct = 20m;
+            var workload = (IGenericAtomicWorkload)db.YieldAtomicWorkloadsForYear(0).Single();
+            options.ThinProvisioning.GaldaLor_UseThinProvisioning = false;
+            var thick = new GaldaLorMediaDeriver().CalculatePrimaryMediaRequirementSize_GiB(workload);
+            Assert.Equal(-204.8m, thick.BenefitFromDeDup_GiB);
+            Assert.Equal(819.2m * 0.25m, thick.FreeSpace_GiB, 6);
+            options.ThinProvisioning.GaldaLor_UseThinProvisioning = true;
+            options.ThinProvisioning.GaldaLor_FreeSpaceProportionToThinProvision = 50m;
+            var thin = new GaldaLorMediaDeriver().CalculatePrimaryMediaRequirementSize_GiB(workload);
+            Assert.Equal(819.2m / 9, thin.FreeSpace_GiB, 6);
+        }
+
+        [Fact]
+        public void MirrorsGoToARecoverySiteOnSlowDisksUnlessPerformanceMatches()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            var db = Database(engine, "Orders", 5m);
+            db.WorkloadProvisioningOptions.DiskChoice.GaldaLor_UseSata = false;
+            db.WorkloadProvisioningOptions.OffsiteMirrorKept = true;
+            Func<SiteBasis, RoughDriveSpeed> speedAt = basis => engine.GetResultsForYearForGaldaLor(0).Sites.Single(s => s.Basis == basis).StoragePools.Single().DriveSpeed;
+            Assert.Equal(RoughDriveSpeed.Fast, speedAt(SiteBasis.Production));
+            Assert.Equal(RoughDriveSpeed.Slow, speedAt(SiteBasis.ProductionRecovery));
+            db.WorkloadProvisioningOptions.OffsiteMirrorHasMatchingPerformance = true;
+            Assert.Equal(RoughDriveSpeed.Fast, speedAt(SiteBasis.ProductionRecovery));
+        }
+
+        [Fact]
+        public void BiggerWorkloadsGetMoreDrivesAndNoSmallerPlatforms()
+        {
+            var small = EfficiencyEngineFactory.BuildEngine();
+            Database(small, "Orders", 5m);
+            var big = EfficiencyEngineFactory.BuildEngine();
+            Database(big, "Orders", 400m);
+            Func<EfficiencyEngine, decimal> largest = e => e.GetResultsForYearForGaldaLor(0).SummarizeStorageSystemInformation()
+                .Max(i => ((com.galdalor.pelnevan.synergy.dbapi20.DataManagerBasics.BoundPlatformOSRow)i.Tag).MaxRawCapacity_GB);
+            Assert.True(Drives(big, 0) > Drives(small, 0));
+            Assert.True(largest(big) >= largest(small));
+        }
+
+        [Fact]
+        public void AUseCaseAddedToAnEmptyWorkbenchIsSizedAfresh()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            Assert.Equal(0, Drives(engine, 0));
+            Database(engine, "Orders", 5m);
+            Assert.True(Drives(engine, 0) > 0);
+        }
+
+        [Fact]
+        public void ExchangeSizesItsDataAndLogsAtProductionAndAKeptMirror()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            var mail = new ExchangeUseCase("Mail") { UserCount = 2000, MailQuota_MiB = 1024 };
+            mail.WorkloadProvisioningOptions.OffsiteMirrorKept = true;
+            engine.AddUseCase(mail);
+            var sites = engine.GetResultsForYearForGaldaLor(0).Sites;
+            Assert.Equal(2, sites.Count);
+            Assert.Contains(sites, s => s.Basis == SiteBasis.ProductionRecovery);
+            var production = sites.Single(s => s.Basis == SiteBasis.Production).StoragePools.SelectMany(p => p.DerivedMediaRequirements).ToList();
+            Assert.Equal(2, production.Count);
+            Assert.Equal(mail.YieldAtomicWorkloadsForYear(0).Sum(w => w.DataSize_GiB), production.Sum(r => r.Size_GiB.Total_GiB));
+        }
     }
 }
