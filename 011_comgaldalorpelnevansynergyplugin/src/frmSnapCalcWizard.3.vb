@@ -596,7 +596,7 @@ Partial Public Class frmSnapCalcWizard
     ''' Keeps the transfer-size unit label equal to the data set unit. The step 6 summary reads this
     ''' label.
     ''' </summary>
-    Private Sub cbDataSetSizeUnitOfMeasure_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbDataSetSizeUnitOfMeasure_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbDataSetSizeUnitOfMeasure.SelectedIndexChanged
         Me.lblTransferSizeUnitOfMeasure.Text = cbDataSetSizeUnitOfMeasure.SelectedItem
     End Sub
 

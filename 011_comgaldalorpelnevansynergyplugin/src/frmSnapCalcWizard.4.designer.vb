@@ -88,4 +88,71 @@ Partial Class frmSnapCalcWizard
     Friend WithEvents clNothingDiscardResults As ICreate.Controls.Bars.CommandLink
     Friend WithEvents Label71 As System.Windows.Forms.Label
 
+    Private components As System.ComponentModel.IContainer
+    Private initComplete As Boolean
+    ''' <summary>Data source of the bandwidth look-up list; Nothing, so the list keeps the entries InitData adds.</summary>
+    Private NetworkList As ArrayList
+    Friend WithEvents ChartsGraphs As Syncfusion.Windows.Forms.Tools.TabPageAdv
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape6 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape7 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape8 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape9 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape10 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape11 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape12 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape13 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape14 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape15 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape16 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape17 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape18 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape19 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape20 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape21 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape25 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape26 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape27 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape28 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape29 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents ShapeContainer3 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents TabControlAdv1 As Syncfusion.Windows.Forms.Tools.TabControlAdv
+    Friend WithEvents lblStep7 As System.Windows.Forms.Label
+    Friend WithEvents rbReplicationTechnologySnapVault As System.Windows.Forms.RadioButton
 End Class

@@ -153,3 +153,24 @@ Public Class VTLCapacityTests
         End Using
     End Sub
 End Class
+
+' 011: bandwidth, latency, loss and size give the transfer times.
+Public Class SnapCalcWizardTests
+    <Fact>
+    Public Sub BandwidthLatencyAndLossGiveTransferTimes()
+        Using f As New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.frmSnapCalcWizard(New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.SnapCalcWizardPlugin())
+            f.Show()
+            C(f, "rbCustomBandwidthType").Checked = True
+            C(f, "nudStartingBandwidthMbps").Value = 100D      ' 12.5 MB/s
+            C(f, "rbWindowSize2MB").Checked = True             ' 2 MB over 10 ms: 199.48 MB/s
+            C(f, "nudDatasetSize").Value = 10D                 ' 10 GB = 10240 MB
+            For i = 1 To 6 : Click(C(f, "clNextStep")) : Next
+            Dim t = Function(g As String) CDbl(C(f, g).NumericIndicators("Indicator1").Value)
+            ' 10240 / 12.5 = 819.2 s; with 0.01 % loss the rate is 12.69 MB/s: 807.2 s
+            Assert.Equal({13.0, 39.2}, {t("gcTimeIgnoringPacketlossMinutes"), Math.Round(t("gcTimeIgnoringPacketlossSeconds"), 1)})
+            Assert.Equal(12.69, Math.Round(t("gcThroughputWithPacketlossMBps"), 2))
+            Assert.Equal({13.0, 27.2}, {t("gcTimeWithPacketlossMinutes"), Math.Round(t("gcTimeWithPacketlossSeconds"), 1)})
+            Assert.Equal("Transfer Size = 10 GB", C(f, "lblTransferSize").Text)
+        End Using
+    End Sub
+End Class
