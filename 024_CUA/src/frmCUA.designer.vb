@@ -217,6 +217,7 @@ Partial Class frmCUA
         Me.mainTabControl.SelectedIndex = 0
         Me.mainTabControl.Size = New System.Drawing.Size(815, 652)
         Me.mainTabControl.TabIndex = 0
+        Me.mainTabControl.ImageList = New System.Windows.Forms.ImageList() ' Mono's TabPage.ImageKey reads the tab control's image list, which this form leaves empty
         '
         'importTab
         '
