@@ -346,8 +346,7 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
         /// <summary>
         /// Builds the controls and gives the search control two separate REST requesters for the
         /// same service, each with its own caching downloader at the default cache level. Sections
-        /// reach the list through results, then resultsBindingSource, then sectionBindingSource
-        /// with the AsupSection member.
+        /// reach the list through results, then sectionBindingSource with the AsupSection member.
         /// </summary>
         private void InitializeComponent()
         {
@@ -451,7 +450,7 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
             // queryBindingSource
             // 
             this.queryBindingSource.DataMember = "SearchQuery";
-            this.queryBindingSource.DataSource = this.resultsBindingSource;
+            this.queryBindingSource.DataSource = this.results; // the same table; Mono resolves no DataMember through another BindingSource
             // 
             // resultsBindingSource
             // 
@@ -600,7 +599,7 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
             // sectionBindingSource
             // 
             this.sectionBindingSource.DataMember = "AsupSection";
-            this.sectionBindingSource.DataSource = this.resultsBindingSource;
+            this.sectionBindingSource.DataSource = this.results; // the same table; Mono resolves no DataMember through another BindingSource
             this.sectionBindingSource.CurrentChanged += this.sectionBindingSource_CurrentChanged;
             this.sectionBindingSource.ListChanged += this.sectionBindingSource_ListChanged;
             // 
