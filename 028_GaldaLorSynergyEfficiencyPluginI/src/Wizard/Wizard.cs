@@ -87,6 +87,7 @@ namespace GaldaLor.Synergy.Wizard
             page.Visible = true;
             page.BringToFront();
             wizardStatus.ActivePage = page;
+            wizardStatus.Invalidate();
             buttonBack.Enabled = Neighbour(page, -1) != null;
             buttonNext.Text = page.IsFinishPage ? "Finish" : "Next >";
         }
