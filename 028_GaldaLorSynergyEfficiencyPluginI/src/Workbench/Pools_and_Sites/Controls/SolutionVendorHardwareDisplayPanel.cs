@@ -39,7 +39,10 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface.Workbench.Pools_and_Sites.
 
 		public override void ConsumeNewSiteHardware()
 		{
-			var resultsForYear = EfficiencyEngine.GetResultsForYearForGaldaLor(3);
+			// The base class runs this for a null engine too, and a failed calculation leaves null results.
+			var resultsForYear = EfficiencyEngine == null ? null : EfficiencyEngine.GetResultsForYearForGaldaLor(3);
+			if (resultsForYear == null)
+				return;
 			UpdateTreeNodes(resultsForYear);
 			UpdateGroupBoxText(resultsForYear);
 		}
