@@ -3,14 +3,22 @@ Imports com.galdalor.pelnevan.synergy.pluginAPI
 Imports com.galdalor.pelnevan.synergy.plugins.deduplicationVisualizer
 Imports com.galdalor.pelnevan.synergy.plugins.performanceSizingTools
 
-' Host stand-in for the capacity plug-ins: answers every call with Nothing (showForm included).
+' Host stand-in for the capacity plug-ins: keeps what is copied to My Portfolio (saved as XML and
+' read back), answers every other call with Nothing.
 Friend Class NullOwner
     Inherits System.Runtime.Remoting.Proxies.RealProxy
+    Public Shared Copied As MyPortfolioDataRootNode
     Public Sub New()
         MyBase.New(GetType(ISynergyPluginOwner))
     End Sub
     Public Overrides Function Invoke(msg As IMessage) As IMessage
-        Return New ReturnMessage(Nothing, Nothing, 0, Nothing, CType(msg, IMethodCallMessage))
+        Dim m = CType(msg, IMethodCallMessage)
+        If m.MethodName = "copyDataToMyPortfolio" Then
+            Dim doc As New Xml.XmlDocument()
+            doc.LoadXml(CType(m.Args(0), MyPortfolioNode).toXML())
+            Copied = MyPortfolioNodeFactory.Instance.createNodeFromXmlDocument(doc)
+        End If
+        Return New ReturnMessage(Nothing, Nothing, 0, Nothing, m)
     End Function
     Public Shared Function Started(Of T As {SynergyPlugin, New})() As T
         Dim p As New T()
@@ -116,6 +124,22 @@ Public Class CapacityWizardTests
     End Sub
 
     <Fact>
+    Public Sub CopiedResultReopensWithItsChoices()
+        Dim plugin = NullOwner.Started(Of com.galdalor.pelnevan.synergy.plugins.capacityWizard.CapacityWizardPlugin)()
+        Using f As New com.galdalor.pelnevan.synergy.plugins.capacityWizard.frmCapacityWizard(plugin)
+            f.Show()
+            C(f, "gcCapacity").NumericIndicators("Indicator1").Value = 50
+            For i = 1 To 5 : Click(C(f, "clNextStep")) : Next
+            Click(C(f, "clCopyToMyPortfolio"))
+        End Using
+        Using f As New com.galdalor.pelnevan.synergy.plugins.capacityWizard.frmCapacityWizard(plugin, NullOwner.Copied)
+            f.Show()
+            Assert.Equal("GaldaLor.FAS3040", C(f, "lbPlatforms").Text)
+            Assert.Equal({203, 30, 9, 242, 72.6}, Disks(f))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EmcPlatformGivesRaid5ParityAndSpares()
         Using f = Wizard(20)
             Dim lb As ListBox = C(f, "lbPlatforms")
@@ -140,7 +164,8 @@ End Class
 Public Class VTLCapacityTests
     <Fact>
     Public Sub ShelvesAndDisksGiveUsableCapacityAndTapes()
-        Using f As New VTLCapacityPlugin.frmVTLCapacity(New VTLCapacityPlugin.VTLCapacityPlugin())
+        Dim plugin = NullOwner.Started(Of VTLCapacityPlugin.VTLCapacityPlugin)()
+        Using f As New VTLCapacityPlugin.frmVTLCapacity(plugin)
             f.Show()
             C(f, "cbDiskMod").SelectedIndex = 2      ' 500 GB: logical disks of 2000 \ 500 + 1 = 5 disks
             C(f, "cbTapeModel").SelectedIndex = 2    ' LTO-3, 400 GB
@@ -150,6 +175,12 @@ Public Class VTLCapacityTests
             Assert.Equal({3.0, 3.0}, {C(f, "gcRgLargeNum").NumericIndicators("Indicator1").Value, C(f, "gcRgSmallNum").NumericIndicators("Indicator1").Value})
             Assert.Equal({"9.98", "19.95", "29.93"}, {C(f, "lblVal1to1").Text, C(f, "lblVal2to1").Text, C(f, "lblValCustTo1").Text})
             Assert.Equal({"24", "48"}, {C(f, "lblNumTapes1to1").Text, C(f, "lblNumTapes2to1").Text})
+            Click(C(f, "bbCopyToMyPortfolio"))
+        End Using
+        ' the copy in My Portfolio reopens with the same choices and figures
+        Using f As New VTLCapacityPlugin.frmVTLCapacity(plugin, NullOwner.Copied)
+            f.Show()
+            Assert.Equal({"9.98", "29.93", "24"}, {C(f, "lblVal1to1").Text, C(f, "lblValCustTo1").Text, C(f, "lblNumTapes1to1").Text})
         End Using
     End Sub
 End Class
