@@ -154,6 +154,7 @@ namespace Synergy.AsupParsing
 					shelfRow.DriveSlotCount = 0;
 				}
 				PortableModel.Shelf.AddShelfRow(shelfRow);
+				shelvesBySerial[trimmedSerial] = shelfRow;
 				_currentShelf = shelfRow;
 			} else {
 				shelfRow = shelvesBySerial[trimmedSerial];
@@ -210,6 +211,7 @@ namespace Synergy.AsupParsing
 			moduleRow.ShelfRow = _currentShelf;
 			moduleRow.ImportedSerialNumber = serial;
 			PortableModel.ShelfModule.AddShelfModuleRow(moduleRow);
+			modulesBySerial[serial] = moduleRow;
 		}
 
 		private void WrapShelfDefinition(bool startLookingAgain)

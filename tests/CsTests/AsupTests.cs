@@ -65,6 +65,15 @@ namespace CsTests
             Assert.True(vol1.IsNull("CommaDelimitedVolAutoSizeSettings"));
         }
 
+        [Fact]
+        public void ShelfListedTwiceInSysconfigMIsOneShelf()
+        {
+            var shelf = "!DS14-Mk2-FC!SHSER1!DS14-Mk2-FC!1212!\n!DS14-Mk2-FC-LRC!LRCSER1A!ESH4!14!\n";
+            var model = ParsePair(Read("AE2026121101", "SYSCONFIG-M", shelf, shelf + shelf)).Model;
+            Assert.Equal(1, model.Shelf.Rows.Count);
+            Assert.Equal(2, model.ShelfModule.Rows.Count);
+        }
+
         // Unsupported input is refused, broken input fails; grouped by the section that holds it.
         [Theory]
         [InlineData("asup_info", "sys_version:7.2.4P5", "sys_version:6.5.7", "refused")]
