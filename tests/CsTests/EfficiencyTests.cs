@@ -134,11 +134,18 @@ namespace CsTests
                 Assert.StartsWith("Name:\t" + factory.Name, text);
                 Assert.True(text.Split('\n').Length >= 3 + series.Count - 1);
             }
-            using (var chart = new GaldaLor.Synergy.EfficiencyPlugin.Interface.Workbench.Graphs.Controls.SeriesFactoryChartControl(new FourYearDiskType()) { EfficiencyEngine = engine })
+            using (var form = new Form())
             {
-                chart.ConsumeNewSiteHardware();
-                var chartControl = AllControls(chart).OfType<Dundas.Charting.WinControl.Chart>().Single();
-                Assert.Contains(chartControl.Series.Cast<Dundas.Charting.WinControl.Series>(), s => s.Points.Cast<Dundas.Charting.WinControl.DataPoint>().Any(p => p.YValues[0] > 0));
+                var graphs = new GraphsWorkbenchPanel { Dock = DockStyle.Fill, EfficiencyEngine = engine };
+                form.Controls.Add(graphs);
+                form.Show();
+                var list = AllControls(graphs).OfType<ListBox>().Single();
+                Assert.Equal(10, list.Items.Count);
+                list.SelectedIndex = 1;
+                var chart = AllControls(graphs).OfType<Dundas.Charting.WinControl.Chart>().Single();
+                Assert.Contains(chart.Series.Cast<Dundas.Charting.WinControl.Series>(), s => s.Points.Cast<Dundas.Charting.WinControl.DataPoint>().Any(p => p.YValues[0] > 0));
+                typeof(GraphsWorkbenchPanel).GetMethod("GraphList_KeyPress", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(graphs, new object[] { list, new KeyPressEventArgs('c') });
+                Assert.Equal(factories[1].GetClipboardTextForExcel(engine), Clipboard.GetText());
             }
         }
 
