@@ -122,9 +122,16 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
                 IntPtr hWnd = this.Handle;
 
                 // The loop stops once no message in the range is left.
-                while (PeekMessage(ref msg, new System.Runtime.InteropServices.HandleRef(this, hWnd), msgMin, msgMax, PM_REMOVE))
+                try
                 {
-                    // Destroy the messages removed by PeekMessage
+                    while (PeekMessage(ref msg, new System.Runtime.InteropServices.HandleRef(this, hWnd), msgMin, msgMax, PM_REMOVE))
+                    {
+                        // Destroy the messages removed by PeekMessage
+                    }
+                }
+                catch (TypeLoadException)
+                {
+                    // Mono has no user32 PeekMessage (DllNotFound or EntryPointNotFound); SuppressKeyPress already keeps the character from arriving.
                 }
             }
         }

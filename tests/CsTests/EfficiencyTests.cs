@@ -95,6 +95,10 @@ namespace CsTests
                 Finish(wizard);
                 Assert.Equal(50m, ((GenericUseCase)form.EfficiencyEngine.UseCases.Single()).DataSize_TiB);
                 Assert.True(Drives(form.EfficiencyEngine, 0) > before);
+                var bench = Find<WorkbenchControl>(form);
+                typeof(WorkbenchControl).GetMethod("ProcessKeyPreview", BindingFlags.NonPublic | BindingFlags.Instance)
+                    .Invoke(bench, new object[] { Message.Create(bench.Handle, 0x104, (IntPtr)(int)(Keys.W | Keys.Alt), IntPtr.Zero) });
+                Assert.IsType<StartPage>(Find<UseCaseWizard>(form).ActivePage);
             }
         }
 
