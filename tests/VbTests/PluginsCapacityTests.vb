@@ -57,9 +57,13 @@ Public Class DeduplicationVisualizerTests
 
     <Fact>
     Public Sub SavingFollowsEachDataTypesFactor()
-        ' 100 TB VMware keeps 30, 10 TB database 4.5, 50 TB e-mail 35, 20 TB engineering 15:
-        ' 84.5 of 180 TB left, 53 % saved.
-        Using f = Calc(100, 0, 10, 0, 0, 50, 0, 0, 20)
+        ' 100 TB VMware (entered by clicking its gauge) keeps 30, 10 TB database 4.5, 50 TB e-mail 35,
+        ' 20 TB engineering 15: 84.5 of 180 TB left, 53 % saved.
+        Using f = Calc(0, 0, 10, 0, 0, 50, 0, 0, 20)
+            WhenShown(Of com.galdalor.pelnevan.synergy.commonForms.frmEnterNumber)(Sub(n)
+                                                                                    For Each k In {"bt1", "bt0", "bt0", "btOK"} : Click(C(n, k)) : Next
+                                                                                End Sub)
+            Click(C(f, "gcVMware"))
             Assert.Equal("4.5", C(f, "lblDatabaseTB").Text)
             Assert.Equal("180 TB", C(f, "lblBeforeTB").Text)
             Assert.Equal("84.5 TB", C(f, "lblAfterTB").Text)
