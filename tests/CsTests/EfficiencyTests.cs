@@ -78,18 +78,37 @@ namespace CsTests
                 Assert.NotNull(Find<WorkbenchControl>(form));
             }
         }
-            [Fact]
+        static UseCaseWizard EditInWizard(EfficiencyMainForm form, IUseCase useCase)
+        {
+            Find<WelcomePanel>(form).Controls.OfType<FlowLayoutPanel>().Single().Controls.OfType<Button>().Last().PerformClick();
+            var list = Find<UseCaseWorkbenchPanel>(form);
+            list.SelectedUseCase = useCase;
+            AllControls(list).OfType<Button>().Single(b => b.Text == "Edit...").PerformClick();
+            return Find<UseCaseWizard>(form);
+        }
+
+        [Fact]
+        public void CancellingAnEditPutsTheUseCaseBack()
+        {
+            using (var form = OpenForm())
+            {
+                var db = Database(form.EfficiencyEngine, "Orders", 5m);
+                var wizard = EditInWizard(form, db);
+                Assert.Empty(form.EfficiencyEngine.UseCases);
+                AllControls(wizard).OfType<Button>().Single(b => b.Text == "Cancel").PerformClick();
+                Assert.Same(db, form.EfficiencyEngine.UseCases.Single());
+                Assert.NotNull(Find<WorkbenchControl>(form));
+            }
+        }
+
+        [Fact]
         public void EditingAUseCaseInTheWizardChangesItsResults()
         {
             using (var form = OpenForm())
             {
                 var db = Database(form.EfficiencyEngine, "Orders", 5m);
                 int before = Drives(form.EfficiencyEngine, 0);
-                Find<WelcomePanel>(form).Controls.OfType<FlowLayoutPanel>().Single().Controls.OfType<Button>().Last().PerformClick();
-                var list = Find<UseCaseWorkbenchPanel>(form);
-                list.SelectedUseCase = db;
-                Find<UseCaseWorkbenchPanel>(form).Controls.Cast<Control>().SelectMany(c => c.Controls.Cast<Control>()).SelectMany(c => c.Controls.OfType<Button>()).Single().PerformClick();
-                var wizard = Find<UseCaseWizard>(form);
+                var wizard = EditInWizard(form, db);
                 Assert.Empty(form.EfficiencyEngine.UseCases);
                 BoundTo(wizard.ActivePage, "DataSize_TiB").Text = "50";
                 Finish(wizard);
