@@ -70,6 +70,11 @@ namespace CsTests
                 Assert.False(wizard.Next());
                 Assert.Same(page, wizard.ActivePage);
                 size.Text = "7";
+                Assert.True(wizard.Next());
+                var techs = AllControls(wizard.ActivePage).OfType<CheckBox>().ToList();
+                techs.ForEach(c => c.Checked = false);
+                Assert.False(wizard.Next());
+                techs[0].Checked = true;
                 Finish(wizard);
                 var added = (GenericUseCase)form.EfficiencyEngine.UseCases.Single();
                 Assert.Equal(7m, added.DataSize_TiB);
