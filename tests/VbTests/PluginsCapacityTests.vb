@@ -193,7 +193,7 @@ End Class
 Public Class SnapCalcWizardTests
     <Fact>
     Public Sub BandwidthLatencyAndLossGiveTransferTimes()
-        Using f As New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.frmSnapCalcWizard(New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.SnapCalcWizardPlugin())
+        Using f As New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.frmSnapCalcWizard(NullOwner.Started(Of com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.SnapCalcWizardPlugin)())
             f.Show()
             C(f, "rbCustomBandwidthType").Checked = True
             C(f, "nudStartingBandwidthMbps").Value = 100D      ' 12.5 MB/s
@@ -206,6 +206,8 @@ Public Class SnapCalcWizardTests
             Assert.Equal(12.69, Math.Round(t("gcThroughputWithPacketlossMBps"), 2))
             Assert.Equal({13.0, 27.2}, {t("gcTimeWithPacketlossMinutes"), Math.Round(t("gcTimeWithPacketlossSeconds"), 1)})
             Assert.Equal("Transfer Size = 10 GB", C(f, "lblTransferSize").Text)
+            Click(C(f, "clCopyToMyPortfolio"))
+            Assert.Equal("10 GB", NullOwner.Copied.UserSelections.Children.Cast(Of MyPortfolioNode)().Single(Function(n) n.NodeType = "nodeTransferSize").TextData)
         End Using
     End Sub
 End Class
