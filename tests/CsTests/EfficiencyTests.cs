@@ -201,7 +201,10 @@ namespace CsTests
             string doc = Path.Combine(dir, "r.doc"), pdf = Path.Combine(dir, "r.pdf"), ppt = Path.Combine(dir, "r.ppt");
             new EngineWordExporter(engine, "StorEffTemplate.doc").ExportToWord(doc);
             new EngineWordExporter(engine, "StorEffTemplate.doc").ExportToPDF(pdf);
-            new EngineSlideExporter(engine, "StorEffTemplate.ppt", new SlideSubstitutions { { "<_CopyrightYear>", "2026" }, { "<_PluginName>", "Storage Efficiency" }, { "<_PluginVersion>", "2.6" }, { "<_DateGenerated>", "today" } }).ExportToPowerPoint(ppt);
+            var slideExporter = new EngineSlideExporter(engine, "StorEffTemplate.ppt", new SlideSubstitutions { { "<_CopyrightYear>", "2026" }, { "<_PluginName>", "Storage Efficiency" }, { "<_PluginVersion>", "2.6" }, { "<_DateGenerated>", "today" } });
+            slideExporter.ExportToPowerPoint(ppt);
+            slideExporter.ExportToPDF(Path.Combine(dir, "s.pdf"));
+            Assert.Equal("%PDF", File.ReadAllText(Path.Combine(dir, "s.pdf")).Substring(0, 4));
             using (var word = WordprocessingDocument.Open(doc, false))
             {
                 string text = word.MainDocumentPart.Document.Body.InnerText;
