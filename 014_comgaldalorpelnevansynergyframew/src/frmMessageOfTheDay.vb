@@ -227,6 +227,8 @@ Public Class frmMessageOfTheDay
         SynergySettings.Instance.setValue("MessageOfTheDay", LAST_OPTIONAL_KEY, lastOptional)
         SynergySettings.Instance.setValue("MessageOfTheDay", LAST_ACKED_KEY, lastAcked)
 
+        ' Closed before disposing: under Mono a modal dialog that only disposes itself leaves its owner disabled.
+        Close()
         Dispose()
     End Sub
 
