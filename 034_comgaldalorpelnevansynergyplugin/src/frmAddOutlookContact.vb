@@ -139,11 +139,12 @@ Public Class frmAddOutlookContact
     End Sub
 
     Private Sub bbCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bbCancel.Click
+        ListView1.SelectedItems.Clear()
         Me.Close()
     End Sub
 
     ''' <summary>
-    ''' Closes the form exactly as Cancel does; no DialogResult is set here.
+    ''' Closes the form keeping the selection, which the org chart reads; no DialogResult is set here.
     ''' </summary>
     Private Sub bbSelectContact_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bbSelectContact.Click
         Me.Close()

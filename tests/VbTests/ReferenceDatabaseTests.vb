@@ -6,6 +6,21 @@ Friend Module PluginForms
     Public Function C(ByVal f As Object, ByVal name As String) As Object
         Return f.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(f, Nothing)
     End Function
+    Public Sub Click(ByVal ctl As Object)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+    Public Function CallPrivate(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return o.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(o, args)
+    End Function
+    ' Runs act on the first open form of type T once a modal dialog is up.
+    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                If f IsNot Nothing Then tm.Stop() : act(f)
+                            End Sub
+        tm.Start()
+    End Sub
 End Module
 
 ' 002: the hardware catalogue browser.

@@ -1,0 +1,65 @@
+Imports System.Xml
+Imports com.galdalor.pelnevan.synergy.pluginAPI
+Imports com.galdalor.pelnevan.synergy.plugins.orgChartBuilder
+Imports Syncfusion.Windows.Forms.Diagram
+
+' 034: org chart of departments and contacts, contacts read from the Outlook stand-in.
+Public Class OrgChartTests
+
+    Private Shared Function Groups(f As frmOrgChart) As String()
+        Dim d As Controls.Diagram = C(f, "Diagram1")
+        Return d.Model.Nodes.OfType(Of Group)().Select(Function(g) g.Name).ToArray()
+    End Function
+
+    Private Shared Function OpenOutlookDialog(contacts As String) As frmAddOutlookContact
+        IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "OutlookContacts.txt"), contacts)
+        Dim dlg As New frmAddOutlookContact()
+        dlg.Show()
+        CallPrivate(dlg, "frmAddOutlookContact_Activated", dlg, EventArgs.Empty)
+        Return dlg
+    End Function
+
+    <Fact>
+    Public Sub ChartSavesReopensAndExports()
+        Dim plugin As New OrgChartBuilderPlugin()
+        Using f As New frmOrgChart(plugin, Nothing)
+            f.Show()
+            Click(C(f, "tbAddDepartment"))
+            Click(C(f, "tbAddContact"))
+            Assert.Equal({"nodeGroupDepartment", "nodeGroupContact"}, Groups(f))
+
+            CallPrivate(f, "RefreshTreeView")
+            Dim data As MyPortfolioDataRootNode = CType(C(f, "tvOrgChart"), TreeView).Nodes(0).Tag
+            Dim doc As New XmlDocument()
+            doc.LoadXml(data.toXML())
+            Using reopened As New frmOrgChart(plugin, MyPortfolioNodeFactory.Instance.createNodeFromXmlDocument(doc))
+                Assert.Equal({"nodeGroupDepartment", "nodeGroupContact"}, Groups(reopened))
+            End Using
+
+            Dim png As String = IO.Path.GetTempFileName()
+            CallPrivate(f, "SaveImage", png, Drawing.Imaging.ImageFormat.Png)
+            Using img As Image = Image.FromFile(png)
+                Assert.True(img.Width > 200)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OutlookContactsAreListedWithPlaceholdersForMissingFields()
+        Using dlg = OpenOutlookDialog("Zoe Quinn" & vbTab & "Architect" & vbTab & "zoe@example.com" & vbTab & vbTab & "555-0100" & vbLf & "Adam Bell" & vbLf)
+            Dim lv As ListView = C(dlg, "ListView1")
+            Assert.Equal({"Adam Bell", "Title Not Found", "Email Address Not Found", "Phone Number Not Found"}, lv.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray())
+            Assert.Equal({"Zoe Quinn", "Architect", "zoe@example.com", "(b) 555-0100"}, lv.Items(1).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancelLeavesNoContactSelected()
+        Using dlg = OpenOutlookDialog("Zoe Quinn" & vbLf)
+            Dim lv As ListView = C(dlg, "ListView1")
+            lv.Items(0).Selected = True
+            Click(C(dlg, "bbCancel"))
+            Assert.Empty(lv.SelectedItems)
+        End Using
+    End Sub
+End Class
