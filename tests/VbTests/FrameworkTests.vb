@@ -76,12 +76,14 @@ Public Class FrameworkTests
         folder.Label = "Customer A"
         frm.saveMyPortfolio()
 
-        ' A solution file given on the command line lands under Modeling.
+        ' A solution file given to a second start lands under Modeling of the open portfolio.
         Dim sol As New MyPortfolioSolution(Nothing)
         sol.Label = "Imported solution"
         Dim eldata As String = IO.Path.ChangeExtension(path, ".eldata")
         IO.File.WriteAllText(eldata, sol.toXML(""))
-        frm.processCommandLineFile(eldata)
+        modCommon.CounterProject = 1
+        Dim args As New ReadOnlyCollection(Of String)(New String() {eldata})
+        Call New SynergyFramework().startupNextInstance(Nothing, New Microsoft.VisualBasic.ApplicationServices.StartupNextInstanceEventArgs(args, False))
         frm.saveMyPortfolio()
         frm.Close()
         t.Stop()
