@@ -24,6 +24,7 @@ namespace ICreate.Controls.Bars
         public ButtonBar()
         {
             SetStyle(ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw, true);
+            Dock = DockStyle.Top; // where the designer leaves Dock unset, the bar sits on top of its parent
             overflow.FlatAppearance.BorderSize = 0;
             overflow.Click += (s, e) => ShowOverflowMenu();
             Controls.Add(overflow);

@@ -61,18 +61,17 @@ namespace ICreate.Controls.Bars
         }
     }
 
-    /// <summary>A border line: colour and width; an empty colour draws nothing.</summary>
+    /// <summary>A one-pixel border line: colour and its alpha (as BrushDefinition takes them); an empty colour draws nothing.</summary>
     [Serializable]
     public class PenDefinition
     {
-        public PenDefinition(Color color, byte width) { Color = color; Width = width; }
+        public PenDefinition(Color color, byte alpha) { Color = color.IsEmpty ? color : Color.FromArgb(alpha * color.A / 255, color); }
         public Color Color { get; }
-        public byte Width { get; }
 
         public void Draw(Graphics g, Rectangle r)
         {
-            if (Color.IsEmpty || Width == 0 || r.Width <= 0 || r.Height <= 0) return;
-            using (var p = new Pen(Color, Width) { Alignment = PenAlignment.Inset })
+            if (Color.IsEmpty || r.Width <= 0 || r.Height <= 0) return;
+            using (var p = new Pen(Color, 1))
                 g.DrawRectangle(p, r.X, r.Y, r.Width - 1, r.Height - 1);
         }
     }

@@ -96,6 +96,8 @@ namespace WeifenLuo.WinFormsUI.Docking
         internal void RaiseActivated() { OnActivated(EventArgs.Empty); }
 
         internal void RaiseDeactivate() { OnDeactivate(EventArgs.Empty); }
+        internal void RaiseFormClosing(FormClosingEventArgs e) { OnFormClosing(e); }
+        internal void RaiseFormClosed(FormClosedEventArgs e) { OnFormClosed(e); }
 
         private void SetDockState(DockState value)
         {

@@ -32,6 +32,19 @@ namespace WeifenLuo.WinFormsUI.Docking
         /// <summary>The pane holding the documents, Nothing while no document is shown.</summary>
         public DockPane ActiveDocumentPane { get { return PaneFor(DockState.Document); } }
 
+        /// <summary>The contents close with the form holding the panel, as MDI children close with theirs.</summary>
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+            Form host = FindForm();
+            if (host == null) return;
+            host.FormClosing += (s, a) =>
+            {
+                foreach (DockContent c in contents.ToArray()) { var ca = new FormClosingEventArgs(CloseReason.MdiFormClosing, a.Cancel); c.RaiseFormClosing(ca); a.Cancel = ca.Cancel; }
+            };
+            host.FormClosed += (s, a) => { foreach (DockContent c in contents.ToArray()) c.RaiseFormClosed(new FormClosedEventArgs(CloseReason.MdiFormClosing)); };
+        }
+
         internal void AddContent(DockContent content) { contents.Add(content); }
 
         internal void RemoveContent(DockContent content) { contents.Remove(content); }
