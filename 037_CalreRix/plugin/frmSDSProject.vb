@@ -133,11 +133,13 @@ Public Class frmSDSProject
     Private Sub mnuImportExcel_Click(ByVal sender As Object, ByVal e As EventArgs)
         If Not HasProject() Then Return
         Using dlg As New OpenFileDialog() With {.Filter = "Excel workbooks (*.xls)|*.xls"}
-            If dlg.ShowDialog(Me) = DialogResult.OK Then
-                Call New ImportExcel(project.FilerDS).ImportDataFromExcel(dlg.FileName)
-                ShowProject()
-            End If
+            If dlg.ShowDialog(Me) = DialogResult.OK Then ImportFromExcel(dlg.FileName)
         End Using
+    End Sub
+
+    Public Sub ImportFromExcel(ByVal fileName As String)
+        Call New ImportExcel(project.FilerDS).ImportDataFromExcel(fileName)
+        ShowProject()
     End Sub
 
     Private Sub mnuImportTemplate_Click(ByVal sender As Object, ByVal e As EventArgs)

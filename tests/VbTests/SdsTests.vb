@@ -51,10 +51,13 @@ Public Class SdsTests
         Dim f As New frmSDSProject(plugin, Nothing)
         f.NewProject("Acme", "Lab")
         Dim ds As FilerDataSet = f.project.FilerDS
-        Dim ss = ds.StorageSystem.NewStorageSystemRow() : ds.StorageSystem.AddStorageSystemRow(ss)
+        Dim ss = ds.StorageSystem.NewStorageSystemRow()
+        ss.ClusterName = "fas1" : ss.Model = "FAS3070" : ss.ONTAPVersion = "7.3" : ss.Clustered = False
+        ds.StorageSystem.AddStorageSystemRow(ss)
         Dim fr = ds.Filer.NewFilerRow()
         fr.ClusterID = ss.ClusterID : fr.Hostname = "fas1" : fr.Model = "FAS3070" : fr.ONTAPVersion = "7.3" : fr.CFMode = "single_image"
         ds.Filer.AddFilerRow(fr)
+        ss.PrimaryFilerID = fr.FilerID
         Dim ag = ds.Aggregate.NewAggregateRow()
         ag.FilerID = fr.FilerID : ag.Name = "aggr1" : ag.Disks = 14 : ag.DiskType = "300FC15K" : ag.RAIDType = "RAID-DP"
         ag.RGSize = 16 : ag.SnapReserve = 5 : ag.SyncMirrored = False : ag.RootAggr = False : ag.ExistingObject = False : ag.AdvRGLayout = False
@@ -118,5 +121,63 @@ Public Class SdsTests
         ' The LUN's own mapping is written even with no further iGroup mappings.
         Assert.Contains(lines, Function(s) s.StartsWith("lun map /vol/vol1/") AndAlso s.EndsWith(" ig1 3"))
         Assert.Contains("Validate Output", seen)
+    End Sub
+    <Fact>
+    Public Sub MyPortfolioCopy_Reopens_AndItsModelStartsAProjectAsAnAsup()
+        Dim seen As New List(Of String)
+        Dim t = AnswerDialogs(seen)
+        Dim f As New frmSDSProject(plugin, Nothing)
+        f.NewProject("Acme", "Lab")
+        f.ImportFromExcel(ImportWorkbook())
+        f.CopyToMyPortfolio()
+        Dim g As New frmSDSProject(plugin, host.Copied)
+        Assert.Equal("Acme", g.project.customerName)
+        Assert.Equal("vol1", g.project.FilerDS.FlexVol(0).Name)
+        ' Another plug-in's node holding only the portable model (as an ASUP import leaves it).
+        Dim asup As MyPortfolioDataRootNode = MyPortfolioNodeFactory.Instance.createDataRootNode(plugin)
+        asup.Model = host.Copied.Model : asup.Label = "fas1"
+        Assert.True(plugin.canHandleMyPortfolioData(asup))
+        Dim h As New frmSDSProject(plugin, asup)
+        Assert.Equal("fas1", h.project.FilerDS.Filer(0).Hostname)
+        Assert.Equal("aggr1", h.project.FilerDS.Aggregate(0).Name)
+        t.Stop()
+    End Sub
+    ' Fills the shipped import workbook (headers in row 2 from column B) with a FAS3070 pair fas1/fas2.
+    Private Function ImportWorkbook() As String
+        Dim wb As New NPOI.HSSF.UserModel.HSSFWorkbook(File.OpenRead(Path.Combine(Path.GetDirectoryName(GetType(SdsTests).Assembly.Location), "DocumentTemplates", "SDSImportWorkbook_Template.xls")))
+        Dim rows As New Dictionary(Of String, String()) From {
+            {"Controller", {"fas1|fas2|FAS3070|7.3"}},
+            {"Aggregate", {"fas1|aggr1|14|300FC15K|RAID-DP|16|5||N", "fas2|aggr2|8|300FC15K|RAID-DP|16|5||N"}},
+            {"Flexvol", {"fas1|aggr1|vol1|500|GB|20|100|unix", "fas2|aggr2|vol2|200|GB|20|100|ntfs"}},
+            {"Qtree", {"fas1|vol1|q1|unix"}},
+            {"LUN", {"fas2|vol2||lun1|50|GB|windows"}}}
+        For Each kv In rows
+            For i As Integer = 0 To kv.Value.Length - 1
+                Dim r = wb.GetSheet(kv.Key).CreateRow(2 + i)
+                Dim cells = kv.Value(i).Split("|"c)
+                For c As Integer = 0 To cells.Length - 1
+                    If cells(c) <> "" Then r.CreateCell(c + 1).SetCellValue(cells(c))
+                Next
+            Next
+        Next
+        Dim xls As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+        Using fs = File.Create(xls) : wb.Write(fs) : End Using
+        Return xls
+    End Function
+
+    <Fact>
+    Public Sub ExcelImport_BuildsTheDesign()
+        Dim f As New frmSDSProject(plugin, Nothing)
+        f.NewProject("Acme", "Lab")
+        Dim seen As New List(Of String)
+        Dim t = AnswerDialogs(seen)
+        f.ImportFromExcel(ImportWorkbook())
+        t.Stop()
+        Dim ds = f.project.FilerDS
+        Assert.Equal({"fas1", "fas2"}, ds.Filer.Cast(Of FilerDataSet.FilerRow)().Select(Function(r) r.Hostname).OrderBy(Function(h) h).ToArray())
+        Assert.Equal(2, ds.Aggregate.Count)
+        Assert.Equal("/vol/vol1/q1", ds.Qtree(0).expPath)
+        Assert.Equal("lun1", ds.LUN(0).Name)
+        Assert.Contains("Excel Import Completed", seen)
     End Sub
 End Class
