@@ -93,4 +93,29 @@ Public Class FrameworkTests
         Dim modeling As MyPortfolioNode = reloaded.Children.Cast(Of MyPortfolioNode)().First(Function(n) n.Label = "Modeling")
         Assert.Contains(modeling.Children.Cast(Of MyPortfolioNode)(), Function(n) TypeOf n Is MyPortfolioSolution AndAlso n.Label = "Imported solution")
     End Sub
+
+    <Fact>
+    Public Sub Exit_AsksToSaveThePortfolioChangedInTheMainWindow()
+        Dim asked As New List(Of String)
+        Dim t As Timer = AnswerDialogs(DialogResult.No, asked)
+        Dim only As Reflection.FieldInfo = GetType(frmMainSynergy).GetField("frmInstance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        If frmMainSynergy.Instance.IsDisposed Then only.SetValue(Nothing, Nothing)
+        Dim fw As New SynergyFramework()
+        fw.onInitialize(New ReadOnlyCollection(Of String)(New String() {"-nodev"}))
+        Dim main As frmMainSynergy = fw.createMainForm()
+        main.Show()
+        Dim frm As frmProjects = frmProjects.Instance
+        frm.Tag = TempClv("exit")
+        main.ShowForm(frm)
+        Dim save As Control = frm.Controls.Find("btnSave", True)(0)
+        save.Enabled = True
+        asked.Clear()
+        main.Close()
+        t.Stop()
+        only.SetValue(Nothing, Nothing)
+        ' The docked portfolio closes with the main window and asks about its changes; No ends the question.
+        Assert.NotEmpty(asked)
+        Assert.False(save.Enabled)
+        fw.shutdown(Nothing, EventArgs.Empty)
+    End Sub
 End Class
