@@ -39,7 +39,7 @@ Public Class SdsTests
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                   If f.Modal Then seen.Add(f.Text) : f.DialogResult = DialogResult.OK
+                                   If f.Modal Then seen.Add(f.Text) : seen.Add(f.GetType().Name) : f.DialogResult = DialogResult.OK
                                Next
                            End Sub
         t.Start()
@@ -172,7 +172,13 @@ Public Class SdsTests
         Dim seen As New List(Of String)
         Dim t = AnswerDialogs(seen)
         f.ImportFromExcel(ImportWorkbook())
+        f.CheckErrors()
+        f.WriteCLIScripts()
         t.Stop()
+        Dim fas2 = File.ReadAllLines(Path.Combine(outDir, "Acme", "Lab", "CLI Scripts", "fas2_cmds.txt"))
+        Assert.Contains(fas2, Function(l) l.StartsWith("vol create vol2 "))
+        Assert.Contains(fas2, Function(l) l.StartsWith("lun create ") AndAlso l.Contains("/vol/vol2/lun1"))
+        Assert.DoesNotContain("ExceptionDialog", seen)
         Dim ds = f.project.FilerDS
         Assert.Equal({"fas1", "fas2"}, ds.Filer.Cast(Of FilerDataSet.FilerRow)().Select(Function(r) r.Hostname).OrderBy(Function(h) h).ToArray())
         Assert.Equal(2, ds.Aggregate.Count)
