@@ -90,13 +90,8 @@ Public Class CommonTests
 
     <Fact>
     Public Sub FileAssociationIsSetAndThenFound()
-        ' The Mono registry is the machine's: the program's own association is put back afterwards,
-        ' or its next start finds the test host's paths and says another program changed them.
-        Dim t = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey("GaldaLor.Synergy.EL.Data")
-        Dim icon = t.CreateSubKey("DefaultIcon").GetValue(""), cmd = t.CreateSubKey("shell\open\command").GetValue("")
         Assert.True(RegistryUtil.setFileAssociations())
         Assert.True(RegistryUtil.checkFileAssociations())
-        If icon IsNot Nothing Then t.CreateSubKey("DefaultIcon").SetValue("", icon) : t.CreateSubKey("shell\open\command").SetValue("", cmd)
     End Sub
 
     <Fact>
