@@ -157,6 +157,10 @@ Public Class frmSDSProject
     End Sub
 
     Private Sub mnuEmail_Click(ByVal sender As Object, ByVal e As EventArgs)
+        EmailProject()
+    End Sub
+
+    Public Sub EmailProject()
         If Not HasProject() Then Return
         Try
             ASPEN_Util.EmailProject(project)

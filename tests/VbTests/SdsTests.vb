@@ -186,4 +186,15 @@ Public Class SdsTests
         Assert.Equal("lun1", ds.LUN(0).Name)
         Assert.Contains("Excel Import Completed", seen)
     End Sub
+    <Fact>
+    Public Sub Email_WritesTheProjectToAttach()
+        Dim f = NewDesign()
+        Dim seen As New List(Of String)
+        Dim t = AnswerDialogs(seen)
+        f.EmailProject()
+        t.Stop()
+        Dim sent As New FilerDataSet()
+        sent.ReadXml(Path.Combine(outDir, "TempOutput", "Acme_Lab.ads"))
+        Assert.Equal("lun1", sent.LUN(0).Name)
+    End Sub
 End Class
