@@ -130,7 +130,7 @@ Public Class SdsTests
         f.NewProject("Acme", "Lab")
         f.ImportFromExcel(ImportWorkbook())
         f.CopyToMyPortfolio()
-        Dim g As New frmSDSProject(plugin, host.Copied)
+        Dim g = CType(plugin.openNewForm(host.Copied), frmSDSProject)
         Assert.Equal("Acme", g.project.customerName)
         Assert.Equal("vol1", g.project.FilerDS.FlexVol(0).Name)
         ' Another plug-in's node holding only the portable model (as an ASUP import leaves it).
