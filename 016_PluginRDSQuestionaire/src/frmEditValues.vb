@@ -10,13 +10,12 @@ Public Class frmEditValues
     Public Sub New(ByVal fds As FilerDataSet)
         InitializeComponent()
         Me.fds = fds
-        DataGridView1.DataSource = fds
-        DataGridView1.DataMember = fds.RDS_Questionaire.TableName
+        DataGridView1.DataSource = fds.RDS_Questionaire
     End Sub
 
     Private Sub Button_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Close.Click
         DataGridView1.EndEdit()
-        BindingContext(fds, fds.RDS_Questionaire.TableName).EndCurrentEdit()
+        BindingContext(fds.RDS_Questionaire).EndCurrentEdit()
         Close()
     End Sub
 End Class

@@ -49,6 +49,8 @@ Public Class frmChooseDocModules
 
 
         InitializeComponent()
+        ' Mono's BindingSource drops the DataMember set before its DataSource (as the designer orders them): set it again.
+        PresetsBindingSource.DataMember = "Presets"
         ' The language items must be filled before SelectedItem is set, because that assignment
         ' raises SelectedIndexChanged, which loads the left tree. If the stored default is not
         ' among the items, nothing is selected and the tree stays empty.

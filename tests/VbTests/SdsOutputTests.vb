@@ -1,0 +1,179 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.Remoting.Messaging
+Imports CalreRix
+Imports com.galdalor.pelnevan.synergy.pluginAPI
+Imports StorageDesignStudio
+Imports NPOI.HSSF.UserModel
+
+' Storage Design Studio output engines: 004 Excel, 016 RDS questionnaire, 031 Word modules.
+Public Class SdsOutputTests
+
+    ' Host stand-in: profile reads answer their default, anything Boolean answers True.
+    Private Class Owner
+        Inherits System.Runtime.Remoting.Proxies.RealProxy
+        Public Sub New()
+            MyBase.New(GetType(ISynergyPluginOwner))
+        End Sub
+        Public Overrides Function Invoke(msg As IMessage) As IMessage
+            Dim c = CType(msg, IMethodCallMessage)
+            Dim ret As Object = If(c.MethodName.StartsWith("getProfile"), c.Args(2), Nothing)
+            If CType(c.MethodBase, MethodInfo).ReturnType Is GetType(Boolean) Then ret = True
+            Return New ReturnMessage(ret, Nothing, 0, Nothing, c)
+        End Function
+    End Class
+
+    Private ReadOnly plugin As New StorageDesignStudioPlugin()
+    Private ReadOnly outDir As String = Path.Combine(Path.GetTempPath(), "sdso" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly project As SDSProject
+
+    Public Sub New()
+        plugin.startPlugin(CType(New Owner().GetTransparentProxy(), ISynergyPluginOwner))
+        SDS_Globals.ASPEN_Settings("OutputPath") = outDir.Replace("/", "\")
+        ' The templates are built into out/plugins/Storage Design Studio; the code reads them beside the running program.
+        Dim src = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(SdsOutputTests).Assembly.Location), "../../../out/plugins/Storage Design Studio"))
+        Dim dst = ASPEN_Util.GetPluginDirectory().Replace("\", "/")
+        For Each f In Directory.GetFiles(src, "*", SearchOption.AllDirectories).Where(Function(x) Not x.EndsWith(".dll") AndAlso Not x.EndsWith(".pdb"))
+            Dim t = Path.Combine(dst, f.Substring(src.Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(t)) : File.Copy(f, t, True)
+        Next
+        Dim form As New frmSDSProject(plugin, Nothing)
+        form.NewProject("Acme", "Lab")
+        project = form.project
+        Dim ds As FilerDataSet = project.FilerDS
+        Dim ss = ds.StorageSystem.NewStorageSystemRow() : ds.StorageSystem.AddStorageSystemRow(ss)
+        Dim fr = ds.Filer.NewFilerRow()
+        fr.ClusterID = ss.ClusterID : fr.Hostname = "fas1" : fr.Model = "FAS3070" : fr.ONTAPVersion = "7.3" : fr.CFMode = "single_image"
+        ds.Filer.AddFilerRow(fr)
+        Dim ag = ds.Aggregate.NewAggregateRow()
+        ag.FilerID = fr.FilerID : ag.Name = "aggr1" : ag.Disks = 14 : ag.DiskType = "300FC15K" : ag.RAIDType = "RAID-DP"
+        ag.RGSize = 16 : ag.SnapReserve = 5 : ag.SyncMirrored = False : ag.RootAggr = False : ag.ExistingObject = False : ag.AdvRGLayout = False
+        ds.Aggregate.AddAggregateRow(ag)
+        Dim v = ds.FlexVol.NewFlexVolRow()
+        v.FilerID = fr.FilerID : v.AggregateID = ag.AggregateID : v.Name = "vol1" : v.Size = 2 : v.Unit = "TB" : v.SnapReserve = 0.2 : v.Guarantee = "volume" : v.AutoSize = False
+        ds.FlexVol.AddFlexVolRow(v)
+        Dim q = ds.Qtree.NewQtreeRow()
+        q.FilerID = fr.FilerID : q.VolumeID = v.FlexVolID : q.Name = "q1" : q.SecurityStyle = "ntfs"
+        ds.Qtree.AddQtreeRow(q)
+        Dim l = ds.LUN.NewLUNRow()
+        l.FilerID = fr.FilerID : l.VolumeID = v.FlexVolID : l.QtreeID = -1 : l.Name = "lun1" : l.Size = 512 : l.Unit = "MB" : l.Type = "windows" : l.MountPoint = "E:" : l.PresetValue = "iGroup"
+        ds.LUN.AddLUNRow(l)
+        Dim h = ds.Host.NewHostRow()
+        h.Hostname = "sql1" : h.OS = "Windows"
+        ds.Host.AddHostRow(h)
+    End Sub
+
+    ' Runs the job while a timer answers the modal forms it opens: `act` gets each new modal form once.
+    Private Shared Function WithDialogs(job As Action, act As Action(Of Form)) As List(Of String)
+        Dim seen As New List(Of String), done As New HashSet(Of Form)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.Modal AndAlso done.Add(f) Then seen.Add(f.Text) : act(f)
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            job()
+        Finally
+            t.Stop()
+        End Try
+        Return seen
+    End Function
+
+    Private Sub AddAnswer(tag As String, value As String)
+        Dim r = project.FilerDS.RDS_Questionaire.NewRDS_QuestionaireRow()
+        r.Tag = tag : r.Value = value
+        project.FilerDS.RDS_Questionaire.AddRDS_QuestionaireRow(r)
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(f As Control, name As String) As T
+        Return CType(f.Controls.Find(name, True)(0), T)
+    End Function
+
+    <Fact>
+    Public Sub Excel_WritesProjectSheets()
+        Dim seen = WithDialogs(Sub() Call New GaldaLor.SDS.Plugin_Output_Excel.ExcelEngine(project.FilerDS).RunExcelOutput(), Sub(f) f.DialogResult = DialogResult.OK)
+        Assert.Single(seen)                                      ' the completion box, no error
+        Dim wb As HSSFWorkbook
+        Using s = File.OpenRead(Path.Combine(outDir, "Acme", "Lab", "Excel", "Acme_Lab.xls"))
+            wb = New HSSFWorkbook(s)
+        End Using
+        Dim cell = Function(sheet As String, r As Integer, c As Integer) wb.GetSheet(sheet).GetRow(r).GetCell(c).ToString()
+        Assert.Equal("fas1", cell("Controller", 2, 1))
+        Assert.Equal("1", cell("Controller", 2, 5))             ' one FlexVol
+        Assert.Equal("aggr1", cell("Aggregate", 2, 2))
+        Assert.Equal("2048", cell("FlexVol", 2, 4))             ' 2 TB in GB
+        Assert.Equal("1638.4", cell("FlexVol", 2, 6))           ' after a 20 % snap reserve
+        Assert.Equal("ntfs", cell("QTree", 2, 4))
+        Assert.Equal("", cell("LUN", 2, 3))                     ' the LUN sits in the volume, not a qtree
+        Assert.Equal("0.5", cell("LUN", 2, 5))
+        Assert.Equal("Windows", cell("Host", 2, 2))
+    End Sub
+
+    <Fact>
+    Public Sub Questionnaire_HidesUnsoldPackagesAndUnchosenOptions()
+        Dim gen = GetType(Plugin_RDS_Questionaire.frmStart).Assembly.GetType("Plugin_RDS_Questionaire.GenerateQuestionaire").GetMethod("GenerateQuestionaireFromTemplate", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim customer As String = Nothing
+        WithDialogs(Sub() gen.Invoke(Nothing, {project.FilerDS}),
+                    Sub(f)
+                        customer = Ctl(Of TextBox)(f, "TextBox_CustomerName").Text
+                        Dim grid = Ctl(Of DataGridView)(f, "DataGridView1")
+                        Assert.DoesNotContain("Title and Contents", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                        Ctl(Of CheckBox)(f, "ModuleOption_Checkbox_Base_NFS").Checked = True
+                        Ctl(Of Button)(f, "Button_GenerateQuestionaire").PerformClick()
+                    End Sub)
+        Assert.Equal("Acme", customer)
+        Dim wb As HSSFWorkbook
+        Using s = File.OpenRead(Path.Combine(outDir, "Acme", "Lab", "RDS_Questionnaire", "Acme_Lab_Questionnaire.xls"))
+            wb = New HSSFWorkbook(s)
+        End Using
+        Assert.False(wb.IsSheetHidden(wb.GetSheetIndex("Title and Contents")))
+        Assert.False(wb.IsSheetHidden(wb.GetSheetIndex("Base")))             ' Base is sold by default
+        Assert.True(wb.IsSheetHidden(wb.GetSheetIndex("SAN")))
+        Dim base = wb.GetSheet("Base")
+        Assert.Equal({False, False, True, True, True}, Enumerable.Range(1, 5).Select(Function(r) base.GetRow(r).ZeroHeight).ToArray())
+        Assert.True(base.IsColumnHidden(0))
+    End Sub
+
+    <Fact>
+    Public Sub Questionnaire_EditValuesChangesProjectRows()
+        AddAnswer("_Site_Name", "Old")
+        Dim start As New Plugin_RDS_Questionaire.frmStart(project)
+        start.Show()
+        WithDialogs(Sub() Ctl(Of Button)(start, "Button3").PerformClick(),
+                    Sub(f)
+                        Dim grid = Ctl(Of DataGridView)(f, "DataGridView1")
+                        grid.CurrentCell = grid.Rows(0).Cells("Value")
+                        grid.BeginEdit(True) : grid.EditingControl.Text = "Main office"
+                        Ctl(Of Button)(f, "Button_Close").PerformClick()
+                    End Sub)
+        start.Close()
+        Assert.Equal("Main office", project.FilerDS.RDS_Questionaire(0).Value)
+    End Sub
+
+    <Fact>
+    Public Sub Word_PresetModulesMergedWithProject()
+        SDS_Globals.ASPEN_Settings("DefaultOutputLanguage") = "English"
+        SDS_Globals.ASPEN_Settings("OptionSortWordOutput") = False
+        AddAnswer("_Site_Name", "Main office")
+        Plugin_Output_Word_Modular.ModularWord.project = project
+        Dim f As New Plugin_Output_Word_Modular.frmChooseDocModules()
+        f.Show() : Application.DoEvents()
+        Ctl(Of ComboBox)(f, "ComboBox1").SelectedIndex = 0           ' the one preset: title, controllers, last page
+        Dim seen = WithDialogs(Sub() Ctl(Of Button)(f, "Button_Generate").PerformClick(), Sub(d) d.DialogResult = DialogResult.OK)
+        f.Close()
+        Assert.Single(seen)
+        Dim text As String
+        Using d = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(Path.Combine(outDir, "Acme", "Lab", "Word Doc", "RDSPlus_Doc.doc"), False)
+            text = String.Concat(d.MainDocumentPart.Document.Body.Descendants(Of DocumentFormat.OpenXml.Wordprocessing.Text)().Select(Function(x) x.Text))
+        End Using
+        Assert.Contains("Storage Design for Acme", text)
+        Assert.Contains("Site: Main office", text)
+        Assert.Contains("fas1FAS30707.3", text)
+        Assert.Contains("vol12TB", text)
+        Assert.Contains("End of document for Acme", text)
+        Assert.Null(project.FilerDS.Tables("AggregateView"))      ' the views are removed again
+    End Sub
+End Class
+
