@@ -7,6 +7,7 @@ Imports StorageDesignStudio
 Imports NPOI.HSSF.UserModel
 
 ' Storage Design Studio output engines: 004 Excel, 016 RDS questionnaire, 031 Word modules.
+<Collection("Storage Design Studio")>
 Public Class SdsOutputTests
 
     ' Host stand-in: profile reads answer their default, anything Boolean answers True.

@@ -6,6 +6,7 @@ Imports com.galdalor.pelnevan.synergy.pluginAPI
 Imports StorageDesignStudio
 
 ' Storage Design Studio (037 CalreRix with its plug-in, 007 error check, 022 CLI output).
+<Collection("Storage Design Studio")>
 Public Class SdsTests
 
     ' Host stand-in: profile reads answer their default, copies to My Portfolio are kept.
