@@ -200,6 +200,13 @@ namespace Syncfusion.Windows.Forms.Tools
             }
         }
 
+        // A right click over the tree raises ShowContextMenu; it does not go on to the menu of the form behind it.
+        protected override void WndProc(ref Message m)
+        {
+            if (m.Msg == 0x007B && ContextMenuStrip == null) return;
+            base.WndProc(ref m);
+        }
+
         /// <summary>Draws what a node shows besides its text (the multi-column tree's other columns).</summary>
         internal virtual void DrawNodeExtras(Graphics g, TreeNodeAdv node, Rectangle textBounds, Color foreColor) { }
 
