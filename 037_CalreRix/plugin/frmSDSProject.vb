@@ -33,6 +33,9 @@ Public Class frmSDSProject
         Dim mnuOutput As New ToolStripMenuItem("&Output")
         mnuOutput.DropDownItems.Add("Check for &Errors", Nothing, AddressOf mnuErrorCheck_Click)
         mnuOutput.DropDownItems.Add("&CLI Scripts", Nothing, AddressOf mnuCLI_Click)
+        mnuOutput.DropDownItems.Add("E&xcel Workbook", Nothing, AddressOf mnuExcel_Click)
+        mnuOutput.DropDownItems.Add("&RDS Questionnaire...", Nothing, AddressOf mnuRDS_Click)
+        mnuOutput.DropDownItems.Add("&Word Document...", Nothing, AddressOf mnuWord_Click)
         menu.Items.AddRange(New ToolStripItem() {mnuProject, mnuOutput})
         lblProject = New Label() With {.Dock = DockStyle.Top, .Height = 40}
         dgvErrors = New DataGridView() With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
@@ -193,5 +196,21 @@ Public Class frmSDSProject
     Public Sub WriteCLIScripts()
         If Not HasProject() Then Return
         GaldaLor.ASPEN.Plugin_Output_CLI.CLI_Output_Engine.DoAllOutput(project)
+    End Sub
+
+    Private Sub mnuExcel_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not HasProject() Then Return
+        Call New GaldaLor.SDS.Plugin_Output_Excel.ExcelEngine(project.FilerDS).RunExcelOutput()
+    End Sub
+
+    Private Sub mnuRDS_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not HasProject() Then Return
+        Call New Plugin_RDS_Questionaire.frmStart(project).ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuWord_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not HasProject() Then Return
+        Plugin_Output_Word_Modular.ModularWord.project = project
+        Call New Plugin_Output_Word_Modular.frmChooseDocModules().ShowDialog(Me)
     End Sub
 End Class
