@@ -41,4 +41,10 @@ Public Class MyPortfolioAppointment
         End Set
     End Property
 
+    Public Overrides ReadOnly Property isValidParent(ByVal parentNode As MyPortfolioNode) As Boolean
+        Get
+            Return TypeOf parentNode Is MyPortfolioRoot OrElse TypeOf parentNode Is MyPortfolioFolder OrElse TypeOf parentNode Is MyPortfolioSolution
+        End Get
+    End Property
+
 End Class

@@ -106,4 +106,10 @@ Public Class MyPortfolioDataRootNode
         End If
     End Sub
 
+    Public Overrides ReadOnly Property isValidParent(ByVal parentNode As MyPortfolioNode) As Boolean
+        Get
+            Return TypeOf parentNode Is MyPortfolioRoot OrElse TypeOf parentNode Is MyPortfolioFolder OrElse TypeOf parentNode Is MyPortfolioSolution
+        End Get
+    End Property
+
 End Class

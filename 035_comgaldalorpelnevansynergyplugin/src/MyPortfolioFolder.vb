@@ -23,4 +23,11 @@ Public Class MyPortfolioFolder
         End Set
     End Property
 
+    ' Where a paste or drop may put it: folders, notes, appointments and plug-in results go where the menus add them (root, folder, solution).
+    Public Overrides ReadOnly Property isValidParent(ByVal parentNode As MyPortfolioNode) As Boolean
+        Get
+            Return TypeOf parentNode Is MyPortfolioRoot OrElse TypeOf parentNode Is MyPortfolioFolder OrElse TypeOf parentNode Is MyPortfolioSolution
+        End Get
+    End Property
+
 End Class

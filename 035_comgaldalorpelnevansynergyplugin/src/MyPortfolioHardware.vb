@@ -13,4 +13,11 @@ Public Class MyPortfolioHardware
         End Get
     End Property
 
+    ' Hardware, software and services belong to a solution, as its menu adds them.
+    Public Overrides ReadOnly Property isValidParent(ByVal parentNode As MyPortfolioNode) As Boolean
+        Get
+            Return TypeOf parentNode Is MyPortfolioSolution
+        End Get
+    End Property
+
 End Class

@@ -13,4 +13,10 @@ Public Class MyPortfolioNote
         End Get
     End Property
 
+    Public Overrides ReadOnly Property isValidParent(ByVal parentNode As MyPortfolioNode) As Boolean
+        Get
+            Return TypeOf parentNode Is MyPortfolioRoot OrElse TypeOf parentNode Is MyPortfolioFolder OrElse TypeOf parentNode Is MyPortfolioSolution
+        End Get
+    End Property
+
 End Class

@@ -13,4 +13,10 @@ Public Class MyPortfolioSoftware
         End Get
     End Property
 
+    Public Overrides ReadOnly Property isValidParent(ByVal parentNode As MyPortfolioNode) As Boolean
+        Get
+            Return TypeOf parentNode Is MyPortfolioSolution
+        End Get
+    End Property
+
 End Class

@@ -292,4 +292,11 @@ Public Class MyPortfolioSolution
         End Get
     End Property
 
+    ' A solution goes under the root or a folder, never inside another solution (as the menus add it).
+    Public Overrides ReadOnly Property isValidParent(ByVal parentNode As MyPortfolioNode) As Boolean
+        Get
+            Return (TypeOf parentNode Is MyPortfolioRoot OrElse TypeOf parentNode Is MyPortfolioFolder) AndAlso MyPortfolioUtil.findContainingSolution(parentNode) Is Nothing
+        End Get
+    End Property
+
 End Class

@@ -215,4 +215,14 @@ Public Class PluginApiTests
         frm.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub PasteAndDrop_AcceptOnlyTheParentsTheMenusAddTo()
+        Dim folder As MyPortfolioNode = Factory.createNewPortfolio().Children(0)
+        Dim sol As New MyPortfolioSolution(folder)
+        Assert.True(New MyPortfolioHardware(Nothing).isValidParent(sol))
+        Assert.False(New MyPortfolioHardware(Nothing).isValidParent(folder))
+        Assert.True(New MyPortfolioNote(Nothing).isValidParent(folder))
+        Assert.True(New MyPortfolioSolution(Nothing).isValidParent(folder))
+        Assert.False(New MyPortfolioSolution(Nothing).isValidParent(New MyPortfolioFolder(sol, False)))
+    End Sub
 End Class
