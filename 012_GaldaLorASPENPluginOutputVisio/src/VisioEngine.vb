@@ -219,7 +219,11 @@ Public Module VisioEngine
         vizApp = Nothing
 
         'Open Windows Explorer to result directory
-        System.Diagnostics.Process.Start("explorer.exe", visioDir) 'opens the directory in windows explorer
+        Try
+            System.Diagnostics.Process.Start("explorer.exe", visioDir) 'opens the directory in windows explorer
+        Catch noExplorer As System.ComponentModel.Win32Exception
+            ' No explorer.exe here (Mono on Linux): the drawing is saved, the folder is not shown.
+        End Try
     End Sub
     ''' <summary>
     ''' Looks for the page dimension row whose PageScale equals Scale and writes that row's values

@@ -227,7 +227,7 @@ Module Visio_LogicalView
             Dim vol As FlexVolRow
             Dim ypos As Double
             For Each vol In Volumes
-                lunList = VolumeModule.getLunList(vol.FlexVolID, filerDS)
+                lunList = getLunList(vol.FlexVolID, filerDS)
                 volHeight = getVolHeight(lunList.Length)
                 ' Three volumes per shelf. For example, volcount 4 gives shelf 1, column 1.
                 shelfPos = Math.Floor(volcount / 3)

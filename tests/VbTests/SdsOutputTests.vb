@@ -6,7 +6,7 @@ Imports com.galdalor.pelnevan.synergy.pluginAPI
 Imports StorageDesignStudio
 Imports NPOI.HSSF.UserModel
 
-' Storage Design Studio output engines: 004 Excel, 016 RDS questionnaire, 031 Word modules.
+' Storage Design Studio output engines: 004 Excel, 016 RDS questionnaire, 031 Word modules, 012 Visio.
 <Collection("Storage Design Studio")>
 Public Class SdsOutputTests
 
@@ -86,6 +86,12 @@ Public Class SdsOutputTests
         Dim r = project.FilerDS.RDS_Questionaire.NewRDS_QuestionaireRow()
         r.Tag = tag : r.Value = value
         project.FilerDS.RDS_Questionaire.AddRDS_QuestionaireRow(r)
+    End Sub
+
+    Private Shared Sub Defaults(r As DataRow)
+        For Each c As DataColumn In r.Table.Columns
+            If Not c.AllowDBNull AndAlso Not c.AutoIncrement AndAlso r.IsNull(c) Then r(c) = If(c.DataType Is GetType(String), "", Activator.CreateInstance(c.DataType))
+        Next
     End Sub
 
     Private Shared Function Ctl(Of T As Control)(f As Control, name As String) As T
@@ -176,5 +182,25 @@ Public Class SdsOutputTests
         Assert.Contains("End of document for Acme", text)
         Assert.Null(project.FilerDS.Tables("AggregateView"))      ' the views are removed again
     End Sub
+    <Fact>
+    Public Sub Visio_FrontViewListsCabinetControllerAndShelf()
+        Dim ds = project.FilerDS
+        ds.StorageSystem(0).PrimaryFilerID = ds.Filer(0).FilerID : ds.StorageSystem(0).Clustered = False
+        Dim st = ds.ShelfStack.NewShelfStackRow()
+        st.ClusterID = ds.StorageSystem(0).ClusterID : Defaults(st)
+        ds.ShelfStack.AddShelfStackRow(st)
+        Dim sh = ds.DiskShelf.NewDiskShelfRow()
+        sh.ClusterID = st.ClusterID : sh.StackID = st.StackID : sh.ShelfModel = "DS14 mk2 FC" : sh.ShelfID = 1 : sh.DiskType = "300FC15K" : sh.Disks = 14 : Defaults(sh)
+        ds.DiskShelf.AddDiskShelfRow(sh)
+        SDS_Globals.Feature_Advanced = False
+        Dim seen = WithDialogs(Sub() GaldaLor.ASPEN.Plugin_Output_Visio.VisioEngine.RunVisioOutput(project), Sub(d) d.DialogResult = DialogResult.OK)
+        Assert.Single(seen)
+        Dim page = XElement.Load(Path.Combine(outDir, "Acme", "Lab", "Visio", "Acme_Lab.vsd")).Element("Page")
+        Assert.Equal("Front View fas1", page.@name)
+        Dim masters = page.Elements("Shape").Select(Function(s) s.@master).ToList()
+        Assert.Contains("GaldaLor-Cabinets.vss:42U Cabinet", masters)
+        Assert.Contains("GaldaLor-FAS-series.vss:FAS3070 front", masters)
+        Assert.Contains("GaldaLor-Disk-Shelves.vss:DS14 mk2 FC", masters)
+        Assert.Contains(page.Descendants("Text"), Function(t) t.Value.Contains("fas1"))
+    End Sub
 End Class
-

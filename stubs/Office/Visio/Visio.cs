@@ -12,23 +12,27 @@ using System.Xml.Linq;
 
 namespace Microsoft.Office.Interop.Visio
 {
+    // Numbers follow the code's own raw CellsSRC calls where the same cell is also named (for example
+    // the page cells as (1, 10, 0..5), the text colour as (3, 0, 1)); the others are only distinct.
     public enum VisSectionIndices : short
     {
-        visSectionObject = 1, visSectionCharacter, visSectionParagraph, visSectionConnectionPts, visSectionControls, visSectionProp
+        visSectionObject = 1, visSectionCharacter = 3, visSectionParagraph = 4, visSectionConnectionPts = 7,
+        visSectionControls = 9, visSectionProp = 242
     }
 
     public enum VisRowIndices : short
     {
-        visRowPage = 1, visRowPrintProperties, visRowXFormOut, visRowXForm1D, visRowLine, visRowMisc
+        visRowXFormOut = 1, visRowPage = 10, visRowLine = 11, visRowMisc = 17, visRowPrintProperties = 25, visRowXForm1D = 26
     }
 
     public enum VisCellIndices : short
     {
-        visX = 1, vis1DBeginX, vis1DBeginY, vis1DEndX, vis1DEndY, visCharacterColor, visCharacterSize, visCharacterStyle,
-        visCtlX, visCtlY, visCustPropsValue, visFillForegnd, visHideText, visHorzAlign, visLineWeight, visPageDrawSizeType,
-        visPageDrawingScale, visPageHeight, visPageScale, visPageWidth, visPrintPropertiesBottomMargin, visPrintPropertiesLeftMargin,
-        visPrintPropertiesRightMargin, visPrintPropertiesTopMargin, visXFormHeight, visXFormLocPinX, visXFormLocPinY,
-        visXFormPinX, visXFormPinY, visXFormWidth
+        visPageWidth = 0, visPageHeight = 1, visPageScale = 4, visPageDrawingScale = 5, visPageDrawSizeType = 6,
+        visCharacterColor = 1, visCharacterStyle = 2, visCharacterSize = 7, visHorzAlign = 6, visHideText = 5,
+        visCtlX = 0, visCtlY = 1, visCustPropsValue = 0, visFillForegnd = 1, visLineWeight = 0, visX = 0,
+        vis1DBeginX = 0, vis1DBeginY = 1, vis1DEndX = 2, vis1DEndY = 3,
+        visPrintPropertiesLeftMargin = 0, visPrintPropertiesRightMargin = 1, visPrintPropertiesTopMargin = 2, visPrintPropertiesBottomMargin = 3,
+        visXFormPinX = 0, visXFormPinY = 1, visXFormWidth = 2, visXFormHeight = 3, visXFormLocPinX = 4, visXFormLocPinY = 5
     }
 
     [ProgId("Visio.Application")]
@@ -197,9 +201,10 @@ namespace Microsoft.Office.Interop.Visio
             return c;
         }
         public Cell CellsU(string name) { return Cells(name); }
+        /// <summary>The cell at section, row and column, recorded as "S&lt;section&gt;.R&lt;row&gt;.C&lt;column&gt;".</summary>
         public Cell CellsSRC(short section, short row, short column)
         {
-            return Cells(((VisSectionIndices)section) + "." + (section == (short)VisSectionIndices.visSectionConnectionPts ? row.ToString() : ((VisRowIndices)row).ToString()) + "." + (VisCellIndices)column);
+            return Cells("S" + section + ".R" + row + ".C" + column);
         }
 
         /// <summary>A master dropped into this shape (a group): recorded on the page, placed relative to it.</summary>
@@ -277,7 +282,14 @@ namespace Microsoft.Office.Interop.Visio
 
         public CharPropsSetter CharProps { get; }
 
-        public void AddCustomFieldU(string formula, short format) { Fields.Add(formula); }
+        /// <summary>Puts a field showing the cell the formula names (its Value row) over Begin..End.</summary>
+        public void AddCustomFieldU(string formula, short format)
+        {
+            Fields.Add(formula);
+            shape.CellsByName.TryGetValue(formula + ".Value", out var cell);
+            if (cell == null) shape.CellsByName.TryGetValue(formula, out cell);
+            Text = cell == null ? "" : cell.ResultStr("");
+        }
 
         public class CharPropsSetter
         {
@@ -285,8 +297,8 @@ namespace Microsoft.Office.Interop.Visio
             internal CharPropsSetter(Characters owner) { this.owner = owner; }
             public object this[short cellIndex]
             {
-                get { return owner.Props.LastOrDefault(p => p.Item3 == ((VisCellIndices)cellIndex).ToString())?.Item4; }
-                set { owner.Props.Add(Tuple.Create(owner.Begin, owner.End < 0 ? owner.CharCount : owner.End, ((VisCellIndices)cellIndex).ToString(), value)); }
+                get { return owner.Props.LastOrDefault(p => p.Item3 == "C" + cellIndex)?.Item4; }
+                set { owner.Props.Add(Tuple.Create(owner.Begin, owner.End < 0 ? owner.CharCount : owner.End, "C" + cellIndex, value)); }
             }
         }
     }
