@@ -118,4 +118,14 @@ Public Class FrameworkTests
         Assert.False(save.Enabled)
         fw.shutdown(Nothing, EventArgs.Empty)
     End Sub
+
+    <Fact>
+    Public Sub PortfolioPrint_ButtonBarSitsAboveTheTree()
+        Using f As New frmProjectsPrint()
+            f.Show()
+            Dim bar As Control = f.Controls.Find("ButtonBar5", True)(0)
+            ' The bar stays on top of the page, so Page Setup, Print Preview and Print can be reached.
+            Assert.False(bar.Bounds.IntersectsWith(f.Controls.Find("TreeView1", True)(0).Bounds))
+        End Using
+    End Sub
 End Class
