@@ -5,7 +5,7 @@ Imports CalreRix
 ''' Cabinet front view: one page per storage system holding its 42U cabinets, with the
 ''' controllers and disk shelves dropped into them. With the advanced feature each item goes to the
 ''' cabinet and slot the project gives it (a partner in one enclosure with its head shares its
-''' shape); without it the controllers and then the shelves fill the cabinets from slot 1 upwards.
+''' shape); without it the controllers and then the shelves fill the cabinets from slot 1 upwards, as do items not yet placed.
 ''' </summary>
 Public Class Visio_FrontView_V2
     Private Const CabinetUnits As Long = 42
@@ -49,7 +49,8 @@ Public Class Visio_FrontView_V2
             For Each shelf As FilerDataSet.DiskShelfRow In fds.DiskShelf.Select("ClusterID = " & ss.ClusterID, "Cabinet, CabinetSlot")
                 Dim units As Long = If(shelf.ShelfModel.Contains("DS4243"), 4, helper.GetRackUnits(shelf.ShelfModel, NodeType.Shelf))
                 Dim cab As Long = 0, slot As Long = 0
-                If Feature_Advanced Then cab = shelf.Cabinet : slot = shelf.CabinetSlot Else NextFree(units, cab, slot)
+                If Feature_Advanced AndAlso Not (shelf.IsCabinetNull OrElse shelf.IsCabinetSlotNull) Then cab = shelf.Cabinet : slot = shelf.CabinetSlot
+                If cab < 1 Then NextFree(units, cab, slot)
                 Dim shelfShape As Visio.Shape = make_shelf(Cabinet(cab), shelf.DiskType, shelf.ShelfModel, shelf.ShelfID)
                 move_shape_to_cabinet(shelfShape, Cabinet(cab), slot)
             Next
@@ -60,8 +61,8 @@ Public Class Visio_FrontView_V2
     Private Function PlaceHead(ByVal head As FilerDataSet.FilerRow, ByVal primary As FilerDataSet.FilerRow, ByVal partner As Boolean) As Visio.Shape
         Dim units As Long = helper.GetRackUnits(head.Model, NodeType.Controller)
         Dim cab As Long = 0, slot As Long = 0
-        If Feature_Advanced AndAlso partner Then cab = Val(primary.PartnerCabinet) : slot = primary.PartnerCabinetSlot
-        If Feature_Advanced AndAlso Not partner Then cab = Val(head.Cabinet) : slot = head.CabinetSlot
+        If Feature_Advanced AndAlso partner AndAlso Not (primary.IsPartnerCabinetNull OrElse primary.IsPartnerCabinetSlotNull) Then cab = Val(primary.PartnerCabinet) : slot = primary.PartnerCabinetSlot
+        If Feature_Advanced AndAlso Not partner AndAlso Not (head.IsCabinetNull OrElse head.IsCabinetSlotNull) Then cab = Val(head.Cabinet) : slot = head.CabinetSlot
         If cab < 1 Then NextFree(units, cab, slot)
         Dim shape As Visio.Shape = make_head(Cabinet(cab), head.Model)
         move_shape_to_cabinet(shape, Cabinet(cab), slot)

@@ -203,4 +203,28 @@ Public Class SdsOutputTests
         Assert.Contains("GaldaLor-Disk-Shelves.vss:DS14 mk2 FC", masters)
         Assert.Contains(page.Descendants("Text"), Function(t) t.Value.Contains("fas1"))
     End Sub
+    <Fact>
+    Public Sub Visio_AdvancedViewsChosenInOptions()
+        Dim ds = project.FilerDS
+        ds.StorageSystem(0).PrimaryFilerID = ds.Filer(0).FilerID : ds.StorageSystem(0).Clustered = False : ds.StorageSystem(0).ClusterName = "fas1" : ds.StorageSystem(0).Model = "FAS3070"
+        SDS_Globals.Feature_Advanced = True
+        Dim seen = WithDialogs(Sub() GaldaLor.ASPEN.Plugin_Output_Visio.VisioEngine.RunVisioOutput(project),
+                               Sub(d)
+                                   If TypeOf d Is GaldaLor.ASPEN.Plugin_Output_Visio.VisioOutputOptions Then
+                                       For Each n In {"CB_CabinetView", "CB_RearView1", "CB_LogicalStorageView"}
+                                           Ctl(Of CheckBox)(d, n).Checked = True
+                                       Next
+                                       Ctl(Of Button)(d, "OK_Button").PerformClick()
+                                   Else
+                                       d.DialogResult = DialogResult.OK
+                                   End If
+                               End Sub)
+        SDS_Globals.Feature_Advanced = False
+        Assert.Equal(2, seen.Count)                              ' the options and the completion box, no error
+        Dim pages = XElement.Load(Path.Combine(outDir, "Acme", "Lab", "Visio", "Acme_Lab.vsd")).Elements("Page").ToList()
+        Assert.Equal({"Front View fas1", "Cabling Diagram for fas1", "Logical Storage View fas1"}, pages.Select(Function(p) p.@name))
+        Dim texts = pages(2).Descendants("Text").Select(Function(t) t.Value).ToList()
+        Assert.Contains("Aggregate:aggr1", texts)
+        Assert.Contains(texts, Function(t) t.StartsWith("Space Provisioned: 2048GB"))   ' vol1's 2 TB
+    End Sub
 End Class

@@ -201,9 +201,12 @@ namespace Microsoft.Office.Interop.Visio
             return c;
         }
         public Cell CellsU(string name) { return Cells(name); }
-        /// <summary>The cell at section, row and column, recorded as "S&lt;section&gt;.R&lt;row&gt;.C&lt;column&gt;".</summary>
+        /// <summary>The cell at section, row and column, recorded as "S&lt;section&gt;.R&lt;row&gt;.C&lt;column&gt;" (transform cells by their names).</summary>
+        private static readonly string[] XForm = { "PinX", "PinY", "Width", "Height", "LocPinX", "LocPinY" }, XForm1D = { "BeginX", "BeginY", "EndX", "EndY" };
         public Cell CellsSRC(short section, short row, short column)
         {
+            if (section == (short)VisSectionIndices.visSectionObject && row == (short)VisRowIndices.visRowXFormOut && column < XForm.Length) return Cells(XForm[column]);
+            if (section == (short)VisSectionIndices.visSectionObject && row == (short)VisRowIndices.visRowXForm1D && column < XForm1D.Length) return Cells(XForm1D[column]);
             return Cells("S" + section + ".R" + row + ".C" + column);
         }
 
@@ -219,7 +222,7 @@ namespace Microsoft.Office.Interop.Visio
 
         internal IEnumerable<XElement> CellsXml()
         {
-            return CellsByName.Values.Where(c => c.FormulaU != null).Select(c => new XElement("Cell", new XAttribute("name", c.Name), new XAttribute("formula", c.FormulaU)))
+            return CellsByName.Values.Where(c => c.Set != null).Select(c => new XElement("Cell", new XAttribute("name", c.Name), new XAttribute("formula", c.FormulaU)))
                 .Concat(CellsByName.Values.Where(c => c.GluedTo != null).Select(c => new XElement("Glue", new XAttribute("cell", c.Name), new XAttribute("toShape", c.GluedTo.Shape.ID), new XAttribute("toCell", c.GluedTo.Name))));
         }
 
@@ -244,7 +247,9 @@ namespace Microsoft.Office.Interop.Visio
         internal Cell(Shape shape, string name) { Shape = shape; Name = name; }
         public Shape Shape { get; }
         public string Name { get; }
-        public string FormulaU { get; set; }
+        internal string Set;
+        /// <summary>The formula written to the cell; empty for a cell nothing has written.</summary>
+        public string FormulaU { get { return Set ?? ""; } set { Set = value; } }
         public string Formula { get { return FormulaU; } set { FormulaU = value; } }
         internal Cell GluedTo;
 
