@@ -227,4 +227,32 @@ Public Class SdsOutputTests
         Assert.Contains("Aggregate:aggr1", texts)
         Assert.Contains(texts, Function(t) t.StartsWith("Space Provisioned: 2048GB"))   ' vol1's 2 TB
     End Sub
+
+    <Fact>
+    Public Sub Excel_SameEngineRunsAgain()
+        Dim engine As New GaldaLor.SDS.Plugin_Output_Excel.ExcelEngine(project.FilerDS)
+        Dim file = Path.Combine(outDir, "Acme", "Lab", "Excel", "Acme_Lab.xls")
+        WithDialogs(Sub() engine.RunExcelOutput(), Sub(d) d.DialogResult = DialogResult.OK)
+        IO.File.Delete(file)
+        Dim seen = WithDialogs(Sub() engine.RunExcelOutput(), Sub(d) d.DialogResult = DialogResult.OK)
+        Assert.Single(seen)                                      ' saving cleared the workbook: a second run makes a new one
+        Assert.True(IO.File.Exists(file))
+    End Sub
+
+    <Fact>
+    Public Sub Word_SortedOutputOrdersVolumesByName()
+        Dim ds = project.FilerDS
+        Dim v = ds.FlexVol.NewFlexVolRow()
+        v.ItemArray = ds.FlexVol(0).ItemArray : v.FlexVolID = 99 : v.Name = "avol"
+        ds.FlexVol.AddFlexVolRow(v)
+        Dim dir = ASPEN_Util.GetPluginDirectory().Replace("\", "/") & "/DocumentModules/English/"
+        Plugin_Output_Word_Modular.ModularWord.IsSorted = True
+        WithDialogs(Sub() Plugin_Output_Word_Modular.ModularWord.OpenAndPopulateTemplate(project, New List(Of String) From {dir & "General/Title_Page.doc", dir & "Storage/Storage_Controllers.doc", dir & "General/Document_Last_Page.doc"}), Sub(d) d.DialogResult = DialogResult.OK)
+        Plugin_Output_Word_Modular.ModularWord.IsSorted = False
+        Dim text As String
+        Using d = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(Path.Combine(outDir, "Acme", "Lab", "Word Doc", "RDSPlus_Doc.doc"), False)
+            text = String.Concat(d.MainDocumentPart.Document.Body.Descendants(Of DocumentFormat.OpenXml.Wordprocessing.Text)().Select(Function(x) x.Text))
+        End Using
+        Assert.InRange(text.IndexOf("avol2TB"), 0, text.IndexOf("vol12TB"))   ' added last, listed first
+    End Sub
 End Class
