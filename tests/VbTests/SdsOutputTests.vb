@@ -255,4 +255,40 @@ Public Class SdsOutputTests
         End Using
         Assert.InRange(text.IndexOf("avol2TB"), 0, text.IndexOf("vol12TB"))   ' added last, listed first
     End Sub
+
+    <Fact>
+    Public Sub Questionnaire_ImportReadsNamedAnswers()
+        Dim wb As HSSFWorkbook
+        Using s = File.OpenRead(ASPEN_Util.GetPluginDirectory().Replace("\", "/") & "/DocumentTemplates/RDS+ Discovery Questionnaire.xls")
+            wb = New HSSFWorkbook(s)
+        End Using
+        wb.GetSheet("Site Info").GetRow(1).GetCell(2).SetCellValue("Main office")
+        Dim answered = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+        Using s = File.Create(answered)
+            wb.Write(s)
+        End Using
+        Dim import = GetType(Plugin_RDS_Questionaire.frmStart).Assembly.GetType("Plugin_RDS_Questionaire.ReadQuestionaire").GetMethod("ImportQuestionaire", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim seen = WithDialogs(Sub() import.Invoke(Nothing, {project}),
+                               Sub(d)
+                                   Dim all = AllControls(d).ToList()
+                                   If all.OfType(Of Button).Any(Function(x) x.Text = "Open") Then        ' Mono's open-file dialog
+                                       all.OfType(Of ComboBox).First(Function(x) x.Text = "").Text = answered
+                                       all.OfType(Of Button).First(Function(x) x.Text = "Open").PerformClick()
+                                   Else
+                                       d.DialogResult = DialogResult.OK
+                                   End If
+                               End Sub)
+        File.Delete(answered)
+        Assert.Equal(2, seen.Count)                              ' the file dialog and the completion box
+        Assert.Equal("Main office", project.FilerDS.RDS_Questionaire.Select("Tag = '_Site_Name'").Cast(Of FilerDataSet.RDS_QuestionaireRow).Single().Value)
+    End Sub
+
+    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each x As Control In c.Controls
+            Yield x
+            For Each y In AllControls(x)
+                Yield y
+            Next
+        Next
+    End Function
 End Class
