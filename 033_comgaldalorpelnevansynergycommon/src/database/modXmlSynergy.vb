@@ -65,7 +65,7 @@ Namespace Global.com.galdalor.pelnevan.synergy.database
         End Function
 
         Public Function GetPlatformDiskDrives(ByVal platform As XmlNode) As XmlNodeList
-            Return platform.SelectNodes("nodePlatformDiskDrivesRoot/nodeDiskDrive")
+            Return If(platform Is Nothing, Nothing, platform.SelectNodes("nodePlatformDiskDrivesRoot/nodeDiskDrive"))
         End Function
 
         Public Function GetPlatformVendor(ByVal platform As XmlNode) As XmlNode

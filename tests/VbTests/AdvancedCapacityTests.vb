@@ -1,0 +1,47 @@
+Imports com.galdalor.pelnevan.synergy.plugins.advancedCapacityVisualizer
+
+' 020: a platform, a Fibre Channel disk pool and an aggregate built from it, through the form's dialogs.
+Public Class AdvancedCapacityTests
+
+    Private Shared Function Texts(nodes As TreeNodeCollection) As List(Of String)
+        Dim all As New List(Of String)
+        For Each n As TreeNode In nodes
+            all.Add(n.Text)
+            all.AddRange(Texts(n.Nodes))
+        Next
+        Return all
+    End Function
+
+    <Fact>
+    Public Sub AggregateTakesDisksFromThePoolAndDeletingReturnsThem()
+        Using f As New frmAdvancedCapacityVisualizer(New AdvancedCapacityVisualizerPlugin(), Nothing)
+            f.Show()
+            WhenShown(Of com.galdalor.pelnevan.synergy.commonForms.frmAddHardware)(Sub(d) Click(C(d, "bbSave")))
+            Click(C(f, "clAddPlatform"))
+            WhenShown(Of frmAddDisk)(Sub(d)
+                                         CType(C(d, "gcDiskQuantity"), Dundas.Gauges.WinControl.GaugeContainer).NumericIndicators("Indicator1").Value = 14
+                                         Click(C(d, "bbSave"))
+                                     End Sub)
+            Click(C(f, "clAddFibreChannel"))
+            Dim tv As TreeView = C(f, "tvAdvancedCapacityVisualizer")
+            Assert.Contains("Hot Spares: 14", Texts(tv.Nodes))
+
+            WhenShown(Of frmAddContainerWithDisk)(Sub(d)
+                                                      CType(C(d, "lbAvailableDisk"), ListBox).SelectedIndex = 0
+                                                      CType(C(d, "gcDiskQuantity"), Dundas.Gauges.WinControl.GaugeContainer).NumericIndicators("Indicator1").Value = 10
+                                                      Click(C(d, "clAllocate"))
+                                                      CType(C(d, "tbContainerName"), TextBox).Text = "aggr1"
+                                                      Click(C(d, "btOK"))
+                                                  End Sub)
+            Click(C(f, "clAddAggregate"))
+            Dim all = Texts(tv.Nodes)
+            Assert.Contains("aggr1", all)
+            Assert.Contains("Hot Spares: 4", all)
+
+            tv.SelectedNode = tv.Nodes.Find("aggr1", True)(0)
+            CallPrivate(f, "DeleteContainer")
+            Assert.DoesNotContain("aggr1", Texts(tv.Nodes))
+            Assert.Contains("Hot Spares: 14", Texts(tv.Nodes))
+        End Using
+    End Sub
+End Class
