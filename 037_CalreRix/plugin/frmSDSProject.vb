@@ -36,6 +36,7 @@ Public Class frmSDSProject
         mnuOutput.DropDownItems.Add("E&xcel Workbook", Nothing, AddressOf mnuExcel_Click)
         mnuOutput.DropDownItems.Add("&RDS Questionnaire...", Nothing, AddressOf mnuRDS_Click)
         mnuOutput.DropDownItems.Add("&Word Document...", Nothing, AddressOf mnuWord_Click)
+        mnuOutput.DropDownItems.Add("&Visio Drawing", Nothing, AddressOf mnuVisio_Click)
         menu.Items.AddRange(New ToolStripItem() {mnuProject, mnuOutput})
         lblProject = New Label() With {.Dock = DockStyle.Top, .Height = 40}
         dgvErrors = New DataGridView() With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
@@ -212,5 +213,10 @@ Public Class frmSDSProject
         If Not HasProject() Then Return
         Plugin_Output_Word_Modular.ModularWord.project = project
         Call New Plugin_Output_Word_Modular.frmChooseDocModules().ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuVisio_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If Not HasProject() Then Return
+        GaldaLor.ASPEN.Plugin_Output_Visio.VisioEngine.RunVisioOutput(project)
     End Sub
 End Class
