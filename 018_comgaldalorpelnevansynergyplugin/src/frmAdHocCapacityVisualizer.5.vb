@@ -40,6 +40,7 @@ Partial Public Class frmAdHocCapacityVisualizer
         n.ppvCapacityAllocations.Document = Me.chartCapacityAllocations.Printing.PrintDocument
         n.ppvEfficiency.Document = Me.chartNetUsableEfficiencyMarketing.Printing.PrintDocument
 
+        n.TreeView1.Nodes.Clear()
         For Each mpnode As TreeNode In Me.tvAdHocCapacityVisualizer.Nodes
             Dim originalNode As New TreeNode(mpnode.Text)
             originalNode.Tag = mpnode.Tag
@@ -442,7 +443,7 @@ Partial Public Class frmAdHocCapacityVisualizer
     ''' </summary>
     Protected Overrides Sub OnLayout(levent As System.Windows.Forms.LayoutEventArgs)
         Const WM_SETREDRAW As Integer = 11
-        SendMessage(Me.Handle, WM_SETREDRAW, New IntPtr(0), 0)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then SendMessage(Me.Handle, WM_SETREDRAW, New IntPtr(0), 0)
 
         Const MinColumnWidth As Integer = 100
         Const InitialTableWidth As Integer = 300
@@ -472,7 +473,7 @@ Partial Public Class frmAdHocCapacityVisualizer
 
         ' Redraw is turned back on, and the whole form is invalidated because nothing was painted
         ' while it was off.
-        SendMessage(Me.Handle, WM_SETREDRAW, New IntPtr(1), 0)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then SendMessage(Me.Handle, WM_SETREDRAW, New IntPtr(1), 0)
         Me.Invalidate(True)
     End Sub
 
