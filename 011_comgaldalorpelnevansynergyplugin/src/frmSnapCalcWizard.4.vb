@@ -167,5 +167,43 @@ Partial Public Class frmSnapCalcWizard
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' A result reopened from My Portfolio: the saved selections go back into the wizard's
+    ''' controls, and the results step is shown, recalculated from them.
+    ''' </summary>
+    Protected Overrides Sub cloneFromData(ByVal data As MyPortfolioDataRootNode)
+        If data Is Nothing OrElse data.NodeType <> myPlugin.getPluginId() Then Return
+        For Each node As MyPortfolioNode In data.UserSelections.Children
+            Dim v As String = node.TextData
+            Select Case node.NodeType
+                Case "nodeWizardMode" : rbModeAdvanced.Checked = (v = "Advanced") : rbModeBasic.Checked = (v = "Basic")
+                Case "nodeReplicationTechnology"
+                    rbReplicationTechnologyQtreeSnapMirror.Checked = (v = "Qtree SnapMirror")
+                    rbReplicationTechnologySnapVault.Checked = (v = "SnapVault")
+                    rbReplicationTechnologyVolumeSnapMirror.Checked = (v = "Volume SnapMirror")
+                Case "nodeReplicationOperatingSystem" : cbReplicationTechnologyOperatingSystem.SelectedItem = v
+                Case "nodeNetworkType"
+                    If v.StartsWith("Custom, ") Then
+                        rbCustomBandwidthType.Checked = True
+                        nudStartingBandwidthMbps.Value = CDec(v.Split(" "c)(1))
+                    Else
+                        cbDefinedBandwidthLookUp.SelectedIndex = cbDefinedBandwidthLookUp.FindStringExact(v)
+                    End If
+                Case "nodeNetworkAvailableBandwidth" : nudAvailableBandwidthPercent.Value = CDec(v.Split(" "c)(0))
+                Case "nodeWindowSizeMode"
+                    rbWindowSize2MB.Checked = (v = "2MB") : rbWindowSize7MB.Checked = (v = "7MB")
+                    rbWindowSize14MB.Checked = (v = "14MB") : rbWindowSizeCustom.Checked = (v = "Custom")
+                Case "nodeNetworkWindowSize" : nudWindowSizeBytes.Value = CDec(v)
+                Case "nodeNetworkLatency" : nudNetworkLatencymsec.Value = CDec(v)
+                Case "nodeNetworkPacketloss" : nudPacketLossPercent.Value = CDec(v)
+                Case "nodeDataSetSize"
+                    nudDatasetSize.Value = CDec(v.Split(" "c)(0))
+                    cbDataSetSizeUnitOfMeasure.SelectedItem = v.Split(" "c)(1)
+            End Select
+        Next
+        SnapCalcWizardStep = 6
+        UpdateCapacityWizardScreen()
+    End Sub
+
 
 End Class

@@ -193,7 +193,8 @@ End Class
 Public Class SnapCalcWizardTests
     <Fact>
     Public Sub BandwidthLatencyAndLossGiveTransferTimes()
-        Using f As New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.frmSnapCalcWizard(NullOwner.Started(Of com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.SnapCalcWizardPlugin)())
+        Dim plugin = NullOwner.Started(Of com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.SnapCalcWizardPlugin)()
+        Using f As New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.frmSnapCalcWizard(plugin)
             f.Show()
             C(f, "rbCustomBandwidthType").Checked = True
             C(f, "nudStartingBandwidthMbps").Value = 100D      ' 12.5 MB/s
@@ -208,6 +209,11 @@ Public Class SnapCalcWizardTests
             Assert.Equal("Transfer Size = 10 GB", C(f, "lblTransferSize").Text)
             Click(C(f, "clCopyToMyPortfolio"))
             Assert.Equal("10 GB", NullOwner.Copied.UserSelections.Children.Cast(Of MyPortfolioNode)().Single(Function(n) n.NodeType = "nodeTransferSize").TextData)
+        End Using
+        ' reopened from My Portfolio, the saved choices give the same results again
+        Using f As New com.galdalor.pelnevan.synergy.plugins.SnapCalcWizard.frmSnapCalcWizard(plugin, NullOwner.Copied)
+            Assert.Equal(12.69, Math.Round(CDbl(C(f, "gcThroughputWithPacketlossMBps").NumericIndicators("Indicator1").Value), 2))
+            Assert.Equal("Transfer Size = 10 GB", C(f, "lblTransferSize").Text)
         End Using
     End Sub
 End Class
