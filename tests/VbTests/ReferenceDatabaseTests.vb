@@ -60,6 +60,7 @@ Public Class ReferenceDatabaseTests
             C(f, "tbSearch").Text = "FAS2050"
             C(f, "btOK").PerformClick()
             Assert.DoesNotContain("CLARiiON-CX500", Yellow(tv.Nodes))
+            Assert.Equal(2, modXmlExport.makeXmlDocumentFromTreeView(tv, Nothing, Nothing).SelectNodes("//nodePlatform[text='CLARiiON-CX500']").Count)
         End Using
     End Sub
 
