@@ -150,7 +150,7 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
 
 		public bool isFrameworkLoaded()
 		{
-			string strPathName = String.Format("{0}\\SynergyFramework.dll", getApplicationDirectory());
+			string strPathName = System.IO.Path.Combine(getApplicationDirectory(), "SynergyFramework.dll");
 			bool bIsFrameworkLoaded = isAssemblyLoaded( strPathName );
 			return bIsFrameworkLoaded;
 		}

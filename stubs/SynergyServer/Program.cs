@@ -6,13 +6,22 @@
 // decrypted with the project's own MCL private key (keys/), kept under <folder>/received/metrics/,
 // and answered with a response signed by the CCL private key. The Environments Library proxy
 // answers ping and keeps each published solution under <folder>/received/envlib/.
+// The port takes proxy requests: plain ones go on to the HttpListener (on the next port) as they
+// came; a CONNECT (an https address) is answered, its TLS ended here with SynergyServer.pfx (the
+// certificate the README's start step makes and trusts), and the request inside goes on the same way.
+// Sign-in knows no user: every login is answered as a refused one (a redirect without a session).
 using System;
 using System.IO;
 using System.IO.Compression;
 using System.Net;
+using System.Net.Security;
+using System.Net.Sockets;
 using System.Security.Cryptography;
 using System.Security;
+using System.Security.Cryptography.X509Certificates;
 using System.Text;
+using System.Threading;
+using System.Threading.Tasks;
 using System.Web;
 using System.Xml;
 using com.galdalor.pelnevan.synergy.bootstrap;
@@ -23,14 +32,19 @@ namespace SynergyServer
     {
         static string root;
         static string keys = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "keys");
+        static Encoding Latin1 = Encoding.GetEncoding("iso-8859-1");
+        static string pfx = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SynergyServer.pfx");
 
         public static void Main(string[] args)
         {
             int port = args.Length > 0 ? int.Parse(args[0]) : 8808;
             root = args.Length > 1 ? args[1] : Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "www");
             var listener = new HttpListener();
-            listener.Prefixes.Add($"http://*:{port}/");
+            listener.Prefixes.Add($"http://*:{port + 1}/");
             listener.Start();
+            var front = new TcpListener(IPAddress.Loopback, port);
+            front.Start();
+            new Thread(() => { while (true) { var client = front.AcceptTcpClient(); Task.Run(() => { try { Tunnel(client, port + 1); } catch (Exception ex) { Console.WriteLine(ex.Message); } }); } }) { IsBackground = true }.Start();
             Console.WriteLine($"SynergyServer on 127.0.0.1:{port}, files from {root}");
             while (true)
             {
@@ -38,6 +52,28 @@ namespace SynergyServer
                 try { Answer(context); }
                 catch (Exception ex) { Console.WriteLine(ex); context.Response.StatusCode = 500; }
                 finally { context.Response.Close(); }
+            }
+        }
+
+        static void Tunnel(TcpClient client, int inner)
+        {
+            using (client)
+            using (var server = new TcpClient("127.0.0.1", inner))
+            {
+                Stream from = client.GetStream(), to = server.GetStream();
+                var head = new StringBuilder();
+                while (!head.ToString().EndsWith("\r\n\r\n")) { int b = from.ReadByte(); if (b < 0) return; head.Append((char)b); }
+                if (head.ToString().StartsWith("CONNECT "))
+                {
+                    byte[] ok = Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established\r\n\r\n");
+                    from.Write(ok, 0, ok.Length);
+                    var tls = new SslStream(from);
+                    tls.AuthenticateAsServer(new X509Certificate2(pfx, ""));
+                    from = tls;
+                }
+                else
+                    to.Write(Latin1.GetBytes(head.ToString()), 0, head.Length);
+                try { Task.WaitAny(from.CopyToAsync(to), to.CopyToAsync(from)); } catch (Exception) { }
             }
         }
 
@@ -49,6 +85,11 @@ namespace SynergyServer
             if (host.Contains("licensing"))
             {
                 Send(context, 403, "text/plain", Encoding.UTF8.GetBytes("The licence service accepts no request."));
+                return;
+            }
+            if (host.StartsWith("login"))
+            {
+                context.Response.Redirect($"https://{host}/");
                 return;
             }
             if (path.EndsWith("PostMetrics.ashx"))
