@@ -150,7 +150,7 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
 
 		public bool isFrameworkLoaded()
 		{
-			string strPathName = System.IO.Path.Combine(getApplicationDirectory(), "SynergyFramework.dll");
+			string strPathName = String.Format("{0}\\SynergyFramework.dll", getApplicationDirectory());
 			bool bIsFrameworkLoaded = isAssemblyLoaded( strPathName );
 			return bIsFrameworkLoaded;
 		}
