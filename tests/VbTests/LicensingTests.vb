@@ -3,6 +3,11 @@ Imports com.galdalor.pelnevan.synergy.licensing
 Public Class LicensingTests
     Private Const CoreGuid As String = "24EAA3C1-3DD7-40E0-AEA3-D20AA17A6005"
 
+    ' A licence request needs the user's registration e-mail, read when the licence manager starts.
+    Public Sub New()
+        com.galdalor.pelnevan.synergy.common.SynergySettings.Instance.setValue("Licensing", "LicenseUserEmail", "user@example.com")
+    End Sub
+
     <Fact>
     Public Sub LicensingStartsButAddingAKeyIsRefused()
         Assert.True(LicenseManager.initLicensing(CoreGuid))
@@ -36,5 +41,34 @@ Public Class LicensingTests
         lm.getLicenseKeys().Remove("STORED-KEY-1")
         Assert.False(lm.isKeyExists("STORED-KEY-1"))
         Assert.Empty(lm.getProductLicenseKeys("{" & CoreGuid & "}", False))
+    End Sub
+
+    ' Requesting a plug-in licence key asks the licence service for an activation key; its refusal is the answer.
+    <Fact>
+    Public Sub LicenceKeyRequestIsRefusedByTheService()
+        LicenseManager.initLicensing(CoreGuid)
+        Dim lm As LicenseManager = LicenseManager.getInstance()
+        lm.addProduct("9", "Plugin T", New Version(2, 6), "k", "{" & Guid.NewGuid().ToString() & "}", "9:1:T")
+        Dim nPort As Integer = New Random().Next(30000, 40000)
+        Dim listener As New Net.HttpListener
+        listener.Prefixes.Add(String.Format("http://*:{0}/", nPort))
+        listener.Start()
+        Dim strAsked As String = Nothing
+        Dim server = Threading.Tasks.Task.Run(Sub()
+                                                   Dim ctx As Net.HttpListenerContext = listener.GetContext()
+                                                   strAsked = ctx.Request.Url.ToString()
+                                                   ctx.Response.StatusCode = 403
+                                                   ctx.Response.Close()
+                                               End Sub)
+        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", nPort), True)
+        Try
+            Assert.Contains("(403)", lm.SendLicenseKeyRequest("Plugin T", "T"))
+            Assert.Contains("/GetActivationKey?is_productid=9&", strAsked)
+            Assert.Empty(lm.getLicenses())
+        Finally
+            Net.WebRequest.DefaultWebProxy = oldProxy
+            listener.Stop()
+        End Try
     End Sub
 End Class
