@@ -137,4 +137,54 @@ Public Class CommonTests
             listener.Stop()
         End Try
     End Sub
+
+    ' Sign-in posts the form over https through the proxy's tunnel, checking the certificate (trusted
+    ' here the way the README's start step does, in a store of its own); a redirect without a session
+    ' cookie is a wrong password, and no session is kept.
+    <Fact>
+    Public Sub LoginRedirectedWithoutASessionIsAWrongPassword()
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), "login" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(strDir)
+        Dim oldConfig As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", strDir)
+        For Each strArgs As String In {"openssl req -x509 -newkey rsa:2048 -nodes -subj /CN=t -addext subjectAltName=DNS:*.vendor.example -keyout k.pem -out c.pem",
+                                       "openssl pkcs12 -export -legacy -passout pass: -inkey k.pem -in c.pem -out c.pfx", "cert-sync --user c.pem"}
+            Process.Start(New ProcessStartInfo(strArgs.Split(" "c)(0), strArgs.Substring(strArgs.IndexOf(" "c))) With {.WorkingDirectory = strDir, .UseShellExecute = False}).WaitForExit()
+        Next
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim strPosted As String = Nothing
+        Dim readHead = Function(s As Stream) As String
+                           Dim sb As New Text.StringBuilder
+                           Do Until sb.ToString().EndsWith(vbCrLf & vbCrLf) : sb.Append(ChrW(s.ReadByte())) : Loop
+                           Return sb.ToString()
+                       End Function
+        Dim write = Sub(s As Stream, strText As String) s.Write(Text.Encoding.ASCII.GetBytes(strText), 0, strText.Length)
+        Dim server = Threading.Tasks.Task.Run(Sub()
+                                                   Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient()
+                                                       Assert.StartsWith("CONNECT login.vendor.example:443", readHead(client.GetStream()))
+                                                       write(client.GetStream(), "HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                                                       Dim tls As New Net.Security.SslStream(client.GetStream())
+                                                       tls.AuthenticateAsServer(New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(strDir, "c.pfx"), ""))
+                                                       Dim strHead As String = readHead(tls)
+                                                       If strHead.Contains("100-continue") Then write(tls, "HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
+                                                       Dim body(CInt(Text.RegularExpressions.Regex.Match(strHead, "Content-Length: (\d+)").Groups(1).Value) - 1) As Byte
+                                                       For i As Integer = 0 To body.Length - 1 : body(i) = CByte(tls.ReadByte()) : Next
+                                                       strPosted = strHead.Split(" "c)(1) & " " & Text.Encoding.ASCII.GetString(body)
+                                                       write(tls, "HTTP/1.1 302 Found" & vbCrLf & "Location: https://login.vendor.example/" & vbCrLf & "Content-Length: 0" & vbCrLf & vbCrLf)
+                                                   End Using
+                                               End Sub)
+        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", CType(listener.LocalEndpoint, Net.IPEndPoint).Port), True)
+        Try
+            Assert.Equal(LoginUtil.LoginResult.INVALID_PASSWORD, CType(LoginUtil.Instance, LoginUtil).login("jdoe", "p&w"))
+            Assert.Equal("/galdalor_action.html user=jdoe&password=p%26w&action=login&postpreservationdata=", strPosted)
+            Assert.False(LoginUtil.Instance.Authenticated)
+        Finally
+            Net.WebRequest.DefaultWebProxy = oldProxy
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", oldConfig)
+            listener.Stop()
+            Directory.Delete(strDir, True)
+        End Try
+    End Sub
 End Class
