@@ -158,7 +158,8 @@ Public Class ExcelEngine
 
             Dim spcCal As New SpaceCalculator(filerds)
             ' Disks and AggrRawSize are passed in and read back after the call to fill column
-            ' E.
+            ' E; the call adds to AggrRawSize, so it starts from zero for each controller.
+            AggrRawSize = 0
             spcCal.getAggrRawSpaceByController(filerRow.FilerID, Disks, AggrRawSize, "GB")
 
             ' Formatting with {0:f} and assigning back to a Double rounds to two decimals, for
