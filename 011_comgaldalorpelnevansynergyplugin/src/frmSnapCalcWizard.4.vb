@@ -203,6 +203,8 @@ Partial Public Class frmSnapCalcWizard
         Next
         SnapCalcWizardStep = 6
         UpdateCapacityWizardScreen()
+        ' the form's Load handler sets the predefined-bandwidth controls; set them again by the restored choice
+        AddHandler Load, Sub() rbCustomBandwidth_CheckedChanged(Nothing, Nothing)
     End Sub
 
 
