@@ -9,7 +9,8 @@
 // The port takes proxy requests: plain ones go on to the HttpListener (on the next port) as they
 // came; a CONNECT (an https address) is answered, its TLS ended here with SynergyServer.pfx (the
 // certificate the README's start step makes and trusts), and the request inside goes on the same way.
-// Sign-in knows no user: every login is answered as a refused one (a redirect without a session).
+// Sign-in knows the users in <folder>/users.txt ("name password" a line): their login is answered
+// with a redirect carrying an ObSSOCookie session; every other login as a refused one (no session).
 using System;
 using System.IO;
 using System.IO.Compression;
@@ -89,6 +90,9 @@ namespace SynergyServer
             }
             if (host.StartsWith("login"))
             {
+                var form = HttpUtility.ParseQueryString(Body(context));
+                if (Array.IndexOf(File.ReadAllLines(Path.Combine(root, "users.txt")), form["user"] + " " + form["password"]) >= 0)
+                    context.Response.AppendCookie(new Cookie("ObSSOCookie", Guid.NewGuid().ToString("N"), "/", ".vendor.example"));
                 context.Response.Redirect($"https://{host}/");
                 return;
             }

@@ -187,4 +187,36 @@ Public Class CommonTests
             Directory.Delete(strDir, True)
         End Try
     End Sub
+
+    ' Publishing (which needs a session, set here as a sign-in leaves it) posts the solution to the
+    ' Environments Library proxy and reads the publish status from its answer.
+    <Fact>
+    Public Sub PublishPostsTheSolutionAndReadsItsStatus()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start() : Dim iPort As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port : probe.Stop()
+        Dim listener As New Net.HttpListener
+        listener.Prefixes.Add(String.Format("http://*:{0}/", iPort))
+        listener.Start()
+        Dim strPosted As String = Nothing
+        Dim server = Threading.Tasks.Task.Run(Sub()
+                                                   Dim c As Net.HttpListenerContext = listener.GetContext()
+                                                   strPosted = c.Request.Url.Host & c.Request.Url.PathAndQuery & " " & New StreamReader(c.Request.InputStream).ReadToEnd()
+                                                   Dim body() As Byte = Text.Encoding.UTF8.GetBytes("<Response><Data><Service name=""publish"" status=""SUCCESS""/></Data></Response>")
+                                                   c.Response.OutputStream.Write(body, 0, body.Length)
+                                                   c.Response.Close()
+                                               End Sub)
+        Dim session As Reflection.FieldInfo = GetType(LoginUtil).GetField("ckSessionCookie", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        session.SetValue(LoginUtil.Instance, New Net.Cookie("ObSSOCookie", "s1", "/", ".vendor.example"))
+        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", iPort), True)
+        Try
+            Dim pr As EnvLibUtil.PublishResponse = CType(EnvLibUtil.Instance, EnvLibUtil).publish("<Solution/>")
+            Assert.Equal("elproxy.example/willows/elproxy?service=publish data=%3cSolution%2f%3e", strPosted)
+            Assert.True(pr.bEnvLibReturnStatus)
+        Finally
+            Net.WebRequest.DefaultWebProxy = oldProxy
+            session.SetValue(LoginUtil.Instance, Nothing)
+            listener.Stop()
+        End Try
+    End Sub
 End Class
