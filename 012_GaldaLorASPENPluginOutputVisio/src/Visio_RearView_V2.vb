@@ -50,6 +50,8 @@ Module Visio_RearView_V2
     Sub DoRearView(ByVal FilerDS As CalreRix.FilerDataSet)
         Dim drCluster As CalreRix.FilerDataSet.StorageSystemRow
         Dim drStack As CalreRix.FilerDataSet.ShelfStackRow
+        ' Each run draws a new document, so the shapes kept from an earlier run are dropped.
+        ControllerShapes.Clear() : PCICardShapes.Clear()
         For Each drCluster In VisioEngine.drStorageSystem
             ' Both flags are cleared for each cluster so the shelf mix of one cluster does not
             ' change the layout of the next.
