@@ -72,6 +72,16 @@ Public Class ProvisioningContainer
     Public arrSASDrives As New ArrayList
     Public arrSATADrives As New ArrayList
     Public arrChildren As New ArrayList
+
+    ' A container's tree node carries the container as its Tag; the tree's right-click matches
+    ' that Tag against node keys such as "nodeAggregate".
+    Public Shared Operator =(ByVal pc As ProvisioningContainer, ByVal strKey As String) As Boolean
+        Return strKey = "node" & pc.nType.ToString()
+    End Operator
+
+    Public Shared Operator <>(ByVal pc As ProvisioningContainer, ByVal strKey As String) As Boolean
+        Return Not pc = strKey
+    End Operator
 End Class
 
 ''' <summary>The workbench: one platform, its drive pools and its containers.</summary>

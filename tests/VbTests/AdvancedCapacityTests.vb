@@ -1,6 +1,6 @@
 Imports com.galdalor.pelnevan.synergy.plugins.advancedCapacityVisualizer
 
-' 020: a platform, a Fibre Channel disk pool and an aggregate built from it, through the form's dialogs.
+' 020: a platform, a Fibre Channel disk pool, an aggregate built from it and a FlexVol in it, through the form's dialogs and menus.
 Public Class AdvancedCapacityTests
 
     Private Shared Function Texts(nodes As TreeNodeCollection) As List(Of String)
@@ -37,6 +37,19 @@ Public Class AdvancedCapacityTests
             Dim all = Texts(tv.Nodes)
             Assert.Contains("aggr1", all)
             Assert.Contains("Hot Spares: 4", all)
+
+            ' Right-click on the aggregate opens its menu; its Add FlexVol puts a FlexVol (no disks) under it.
+            tv.Nodes.Find("aggr1", True)(0).EnsureVisible()
+            Dim b As Rectangle = tv.Nodes.Find("aggr1", True)(0).Bounds
+            CallPrivate(f, "tvAdvancedCapacityVisualizer_MouseDown", tv, New MouseEventArgs(MouseButtons.Right, 1, b.X + 2, b.Y + 2, 0))
+            Assert.True(CType(C(f, "mnuSpecificAggregate"), ContextMenuStrip).Visible)
+            WhenShown(Of frmAddContainer)(Sub(d)
+                                              CType(C(d, "tbContainerName"), TextBox).Text = "flex1"
+                                              CType(C(d, "cbParentContainer"), ComboBox).SelectedIndex = 0
+                                              Click(C(d, "btOK"))
+                                          End Sub)
+            CType(C(f, "mnuSpecificAggregateFlexibleProvisioningAddFlexVol"), ToolStripMenuItem).PerformClick()
+            Assert.Equal("flex1", tv.Nodes.Find("aggr1", True)(0).LastNode.Text)
 
             tv.SelectedNode = tv.Nodes.Find("aggr1", True)(0)
             CallPrivate(f, "DeleteContainer")
