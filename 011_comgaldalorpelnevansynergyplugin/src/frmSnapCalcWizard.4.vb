@@ -203,8 +203,15 @@ Partial Public Class frmSnapCalcWizard
         Next
         SnapCalcWizardStep = 6
         UpdateCapacityWizardScreen()
-        ' the form's Load handler sets the predefined-bandwidth controls; set them again by the restored choice
-        AddHandler Load, Sub() rbCustomBandwidth_CheckedChanged(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' The Load handler sets the predefined-bandwidth controls; afterwards they follow the chosen
+    ''' bandwidth type again, which differs only for a reopened custom-bandwidth result.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        MyBase.OnLoad(e)
+        rbCustomBandwidth_CheckedChanged(Nothing, Nothing)
     End Sub
 
 
