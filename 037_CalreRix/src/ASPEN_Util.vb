@@ -55,7 +55,10 @@ Public Module ASPEN_Util
         ' Built from the running executable's folder, so the result does not depend on the current
         ' working directory; the path has no trailing backslash, so callers must add one before
         ' appending a file name.
-        GetPluginDirectory = My.Application.Info.DirectoryPath + "\plugins\Storage Design Studio"
+        ' A test host, whose program folder is the test runner's, names a folder of its own in the app
+        ' domain's "SDSPluginDirectory" data; the program sets none.
+        Dim ownDir As Object = AppDomain.CurrentDomain.GetData("SDSPluginDirectory")
+        GetPluginDirectory = If(ownDir IsNot Nothing, CStr(ownDir), My.Application.Info.DirectoryPath + "\plugins\Storage Design Studio")
         Return GetPluginDirectory
     End Function
 

@@ -31,9 +31,12 @@ Public Class SdsOutputTests
     Public Sub New()
         plugin.startPlugin(CType(New Owner().GetTransparentProxy(), ISynergyPluginOwner))
         SDS_Globals.ASPEN_Settings("OutputPath") = outDir.Replace("/", "\")
-        ' The templates are built into out/plugins/Storage Design Studio; the code reads them beside the running program.
-        Dim src = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(SdsOutputTests).Assembly.Location), "../../../out/plugins/Storage Design Studio"))
-        Dim dst = ASPEN_Util.GetPluginDirectory().Replace("\", "/")
+        ' The templates are built into out/plugins/Storage Design Studio; the code reads them from the plug-in folder,
+        ' here one beside the tests (the test runner's own folder is the program's).
+        Dim bin = Path.GetDirectoryName(GetType(SdsOutputTests).Assembly.Location)
+        Dim src = Path.GetFullPath(Path.Combine(bin, "../../../out/plugins/Storage Design Studio"))
+        Dim dst = Path.Combine(bin, "plugins", "Storage Design Studio")
+        AppDomain.CurrentDomain.SetData("SDSPluginDirectory", dst)
         For Each f In Directory.GetFiles(src, "*", SearchOption.AllDirectories).Where(Function(x) Not x.EndsWith(".dll") AndAlso Not x.EndsWith(".pdb"))
             Dim t = Path.Combine(dst, f.Substring(src.Length + 1))
             Directory.CreateDirectory(Path.GetDirectoryName(t)) : File.Copy(f, t, True)
@@ -100,6 +103,9 @@ Public Class SdsOutputTests
 
     <Fact>
     Public Sub Excel_WritesProjectSheets()
+        Dim fr2 = project.FilerDS.Filer.NewFilerRow()               ' a second controller with no aggregate
+        fr2.ClusterID = project.FilerDS.Filer(0).ClusterID : fr2.Hostname = "fas2" : fr2.Model = "FAS3070" : fr2.ONTAPVersion = "7.3" : fr2.CFMode = "single_image"
+        project.FilerDS.Filer.AddFilerRow(fr2)
         Dim seen = WithDialogs(Sub() Call New GaldaLor.SDS.Plugin_Output_Excel.ExcelEngine(project.FilerDS).RunExcelOutput(), Sub(f) f.DialogResult = DialogResult.OK)
         Assert.Single(seen)                                      ' the completion box, no error
         Dim wb As HSSFWorkbook
@@ -109,6 +115,8 @@ Public Class SdsOutputTests
         Dim cell = Function(sheet As String, r As Integer, c As Integer) wb.GetSheet(sheet).GetRow(r).GetCell(c).ToString()
         Assert.Equal("fas1", cell("Controller", 2, 1))
         Assert.Equal("1", cell("Controller", 2, 5))             ' one FlexVol
+        Assert.Equal("4200", cell("Controller", 2, 4))          ' 14 disks of 300 GB raw
+        Assert.Equal("0", cell("Controller", 3, 4))             ' fas2 has none of its own
         Assert.Equal("aggr1", cell("Aggregate", 2, 2))
         Assert.Equal("2048", cell("FlexVol", 2, 4))             ' 2 TB in GB
         Assert.Equal("1638.4", cell("FlexVol", 2, 6))           ' after a 20 % snap reserve
