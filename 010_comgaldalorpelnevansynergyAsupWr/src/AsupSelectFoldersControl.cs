@@ -286,7 +286,7 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
             this.grpSelectFirstAsupFolder.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Bottom)
                         | System.Windows.Forms.AnchorStyles.Left)
                         | System.Windows.Forms.AnchorStyles.Right)));
-            this.grpSelectFirstAsupFolder.AutoSize = true;
+            this.grpSelectFirstAsupFolder.AutoSize = false; // Mono grows an auto-sized group box around its docked table without end
             this.grpSelectFirstAsupFolder.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             this.grpSelectFirstAsupFolder.Controls.Add(this.lytSelectFirstAsupFolder);
             this.grpSelectFirstAsupFolder.Location = new System.Drawing.Point(3, 3);
@@ -345,7 +345,7 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
             this.grpSelectSecondAsupFolder.Anchor = ((System.Windows.Forms.AnchorStyles)((((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Bottom)
                         | System.Windows.Forms.AnchorStyles.Left)
                         | System.Windows.Forms.AnchorStyles.Right)));
-            this.grpSelectSecondAsupFolder.AutoSize = true;
+            this.grpSelectSecondAsupFolder.AutoSize = false; // Mono grows an auto-sized group box around its docked table without end
             this.grpSelectSecondAsupFolder.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink;
             this.grpSelectSecondAsupFolder.Controls.Add(this.lytSelectSecondAsupFolder);
             this.grpSelectSecondAsupFolder.Location = new System.Drawing.Point(3, 108);
