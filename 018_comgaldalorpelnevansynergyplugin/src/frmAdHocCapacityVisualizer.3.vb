@@ -514,16 +514,17 @@ Partial Public Class frmAdHocCapacityVisualizer
 
     ''' <summary>
     ''' Applies the drive range and default group size for the chosen RAID type. The range is first
-    ''' reset to 1..100 and the group box is enabled, then each known type narrows the range. Some
-    ''' types lock the group box so their group size is fixed. A type that matches no case keeps the
-    ''' wide range and the current value. Each mirror variant shares the limits of its base type.
+    ''' reset to 0..100 (the EMC RAID-0, RAID-1 and RAID-1/0 defaults are 0) and the group box is
+    ''' enabled, then each known type narrows the range. Some types lock the group box so their group
+    ''' size is fixed. A type that matches no case keeps the wide range and the current value. Each
+    ''' mirror variant shares the limits of its base type.
     ''' </summary>
     Private Sub cbRAIDType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles cbRAIDType.SelectedIndexChanged
 
         gbDrivesPerRAIDGroup.Enabled = True
         gcLinearDrivesPerRAIDGroup.LinearGauges("Default").Scales("Default").Maximum = 100
-        gcLinearDrivesPerRAIDGroup.LinearGauges("Default").Scales("Default").Minimum = 1
+        gcLinearDrivesPerRAIDGroup.LinearGauges("Default").Scales("Default").Minimum = 0
         ' The limits are synced to the wide range before the case-specific default is assigned to
         ' the up-down control, so the assignment stays within range.
         SyncNumericUpDownControlLimits()

@@ -591,8 +591,10 @@ Partial Class frmAdHocCapacityVisualizer
                 End If
             End If
         Next
-        Me.layoutDiskAllocations.RowCount = 8
-        Me.layoutCapacity.RowCount = 7
+        Me.layoutDiskAllocations.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.layoutDiskAllocations.RowCount = 9
+        Me.layoutCapacity.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.layoutCapacity.RowCount = 8
         '
         'tcResults: charts, efficiency and the results tree
         '

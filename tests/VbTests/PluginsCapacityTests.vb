@@ -4,7 +4,7 @@ Imports com.galdalor.pelnevan.synergy.plugins.deduplicationVisualizer
 Imports com.galdalor.pelnevan.synergy.plugins.performanceSizingTools
 
 ' Host stand-in for the capacity plug-ins: keeps what is copied to My Portfolio (saved as XML and
-' read back), answers every other call with Nothing.
+' read back), answers every other call with Nothing (zero for a number).
 Friend Class NullOwner
     Inherits System.Runtime.Remoting.Proxies.RealProxy
     Public Shared Copied As MyPortfolioDataRootNode
@@ -18,7 +18,8 @@ Friend Class NullOwner
             doc.LoadXml(CType(m.Args(0), MyPortfolioNode).toXML())
             Copied = MyPortfolioNodeFactory.Instance.createNodeFromXmlDocument(doc)
         End If
-        Return New ReturnMessage(Nothing, Nothing, 0, Nothing, m)
+        Dim rt = CType(m.MethodBase, Reflection.MethodInfo).ReturnType
+        Return New ReturnMessage(If(rt.IsValueType AndAlso rt IsNot GetType(Void), Activator.CreateInstance(rt), Nothing), Nothing, 0, Nothing, m)
     End Function
     Public Shared Function Started(Of T As {SynergyPlugin, New})() As T
         Dim p As New T()
