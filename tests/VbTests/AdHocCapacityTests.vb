@@ -24,6 +24,12 @@ Public Class AdHocCapacityTests
             ' 3 groups, 6 parity, 33 data; base 2: 33 * 272 / 1024 usable, 10 % system, 20 % snapshot.
             Assert.Equal({40, 6, 33, 12, 10.625, 8.766, 0.877, 1.578, 6.311},
                          {"gcTotalDrives", "gcTotalParityDrives", "gcTotalDataDrives", "gcMarketing", "gcRightSized", "gcUsable", "gcOSFSReserve", "gcSnapshot", "gcNetUsable"}.Select(Function(g) Num(f, g)))
+            ' The print dialog's tree holds one copy of the results however often it is opened.
+            For i = 1 To 2
+                WhenShown(Of frmAdHocCapacityVisualizerPrint)(Sub(p) p.Close())
+                Click(C(f, "bbPrint"))
+            Next
+            Assert.Equal(1, CType(C(C(f, "n"), "TreeView1"), TreeView).Nodes.Count)
             Click(C(f, "bbCopyToMyPortfolio"))
         End Using
         Using f As New frmAdHocCapacityVisualizer(plugin, NullOwner.Copied)
