@@ -506,10 +506,10 @@ Partial Public Class frmCUA
                                                 " B: " & currentShelf.moduleB & " (" & currentShelf.moduleBFirmware & ")", 16, 17)
 
 
-                                                ' An empty BportNumber means the loop has no second
-                                                ' port. Otherwise ports is looked up by BportNumber,
-                                                ' and that port's address becomes the tooltip.
-                                                If currentLoop.BportNumber <> "" Then
+                                                ' A BportNumber of -1 (set by the import) means the loop
+                                                ' has no second port. Otherwise ports is looked up by
+                                                ' BportNumber, and that port's address becomes the tooltip.
+                                                If currentLoop.BportNumber <> "-1" Then
                                                     configTree.Nodes(0).Nodes(I).Nodes(J).Nodes(K).Nodes(0).ToolTipText = "Also connected to: " & ports(currentLoop.BportNumber).portAddress
                                                 End If
 

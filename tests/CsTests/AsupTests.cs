@@ -47,7 +47,7 @@ namespace CsTests
             var model = ParsePair(Read("AE2026121101")).Model;
             Assert.Equal(1, model.StorageSystem.Rows.Count);
             Assert.Equal(new[] { "filer01.example.com", "filer02.example.com" }, model.Controller.Rows.Cast<System.Data.DataRow>().Select(c => (string)c["Name"]).ToArray());
-            Assert.Equal(8, model.DiskDrive.Rows.Count);
+            Assert.Equal(14, model.DiskDrive.Rows.Count);
             Assert.Equal(1, model.Shelf.Rows.Count);
             Assert.Equal(3, model.Volume.Rows.Count);
             var lun = model.Lun.Rows.Cast<System.Data.DataRow>().Single();

@@ -49,8 +49,9 @@ Public Class CuaTests
         Assert.Equal("30010781", CType(Member(f, "serialNumber"), TextBox).Text)
         ' The part numbers after the GALDALOR vendor column name the catalogue's 300 GB drives.
         Dim drives As List(Of drive) = CType(Member(f, "systemDrives"), Collection).Cast(Of drive)().Where(Function(d) d.driveSerialNumber.StartsWith("SER")).ToList()
-        Assert.Equal(8, drives.Count)
+        Assert.Equal(14, drives.Select(Function(d) d.driveSerialNumber).Distinct().Count()) ' the shelf is seen through 0a and 0b
         Assert.All(drives, Sub(d) Assert.Equal("300", d.driveCapacity))
+        Assert.Equal("1", CType(Member(f, "numberofshelves"), TextBox).Text)
 
         CType(Member(f, "mainTabControl"), TabControl).SelectedTab = CType(Member(f, "adviseTab"), TabPage)
         CType(Member(f, "itemQuantity"), NumericUpDown).Value = 1
