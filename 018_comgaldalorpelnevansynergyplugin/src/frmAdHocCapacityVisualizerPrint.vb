@@ -217,6 +217,7 @@ Public Class frmAdHocCapacityVisualizerPrint
             pdDiskAllocations.DefaultPageSettings = PrintPageSettings
             pdDiskAllocations.PrinterSettings = PrintPrinterSettings
             pdDiskAllocations = ppvDiskAllocations.Document
+            pdDiskAllocations.PrintController = New StandardPrintController() ' the preview control leaves its own on the document
             pdDiskAllocations.Print()
 
         Catch ex As Exception
@@ -234,6 +235,7 @@ Public Class frmAdHocCapacityVisualizerPrint
             pdCapacity.DefaultPageSettings = PrintPageSettings
             pdCapacity.PrinterSettings = PrintPrinterSettings
             pdCapacity = ppvCapacity.Document
+            pdCapacity.PrintController = New StandardPrintController() ' the preview control leaves its own on the document
             pdCapacity.Print()
         Catch ex As Exception
             MessageBox.Show("GaldaLor Synergy - Error Printing: " & ex.ToString, "GaldaLor Synergy - Error Printing")
@@ -249,6 +251,7 @@ Public Class frmAdHocCapacityVisualizerPrint
             pdCapacityAllocations.DefaultPageSettings = PrintPageSettings
             pdCapacityAllocations.PrinterSettings = PrintPrinterSettings
             pdCapacityAllocations = ppvCapacityAllocations.Document
+            pdCapacityAllocations.PrintController = New StandardPrintController() ' the preview control leaves its own on the document
             pdCapacityAllocations.Print()
         Catch ex As Exception
             MessageBox.Show("GaldaLor Synergy - Error Printing: " & ex.ToString, "GaldaLor Synergy - Error Printing")
@@ -355,6 +358,7 @@ Public Class frmAdHocCapacityVisualizerPrint
             pdEfficiency.DefaultPageSettings = PrintPageSettings
             pdEfficiency.PrinterSettings = PrintPrinterSettings
             pdEfficiency = ppvEfficiency.Document
+            pdEfficiency.PrintController = New StandardPrintController() ' the preview control leaves its own on the document
             pdEfficiency.Print()
         Catch ex As Exception
             MessageBox.Show("GaldaLor Synergy - Error Printing: " & ex.ToString, "GaldaLor Synergy - Error Printing")
