@@ -9,6 +9,8 @@
  */
 using System;
 using System.Collections.Generic;
+using System.Globalization;
+using System.Linq;
 using System.Windows.Forms;
 using System.IO;
 using System.Drawing;
@@ -59,7 +61,8 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
         public EfficiencyMainForm(SynergyPlugin plugin, MyPortfolioDataRootNode cloneFrom)
             : base(plugin, cloneFrom)
         {
-            this.EfficiencyEngine = EfficiencyEngineFactory.BuildEngine();
+            // cloneFromData has already built the engine when the form opens a saved result.
+            this.EfficiencyEngine = this.EfficiencyEngine ?? EfficiencyEngineFactory.BuildEngine();
         }
 
         /// <summary>
@@ -132,6 +135,25 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
             // currentPanel is still null here, so nothing is hidden or removed during the first
             // swap.
             ShowWelcomePanel();
+        }
+
+        /// <summary>
+        /// Opening a saved result from My Portfolio: rebuilds each use case MyPortfolioExporter
+        /// saved, of its saved type and with its saved inputs, and shows them in the workbench.
+        /// The base constructor calls this before this class's constructor body runs.
+        /// </summary>
+        protected override void cloneFromData(MyPortfolioDataRootNode data)
+        {
+            if (data == null || data.NodeType != myPlugin.getPluginId()) return;
+            EfficiencyEngine = EfficiencyEngineFactory.BuildEngine();
+            foreach (MyPortfolioNode node in data.UserSelections.Children.SelectMany(n => n.Children).Where(n => n.NodeType == "useCase"))
+            {
+                IUseCase useCase = EfficiencyEngine.UseCaseFactories.Select(f => f.MakeUseCase(null)).First(u => u.GetType().Name == node.TextData);
+                foreach (var input in PropertyMap.GetProperties(useCase, true).Zip(node.Children, (p, n) => new { p, n }).Where(i => i.p.Property.CanWrite))
+                    input.p.Property.SetValue(input.p.Object, Convert.ChangeType(input.n.TextData, input.p.Property.PropertyType, CultureInfo.InvariantCulture), null);
+                EfficiencyEngine.AddUseCase(useCase);
+            }
+            ShowWorkbenchPanel();
         }
 
         #endregion

@@ -32,6 +32,8 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
             UseCase = useCase;
             // This call is required by the Windows Form Designer.
             InitializeComponent();
+            // One column as wide as the page, so a long description wraps rather than widening the page.
+            tableLayoutPanel1.ColumnStyles.Add(new ColumnStyle(SizeType.Percent, 100F));
             labelTechDescription.Text = GetDescriptionText();
         }
 

@@ -2,7 +2,8 @@
  * Fills a portfolio tree from an engine. The root node gets a model built from every GaldaLor site
  * solution in the year-3 results, and a "Use Cases" child gets one data node per workload the
  * engine holds. PopulateRootNode sets the model first and then calls PopulateUserSelectionsNode,
- * which calls AddUseCaseDetailNodeToParent once for each use case.
+ * which calls AddUseCaseDetailNodeToParent once for each use case; each use case node holds its
+ * inputs, which EfficiencyMainForm reads back when the result is opened from My Portfolio.
  */
 using com.galdalor.pelnevan.synergy.pluginAPI;
 
@@ -41,7 +42,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 			// The icon is handed to the factory as an int, so the image's File value has to
 			// convert to Int32.
 			int iconName = System.Convert.ToInt32(SynergyImages.MyPortfolioImage.File);
-			MyPortfolioNodeFactory.Instance.createDataNode(
+			MyPortfolioNode node = MyPortfolioNodeFactory.Instance.createDataNode(
 				parent,
 				"useCase",
 				iconName,
@@ -49,6 +50,11 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 				useCase.Name,
 				useCase.GetType().Name
 				);
+			// Every input, in PropertyMap order, so that reopening the result can rebuild the use case.
+			foreach (PropertyMap input in PropertyMap.GetProperties(useCase, true)) {
+				MyPortfolioNodeFactory.Instance.createDataNode(node, "useCase.input", iconName, input.Property.Name,
+					System.Convert.ToString(input.Property.GetValue(input.Object, null), System.Globalization.CultureInfo.InvariantCulture));
+			}
 		}
 	}
 }
