@@ -6,6 +6,7 @@
  * contents; a section the server doesn't have (404) is reported and left out. Sections the ASUP's
  * own data set already holds are not fetched again unless ForceReIndex is set. Each loaded section
  * is reported through ProgressReported (as partial results); LoadCompleted carries all of them.
+ * The ASUP's partner, if it has one, is loaded the same way after it.
  */
 using System;
 using System.Collections.Generic;
@@ -52,43 +53,46 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
         public void LoadAsupSections(SectionLoadOptions sectionLoadOptions)
         {
             cancelRequested = false;
-            var asup = sectionLoadOptions.Asup;
             var results = new AsupSearchResults();
             var skip = sectionLoadOptions.SkipOptions;
             bool onlySpecified = skip == SectionSkipOptions.LoadSpecifiedSections || skip == SectionSkipOptions.LoadOnlySpecifiedSections;
-            List<string> names = onlySpecified
-                ? (sectionLoadOptions.SpecifiedSections ?? new string[0]).ToList()
-                : ListSections(asup.AsupFetchUrl);
-
-            var loaded = new HashSet<string>(asup.GetAsupSectionRows().Where(s => !s.IsContentsNull()).Select(s => s.Section));
-            var toLoad = new List<string>();
-            foreach (string name in names)
+            // The partner's sections come too: a saved ASUP is parsed with its partner.
+            foreach (var asup in new[] { sectionLoadOptions.Asup, sectionLoadOptions.Asup.PartnerAsup }.Where(a => a != null))
             {
-                if (IsSkipped(name, skip)) AddSection(results, asup.AsupIdentifier, name, null);
-                else if (sectionLoadOptions.ForceReIndex || !loaded.Contains(name)) toLoad.Add(name);
-            }
+                List<string> names = onlySpecified
+                    ? (sectionLoadOptions.SpecifiedSections ?? new string[0]).ToList()
+                    : ListSections(asup.AsupFetchUrl);
 
-            int done = 0;
-            foreach (string name in toLoad)
-            {
-                if (CancellationPending) break;
-                var partial = new AsupSearchResults();
-                string message;
-                try
+                var loaded = new HashSet<string>(asup.GetAsupSectionRows().Where(s => !s.IsContentsNull()).Select(s => s.Section));
+                var toLoad = new List<string>();
+                foreach (string name in names)
                 {
-                    string text = StringDownloader.DownloadString(asup.AsupFetchUrl + name);
-                    AddSection(results, asup.AsupIdentifier, name, text);
-                    AddSection(partial, asup.AsupIdentifier, name, text);
-                    message = string.Format("Loaded {0} of {1}", name, asup.AsupIdentifier);
+                    if (IsSkipped(name, skip)) AddSection(results, asup.AsupIdentifier, name, null);
+                    else if (sectionLoadOptions.ForceReIndex || !loaded.Contains(name)) toLoad.Add(name);
                 }
-                catch (WebException e)
+
+                int done = 0;
+                foreach (string name in toLoad)
                 {
-                    var response = e.Response as HttpWebResponse;
-                    if (response == null || response.StatusCode != HttpStatusCode.NotFound) throw;
-                    message = string.Format("{0} has no section {1}", asup.AsupIdentifier, name);
+                    if (CancellationPending) break;
+                    var partial = new AsupSearchResults();
+                    string message;
+                    try
+                    {
+                        string text = StringDownloader.DownloadString(asup.AsupFetchUrl + name);
+                        AddSection(results, asup.AsupIdentifier, name, text);
+                        AddSection(partial, asup.AsupIdentifier, name, text);
+                        message = string.Format("Loaded {0} of {1}", name, asup.AsupIdentifier);
+                    }
+                    catch (WebException e)
+                    {
+                        var response = e.Response as HttpWebResponse;
+                        if (response == null || response.StatusCode != HttpStatusCode.NotFound) throw;
+                        message = string.Format("{0} has no section {1}", asup.AsupIdentifier, name);
+                    }
+                    done++;
+                    OnProgressReport(new ProgressReportedEventArgs(message, 0, done, toLoad.Count, partial));
                 }
-                done++;
-                OnProgressReport(new ProgressReportedEventArgs(message, 0, done, toLoad.Count, partial));
             }
 
             OnCompletionReport(new LoadCompletedEventArgs(CancellationPending ? "Load cancelled." : "Load complete.", results));

@@ -115,7 +115,9 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
         /// </summary>
         private void ImportRowsCorrespondingToAsup( AsupSearchResults.FoundAsupRow selectedAsup )
         {
-            results.SearchQuery.ImportRow(selectedAsup.FoundSystemRow.QueryRow);
+            // An ASUP and its partner come from the same query; its row is made once (ImportRow
+            // twice would give two rows of one unique query string, and the saved copy would not load).
+            results.SearchQuery.FindOrCreateSearchQueryRow(selectedAsup.FoundSystemRow.QueryRow.QueryString);
             results.FoundSystem.ImportRow(selectedAsup.FoundSystemRow);
             results.FoundAsup.ImportRow(selectedAsup);
 
