@@ -185,6 +185,7 @@ namespace CsTests
             var selections = MyPortfolioNodeFactory.Instance.createDataNode(null);
             new MyPortfolioExporter(engine).PopulateUserSelectionsNode(selections);
             Assert.Contains("Orders", selections.toXML());
+            Assert.Contains("DataSize_TiB", selections.toXML());
             var builder = new GaldaLorModelBuilder();
             foreach (GaldaLorSiteSolution site in engine.GetResultsForYearForGaldaLor(3).SiteHardwareForAllSites)
                 builder.AddSolution(site.GaldaLorSolutionDetails);
