@@ -11,6 +11,10 @@ using com.galdalor.pelnevan.synergy.pluginAPI;
 using com.galdalor.pelnevan.synergy.plugins.importer;
 using Xunit;
 
+// Form tests pump the one Windows Forms message queue Mono has; run in parallel, one test's
+// DoEvents takes another's messages (EfficiencyTests' wizard), so the test classes run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace CsTests
 {
     // ASUP Viewer (013): an ASUP found on the local server is imported with its partner, its sections
@@ -80,7 +84,7 @@ namespace CsTests
                 using (var gz = new System.IO.Compression.GZipStream(new MemoryStream(DataSetCompressor.SerializeAndCompress(results)), System.IO.Compression.CompressionMode.Decompress))
                     copy.ReadXml(gz);
                 Assert.Equal(30, copy.AsupSection.Count);
-                form.Close();
+                form.Dispose();
             }
             finally
             {
