@@ -298,10 +298,12 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
             MessageBox.Show(strMessage, strTitle, MessageBoxButtons.OK, MessageBoxIcon.Error);
 
             // The support site is opened only when BootCommon reports that development mode is
-            // off.
+            // off. Where no program opens web addresses (Mono without one) the start throws, and
+            // that must not raise this report again.
             if (!BootCommon.Instance.getDevelopmentMode())
             {
-                Process.Start("https://helpdesk.example/");
+                try { Process.Start("https://helpdesk.example/"); }
+                catch (System.ComponentModel.Win32Exception) { }
             }
         }
 
