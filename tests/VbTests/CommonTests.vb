@@ -113,29 +113,15 @@ Public Class CommonTests
 
     <Fact>
     Public Sub ContextIsExternalWhenOnlyThePublicSiteAnswers()
-        Dim nPort As Integer = New Random().Next(30000, 40000)
-        Dim listener As New Net.HttpListener
-        listener.Prefixes.Add(String.Format("http://*:{0}/", nPort))
-        listener.Start()
-        Dim server = Threading.Tasks.Task.Run(Sub()
-                                                   For i As Integer = 1 To 2
-                                                       Dim ctx As Net.HttpListenerContext = listener.GetContext()
-                                                       Dim bPublic As Boolean = ctx.Request.Url.Host = "synergy.vendor.example"
-                                                       ctx.Response.StatusCode = If(bPublic, 200, 404)
-                                                       Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("<SynergyVersion />")
-                                                       ctx.Response.OutputStream.Write(reply, 0, reply.Length)
-                                                       ctx.Response.Close()
-                                                   Next
-                                               End Sub)
-        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", nPort), True)
-        Try
-            Assert.Equal(LoginUtil.LoginContext.EXTERNAL, CType(LoginUtil.Instance, LoginUtil).detectContext())
-            Assert.Equal("External, not signed in", LoginUtil.Instance.ContextString)
-        Finally
-            Net.WebRequest.DefaultWebProxy = oldProxy
-            listener.Stop()
-        End Try
+        WithProxyServer(Sub(ctx)
+                            ctx.Response.StatusCode = If(ctx.Request.Url.Host = "synergy.vendor.example", 200, 404)
+                            Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("<SynergyVersion />")
+                            ctx.Response.OutputStream.Write(reply, 0, reply.Length)
+                        End Sub,
+                        Sub()
+                            Assert.Equal(LoginUtil.LoginContext.EXTERNAL, CType(LoginUtil.Instance, LoginUtil).detectContext())
+                            Assert.Equal("External, not signed in", LoginUtil.Instance.ContextString)
+                        End Sub)
     End Sub
 
     ' Sign-in posts the form over https through the proxy's tunnel, checking the certificate (trusted
@@ -192,31 +178,22 @@ Public Class CommonTests
     ' Environments Library proxy and reads the publish status from its answer.
     <Fact>
     Public Sub PublishPostsTheSolutionAndReadsItsStatus()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start() : Dim iPort As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port : probe.Stop()
-        Dim listener As New Net.HttpListener
-        listener.Prefixes.Add(String.Format("http://*:{0}/", iPort))
-        listener.Start()
         Dim strPosted As String = Nothing
-        Dim server = Threading.Tasks.Task.Run(Sub()
-                                                   Dim c As Net.HttpListenerContext = listener.GetContext()
-                                                   strPosted = c.Request.Url.Host & c.Request.Url.PathAndQuery & " " & New StreamReader(c.Request.InputStream).ReadToEnd()
-                                                   Dim body() As Byte = Text.Encoding.UTF8.GetBytes("<Response><Data><Service name=""publish"" status=""SUCCESS""/></Data></Response>")
-                                                   c.Response.OutputStream.Write(body, 0, body.Length)
-                                                   c.Response.Close()
-                                               End Sub)
         Dim session As Reflection.FieldInfo = GetType(LoginUtil).GetField("ckSessionCookie", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         session.SetValue(LoginUtil.Instance, New Net.Cookie("ObSSOCookie", "s1", "/", ".vendor.example"))
-        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", iPort), True)
         Try
-            Dim pr As EnvLibUtil.PublishResponse = CType(EnvLibUtil.Instance, EnvLibUtil).publish("<Solution/>")
-            Assert.Equal("elproxy.example/willows/elproxy?service=publish data=%3cSolution%2f%3e", strPosted)
-            Assert.True(pr.bEnvLibReturnStatus)
+            WithProxyServer(Sub(c)
+                                strPosted = c.Request.Url.Host & c.Request.Url.PathAndQuery & " " & New StreamReader(c.Request.InputStream).ReadToEnd()
+                                Dim body() As Byte = Text.Encoding.UTF8.GetBytes("<Response><Data><Service name=""publish"" status=""SUCCESS""/></Data></Response>")
+                                c.Response.OutputStream.Write(body, 0, body.Length)
+                            End Sub,
+                            Sub()
+                                Dim pr As EnvLibUtil.PublishResponse = CType(EnvLibUtil.Instance, EnvLibUtil).publish("<Solution/>")
+                                Assert.Equal("elproxy.example/willows/elproxy?service=publish data=%3cSolution%2f%3e", strPosted)
+                                Assert.True(pr.bEnvLibReturnStatus)
+                            End Sub)
         Finally
-            Net.WebRequest.DefaultWebProxy = oldProxy
             session.SetValue(LoginUtil.Instance, Nothing)
-            listener.Stop()
         End Try
     End Sub
 End Class

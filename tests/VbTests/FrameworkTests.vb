@@ -132,33 +132,22 @@ Public Class FrameworkTests
     ' The message of the day reads the served list; Back and Next step through its messages.
     <Fact>
     Public Sub MessageOfTheDayStepsThroughTheServedMessages()
-        Dim nPort As Integer = New Random().Next(30000, 40000)
-        Dim listener As New Net.HttpListener
-        listener.Prefixes.Add(String.Format("http://*:{0}/", nPort))
-        listener.Start()
-        Dim server = Threading.Tasks.Task.Run(Sub()
-                                                   Dim ctx As Net.HttpListenerContext = listener.GetContext()
-                                                   Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("<MessageOfTheDay><Message><ID>1</ID><MustAcknowledge>No</MustAcknowledge><URL>http://synergy.example/1.html</URL></Message>" &
-                                                       "<Message><ID>2</ID><MustAcknowledge>No</MustAcknowledge><URL>http://synergy.example/2.html</URL></Message></MessageOfTheDay>")
-                                                   ctx.Response.OutputStream.Write(reply, 0, reply.Length)
-                                                   ctx.Response.Close()
-                                               End Sub)
-        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", nPort), True)
-        Try
-            Using f As New frmMessageOfTheDay
-                Assert.True(f.NewMessages)
-                f.Show()
-                Dim back As Button = f.Controls.Find("cmdBtnPrevious", True)(0), nextButton As Button = f.Controls.Find("cmdBtnNext", True)(0)
-                Assert.False(back.Enabled)
-                Assert.Equal("More non-required messages exist.", f.Controls.Find("lblInstructions", True)(0).Text)
-                nextButton.PerformClick()
-                Assert.True(back.Enabled)
-                Assert.False(nextButton.Enabled)
-            End Using
-        Finally
-            Net.WebRequest.DefaultWebProxy = oldProxy
-            listener.Stop()
-        End Try
+        WithProxyServer(Sub(ctx)
+                            Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("<MessageOfTheDay><Message><ID>1</ID><MustAcknowledge>No</MustAcknowledge><URL>http://synergy.example/1.html</URL></Message>" &
+                                "<Message><ID>2</ID><MustAcknowledge>No</MustAcknowledge><URL>http://synergy.example/2.html</URL></Message></MessageOfTheDay>")
+                            ctx.Response.OutputStream.Write(reply, 0, reply.Length)
+                        End Sub,
+                        Sub()
+                            Using f As New frmMessageOfTheDay
+                                Assert.True(f.NewMessages)
+                                f.Show()
+                                Dim back As Button = f.Controls.Find("cmdBtnPrevious", True)(0), nextButton As Button = f.Controls.Find("cmdBtnNext", True)(0)
+                                Assert.False(back.Enabled)
+                                Assert.Equal("More non-required messages exist.", f.Controls.Find("lblInstructions", True)(0).Text)
+                                nextButton.PerformClick()
+                                Assert.True(back.Enabled)
+                                Assert.False(nextButton.Enabled)
+                            End Using
+                        End Sub)
     End Sub
 End Class

@@ -49,26 +49,15 @@ Public Class LicensingTests
         LicenseManager.initLicensing(CoreGuid)
         Dim lm As LicenseManager = LicenseManager.getInstance()
         lm.addProduct("9", "Plugin T", New Version(2, 6), "k", "{" & Guid.NewGuid().ToString() & "}", "9:1:T")
-        Dim nPort As Integer = New Random().Next(30000, 40000)
-        Dim listener As New Net.HttpListener
-        listener.Prefixes.Add(String.Format("http://*:{0}/", nPort))
-        listener.Start()
         Dim strAsked As String = Nothing
-        Dim server = Threading.Tasks.Task.Run(Sub()
-                                                   Dim ctx As Net.HttpListenerContext = listener.GetContext()
-                                                   strAsked = ctx.Request.Url.ToString()
-                                                   ctx.Response.StatusCode = 403
-                                                   ctx.Response.Close()
-                                               End Sub)
-        Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", nPort), True)
-        Try
-            Assert.Contains("(403)", lm.SendLicenseKeyRequest("Plugin T", "T"))
-            Assert.Contains("/GetActivationKey?is_productid=9&", strAsked)
-            Assert.Empty(lm.getLicenses())
-        Finally
-            Net.WebRequest.DefaultWebProxy = oldProxy
-            listener.Stop()
-        End Try
+        WithProxyServer(Sub(ctx)
+                            strAsked = ctx.Request.Url.ToString()
+                            ctx.Response.StatusCode = 403
+                        End Sub,
+                        Sub()
+                            Assert.Contains("(403)", lm.SendLicenseKeyRequest("Plugin T", "T"))
+                            Assert.Contains("/GetActivationKey?is_productid=9&", strAsked)
+                            Assert.Empty(lm.getLicenses())
+                        End Sub)
     End Sub
 End Class
