@@ -40,6 +40,7 @@ Public Class frmSplashScreen
 
     Private Sub frmSplashScreen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Click, tmrClose.Tick
         tmrClose.Stop()
-        Me.Close()
+        ' Dispose, not Close: Mono ignores Close while a start-up box (modal) keeps the splash disabled.
+        Me.Dispose()
     End Sub
 End Class

@@ -43,6 +43,18 @@ Public Class FrameworkTests
         fw.shutdown(Nothing, EventArgs.Empty)
     End Sub
 
+    ' The splash closes after its 3 s also while a start-up box (answered here after 4 s) holds the message loop.
+    <Fact>
+    Public Sub Start_SplashClosesByItselfUnderAStartupBox()
+        Call New SynergyFramework().onInitialize(New ReadOnlyCollection(Of String)(New String() {"-nodev"}))
+        Dim splash As Form = Application.OpenForms.OfType(Of frmSplashScreen)().Last()
+        Dim t As Timer = AnswerDialogs(DialogResult.OK, New List(Of String))
+        t.Interval = 4000
+        MessageBox.Show("The file associations for Synergy files have been changed by another program.")
+        t.Stop()
+        Assert.True(splash.IsDisposed)
+    End Sub
+
     <Fact>
     Public Sub Options_SaveWritesSettingsFile_AndMissingKeyIsAsked()
         Dim asked As New List(Of String)
