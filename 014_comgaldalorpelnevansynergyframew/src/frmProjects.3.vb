@@ -232,7 +232,6 @@ Partial Public Class frmProjects
             If Me.m_CutCopyNode = 2 Then
                 mpOldNode = CType(MyPortfolioNodeFactory.Instance.cloneNode(mpOldNode), com.galdalor.pelnevan.synergy.pluginAPI.MyPortfolioNode)
                 generateNewNodeIds(mpOldNode, True, True, True)
-                mpOldNode.Parent = mpNewParent
                 bAddNewNode = True
             End If
 

@@ -79,11 +79,35 @@ Public Class FrameworkTests
         Dim asked As New List(Of String)
         Dim t As Timer = AnswerDialogs(DialogResult.Yes, asked)
         Dim path As String = TempClv("portfolio")
+        ' My Projects holds a solution with an authoritative Capacity Wizard result, Modeling a second one.
+        Dim pf As MyPortfolioRoot = MyPortfolioNodeFactory.Instance.createNewPortfolio()
+        For Each parent As MyPortfolioNode In {MyPortfolioNodeFactory.Instance.createSolutionNode(pf.Children(0)), pf.Children(2)}
+            Dim result As MyPortfolioDataRootNode = MyPortfolioNodeFactory.Instance.createDataRootNode(New com.galdalor.pelnevan.synergy.plugins.capacityWizard.CapacityWizardPlugin())
+            result.Parent = parent
+            result.Authoritative = True
+        Next
+        modXmlUtil.Save_Zipped_XML(path, pf.toXML(""))
         Dim frm As frmProjects = frmProjects.Instance
         frm.Tag = path
         frm.Show()
         Dim root As MyPortfolioRoot = frm.GetMyPortfolioRootNode()
         Assert.Equal(3, root.Children.Count)
+
+        ' Copy of the Modeling result pasted into the solution: asked once, Cancel attaches nothing.
+        Dim tv As TreeView = frm.Controls.Find("tvProjects", True)(0)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim onNode = Sub(handler As String, node As MyPortfolioNode)
+                         tv.SelectedNode = GetType(frmProjects).GetMethod("findTreeNode", flags).Invoke(frm, New Object() {node, tv.Nodes(0)})
+                         GetType(frmProjects).GetMethod(handler, flags).Invoke(frm, New Object() {Nothing, EventArgs.Empty})
+                     End Sub
+        onNode("handleContextMenuCopyNode", root.Children(2).Children.OfType(Of MyPortfolioDataRootNode)().Single())
+        t.Stop()
+        Dim pasteAsked As New List(Of String)
+        Dim cancel As Timer = AnswerDialogs(DialogResult.Cancel, pasteAsked)
+        onNode("handleContextMenuPasteNode", root.Children(0).Children.OfType(Of MyPortfolioSolution)().Single())
+        cancel.Stop()
+        t.Start()
+        Assert.Equal(New String() {"frmSelectAuthoritativeData"}, pasteAsked)
         Dim folder As New MyPortfolioFolder(root.Children(0), False)
         folder.Label = "Customer A"
         frm.saveMyPortfolio()
@@ -102,6 +126,7 @@ Public Class FrameworkTests
 
         Dim reloaded As MyPortfolioRoot = MyPortfolioNodeFactory.Instance.createFromXmlDocument(path)
         Assert.Contains(reloaded.Children(0).Children.Cast(Of MyPortfolioNode)(), Function(n) n.Label = "Customer A")
+        Assert.Single(reloaded.Children(0).Children.OfType(Of MyPortfolioSolution)().Single().Children.OfType(Of MyPortfolioDataRootNode)())
         Dim modeling As MyPortfolioNode = reloaded.Children.Cast(Of MyPortfolioNode)().First(Function(n) n.Label = "Modeling")
         Assert.Contains(modeling.Children.Cast(Of MyPortfolioNode)(), Function(n) TypeOf n Is MyPortfolioSolution AndAlso n.Label = "Imported solution")
     End Sub
