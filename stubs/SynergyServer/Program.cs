@@ -9,11 +9,16 @@
 // The port takes proxy requests: plain ones go on to the HttpListener (on the next port) as they
 // came; a CONNECT (an https address) is answered, its TLS ended here with SynergyServer.pfx (the
 // certificate the README's start step makes and trusts), and the request inside goes on the same way.
-// Sign-in knows the users in <folder>/users.txt ("name password" a line): their login is answered
-// with a redirect carrying an ObSSOCookie session; every other login as a refused one (no session).
+// Sign-in knows the users in <folder>/users.txt ("name password" a line, then the user's environment
+// as tab-separated "HTTP_KEY: value" fields): their login is answered with a redirect carrying an
+// ObSSOCookie session, which is remembered with its user; every other login as a refused one (no
+// session). The environment dump (envdump.cgi) answers a session's user's fields a line each and
+// refuses a request without a known session.
 using System;
+using System.Collections.Generic;
 using System.IO;
 using System.IO.Compression;
+using System.Linq;
 using System.Net;
 using System.Net.Security;
 using System.Net.Sockets;
@@ -35,6 +40,7 @@ namespace SynergyServer
         static string keys = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "keys");
         static Encoding Latin1 = Encoding.GetEncoding("iso-8859-1");
         static string pfx = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SynergyServer.pfx");
+        static Dictionary<string, string> sessions = new Dictionary<string, string>();
 
         public static void Main(string[] args)
         {
@@ -91,9 +97,23 @@ namespace SynergyServer
             if (host.StartsWith("login"))
             {
                 var form = HttpUtility.ParseQueryString(Body(context));
-                if (Array.IndexOf(File.ReadAllLines(Path.Combine(root, "users.txt")), form["user"] + " " + form["password"]) >= 0)
-                    context.Response.AppendCookie(new Cookie("ObSSOCookie", Guid.NewGuid().ToString("N"), "/", ".vendor.example"));
+                string user = Array.Find(File.ReadAllLines(Path.Combine(root, "users.txt")), line => line.Split('\t')[0] == form["user"] + " " + form["password"]);
+                if (user != null)
+                {
+                    string session = Guid.NewGuid().ToString("N");
+                    sessions[session] = user;
+                    context.Response.AppendCookie(new Cookie("ObSSOCookie", session, "/", ".vendor.example"));
+                }
                 context.Response.Redirect($"https://{host}/");
+                return;
+            }
+            if (path.EndsWith("envdump.cgi"))
+            {
+                string user;
+                if (context.Request.Cookies["ObSSOCookie"] == null || !sessions.TryGetValue(context.Request.Cookies["ObSSOCookie"].Value, out user))
+                    Send(context, 403, "text/plain", Encoding.UTF8.GetBytes("The environment dump needs a signed-in session."));
+                else
+                    Send(context, 200, "text/plain", Encoding.UTF8.GetBytes(string.Join("\n", user.Split('\t').Skip(1)) + "\n"));
                 return;
             }
             if (path.EndsWith("PostMetrics.ashx"))

@@ -126,7 +126,8 @@ Public Class CommonTests
 
     ' Sign-in posts the form over https through the proxy's tunnel, checking the certificate (trusted
     ' here the way the README's start step does, in a store of its own); a redirect without a session
-    ' cookie is a wrong password, and no session is kept.
+    ' cookie is a wrong password, and no session is kept. With a session the user's type is read from
+    ' the environment dump asked for with that session.
     <Fact>
     Public Sub LoginRedirectedWithoutASessionIsAWrongPassword()
         Dim strDir As String = Path.Combine(Path.GetTempPath(), "login" & Guid.NewGuid().ToString("N"))
@@ -147,18 +148,26 @@ Public Class CommonTests
                        End Function
         Dim write = Sub(s As Stream, strText As String) s.Write(Text.Encoding.ASCII.GetBytes(strText), 0, strText.Length)
         Dim server = Threading.Tasks.Task.Run(Sub()
-                                                   Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient()
-                                                       Assert.StartsWith("CONNECT login.vendor.example:443", readHead(client.GetStream()))
-                                                       write(client.GetStream(), "HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
-                                                       Dim tls As New Net.Security.SslStream(client.GetStream())
-                                                       tls.AuthenticateAsServer(New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(strDir, "c.pfx"), ""))
-                                                       Dim strHead As String = readHead(tls)
-                                                       If strHead.Contains("100-continue") Then write(tls, "HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
-                                                       Dim body(CInt(Text.RegularExpressions.Regex.Match(strHead, "Content-Length: (\d+)").Groups(1).Value) - 1) As Byte
-                                                       For i As Integer = 0 To body.Length - 1 : body(i) = CByte(tls.ReadByte()) : Next
-                                                       strPosted = strHead.Split(" "c)(1) & " " & Text.Encoding.ASCII.GetString(body)
-                                                       write(tls, "HTTP/1.1 302 Found" & vbCrLf & "Location: https://login.vendor.example/" & vbCrLf & "Content-Length: 0" & vbCrLf & vbCrLf)
-                                                   End Using
+                                                   Do
+                                                       Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient()
+                                                           Dim strConnect As String = readHead(client.GetStream())
+                                                           write(client.GetStream(), "HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                                                           Dim tls As New Net.Security.SslStream(client.GetStream())
+                                                           tls.AuthenticateAsServer(New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(strDir, "c.pfx"), ""))
+                                                           Dim strHead As String = readHead(tls)
+                                                           If strConnect.StartsWith("CONNECT support.vendor.example:443") Then
+                                                               Dim strEnv As String = If(strHead.Contains("ObSSOCookie=s1"), "HTTP_SM_USERDN: uid=jdoe,ou=external,o=vendor.example" & vbLf & "HTTP_CRMCUSTOMERTYPE: End User" & vbLf, "")
+                                                               write(tls, "HTTP/1.1 200 OK" & vbCrLf & "Content-Length: " & strEnv.Length & vbCrLf & vbCrLf & strEnv)
+                                                               Continue Do
+                                                           End If
+                                                           If strHead.Contains("100-continue") Then write(tls, "HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
+                                                           Dim body(CInt(Text.RegularExpressions.Regex.Match(strHead, "Content-Length: (\d+)").Groups(1).Value) - 1) As Byte
+                                                           For i As Integer = 0 To body.Length - 1 : body(i) = CByte(tls.ReadByte()) : Next
+                                                           strPosted = strHead.Split(" "c)(1) & " " & Text.Encoding.ASCII.GetString(body)
+                                                           Dim strSession As String = If(strPosted.Contains("password=secret"), "Set-Cookie: ObSSOCookie=s1; path=/; domain=.vendor.example" & vbCrLf, "")
+                                                           write(tls, "HTTP/1.1 302 Found" & vbCrLf & strSession & "Location: https://login.vendor.example/" & vbCrLf & "Content-Length: 0" & vbCrLf & vbCrLf)
+                                                       End Using
+                                                   Loop
                                                End Sub)
         Dim oldProxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy(String.Format("http://127.0.0.1:{0}/", CType(listener.LocalEndpoint, Net.IPEndPoint).Port), True)
@@ -166,7 +175,11 @@ Public Class CommonTests
             Assert.Equal(LoginUtil.LoginResult.INVALID_PASSWORD, CType(LoginUtil.Instance, LoginUtil).login("jdoe", "p&w"))
             Assert.Equal("/galdalor_action.html user=jdoe&password=p%26w&action=login&postpreservationdata=", strPosted)
             Assert.False(LoginUtil.Instance.Authenticated)
+            Assert.Equal(LoginUtil.LoginResult.SUCCESS, CType(LoginUtil.Instance, LoginUtil).login("jdoe", "secret"))
+            GetType(LoginUtil).GetMethod("getEnvDumpAndUserType", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(LoginUtil.Instance, {False})
+            Assert.Equal(LoginUtil.UserType.CUSTOMER, LoginUtil.Instance.Type)
         Finally
+            GetType(LoginUtil).GetField("ckSessionCookie", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(LoginUtil.Instance, Nothing)
             Net.WebRequest.DefaultWebProxy = oldProxy
             Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", oldConfig)
             listener.Stop()
