@@ -122,6 +122,8 @@ Partial Public Class frmAddContainerWithDisk
         gcLinearDrivesPerRAIDGroup.LinearGauges.Item("Default").Pointers.Item("Default").Interactive = True
         gcLinearDrivesPerRAIDGroup.LinearGauges.Item("Default").Pointers.Item("Default").SnappingEnabled = True
         gcLinearDrivesPerRAIDGroup.LinearGauges.Item("Default").Pointers.Item("Default").SnappingInterval = 1
+        cbRAIDType.Items.AddRange(New String() {"RAID-4", "RAID-DP"})
+        cbRAIDType.Text = "RAID-DP"
 
 
         ' The FS reserve readout is fixed at 10 here, and the tooltip text is built from that

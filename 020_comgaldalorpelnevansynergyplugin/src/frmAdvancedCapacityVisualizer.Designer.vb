@@ -1930,6 +1930,7 @@ Partial Class frmAdvancedCapacityVisualizer
         '
         'mnuSpecificFlexVolLUNProvisioning
         '
+        Me.mnuSpecificFlexVolLUNProvisioning.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSpecificFlexVolLUNProvisioningAddLUN})
         Me.mnuSpecificFlexVolLUNProvisioning.Image = CType(resources.GetObject("mnuSpecificFlexVolLUNProvisioning.Image"), System.Drawing.Image)
         Me.mnuSpecificFlexVolLUNProvisioning.Name = "mnuSpecificFlexVolLUNProvisioning"
         Me.mnuSpecificFlexVolLUNProvisioning.Size = New System.Drawing.Size(191, 24)

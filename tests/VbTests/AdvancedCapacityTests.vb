@@ -1,6 +1,6 @@
 Imports com.galdalor.pelnevan.synergy.plugins.advancedCapacityVisualizer
 
-' 020: a platform, a Fibre Channel disk pool, an aggregate built from it and a FlexVol in it, through the form's dialogs and menus.
+' 020: a platform, a Fibre Channel disk pool, a RAID-DP aggregate built from it, a FlexVol in it and a LUN in the FlexVol, through the form's dialogs and menus.
 Public Class AdvancedCapacityTests
 
     Private Shared Function Texts(nodes As TreeNodeCollection) As List(Of String)
@@ -26,10 +26,13 @@ Public Class AdvancedCapacityTests
             Dim tv As TreeView = C(f, "tvAdvancedCapacityVisualizer")
             Assert.Contains("Hot Spares: 14", Texts(tv.Nodes))
 
+            ' RAID-DP is the RAID type chosen at first: one group of 10 disks has two parity disks.
+            Dim parity As Double
             WhenShown(Of frmAddContainerWithDisk)(Sub(d)
                                                       CType(C(d, "lbAvailableDisk"), ListBox).SelectedIndex = 0
                                                       CType(C(d, "gcDiskQuantity"), Dundas.Gauges.WinControl.GaugeContainer).NumericIndicators("Indicator1").Value = 10
                                                       Click(C(d, "clAllocate"))
+                                                      parity = CType(C(d, "gcTotalParityDrives"), Dundas.Gauges.WinControl.GaugeContainer).NumericIndicators("Indicator1").Value
                                                       CType(C(d, "tbContainerName"), TextBox).Text = "aggr1"
                                                       Click(C(d, "btOK"))
                                                   End Sub)
@@ -37,6 +40,8 @@ Public Class AdvancedCapacityTests
             Dim all = Texts(tv.Nodes)
             Assert.Contains("aggr1", all)
             Assert.Contains("Hot Spares: 4", all)
+            Assert.Equal(2.0, parity)
+            Assert.Contains("RAID: RAID-DP", all)
 
             ' Right-click on the aggregate opens its menu; its Add FlexVol puts a FlexVol (no disks) under it.
             tv.Nodes.Find("aggr1", True)(0).EnsureVisible()
@@ -50,6 +55,21 @@ Public Class AdvancedCapacityTests
                                           End Sub)
             CType(C(f, "mnuSpecificAggregateFlexibleProvisioningAddFlexVol"), ToolStripMenuItem).PerformClick()
             Assert.Equal("flex1", tv.Nodes.Find("aggr1", True)(0).LastNode.Text)
+
+            ' The FlexVol's menu: LUN Provisioning opens a submenu whose Add LUN puts a LUN under the FlexVol.
+            tv.Nodes.Find("flex1", True)(0).EnsureVisible()
+            b = tv.Nodes.Find("flex1", True)(0).Bounds
+            CallPrivate(f, "tvAdvancedCapacityVisualizer_MouseDown", tv, New MouseEventArgs(MouseButtons.Right, 1, b.X + 2, b.Y + 2, 0))
+            CType(C(f, "mnuSpecificFlexVolLUNProvisioning"), ToolStripMenuItem).ShowDropDown()
+            Dim addLUN As ToolStripMenuItem = C(f, "mnuSpecificFlexVolLUNProvisioningAddLUN")
+            Assert.True(addLUN.Visible)
+            WhenShown(Of frmAddContainer)(Sub(d)
+                                              CType(C(d, "tbContainerName"), TextBox).Text = "lun1"
+                                              CType(C(d, "cbParentContainer"), ComboBox).SelectedIndex = 0
+                                              Click(C(d, "btOK"))
+                                          End Sub)
+            addLUN.PerformClick()
+            Assert.Equal("lun1", tv.Nodes.Find("flex1", True)(0).LastNode.Text)
 
             tv.SelectedNode = tv.Nodes.Find("aggr1", True)(0)
             CallPrivate(f, "DeleteContainer")
