@@ -604,40 +604,40 @@ Partial Public Class frmSnapCalcWizard
     ''' These handlers each pass a single input change into a full Recalculate. Recalculate rereads
     ''' every input, so none of them needs to know which value changed.
     ''' </summary>
-    Private Sub nudLinkUtilization_ValueChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub nudLinkUtilization_ValueChanged(sender As System.Object, e As System.EventArgs) Handles nudAvailableBandwidthPercent.ValueChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub nudStep3BandwidthMBpsec_ValueChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub nudStep3BandwidthMBpsec_ValueChanged(sender As System.Object, e As System.EventArgs) Handles nudConvertedMBps.ValueChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub rbSnapVault2MB_CheckedChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub rbSnapVault2MB_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbWindowSize2MB.CheckedChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub rbSnapMirror7MB_CheckedChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub rbSnapMirror7MB_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbWindowSize7MB.CheckedChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub rbSnapMirror14MB_CheckedChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub rbSnapMirror14MB_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbWindowSize14MB.CheckedChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub rbCustomWindowSize_CheckedChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub rbCustomWindowSize_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbWindowSizeCustom.CheckedChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub nudTCPWindowSizeBytes_ValueChanged(sender As Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub nudTCPWindowSizeBytes_ValueChanged(sender As Object, e As System.EventArgs) Handles nudWindowSizeBytes.ValueChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub nudNetworkLatency_ValueChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub nudNetworkLatency_ValueChanged(sender As System.Object, e As System.EventArgs) Handles nudNetworkLatencymsec.ValueChanged
+        If initComplete Then Recalculate()
     End Sub
 
-    Private Sub nudPacketLoss_ValueChanged(sender As System.Object, e As System.EventArgs)
-        Recalculate()
+    Private Sub nudPacketLoss_ValueChanged(sender As System.Object, e As System.EventArgs) Handles nudPacketLossPercent.ValueChanged
+        If initComplete Then Recalculate()
     End Sub
 
     ''' <summary>

@@ -191,8 +191,9 @@ Partial Public Class frmSnapCalcWizard
                     End If
                 Case "nodeNetworkAvailableBandwidth" : nudAvailableBandwidthPercent.Value = CDec(v.Split(" "c)(0))
                 Case "nodeWindowSizeMode"
-                    rbWindowSize2MB.Checked = (v = "2MB") : rbWindowSize7MB.Checked = (v = "7MB")
-                    rbWindowSize14MB.Checked = (v = "14MB") : rbWindowSizeCustom.Checked = (v = "Custom")
+                    ' Only the saved choice is checked: unchecking the others first would leave none, and the
+                    ' window size 0 that Recalculate then reads divides by zero.
+                    CType(gbStep4.Controls("rbWindowSize" & v), RadioButton).Checked = True
                 Case "nodeNetworkWindowSize" : nudWindowSizeBytes.Value = CDec(v)
                 Case "nodeNetworkLatency" : nudNetworkLatencymsec.Value = CDec(v)
                 Case "nodeNetworkPacketloss" : nudPacketLossPercent.Value = CDec(v)

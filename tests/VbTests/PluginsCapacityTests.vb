@@ -199,7 +199,8 @@ Public Class SnapCalcWizardTests
             f.Show()
             C(f, "rbCustomBandwidthType").Checked = True
             C(f, "nudStartingBandwidthMbps").Value = 100D      ' 12.5 MB/s
-            C(f, "rbWindowSize2MB").Checked = True             ' 2 MB over 10 ms: 199.48 MB/s
+            C(f, "rbWindowSize7MB").Checked = True             ' 7 MB over 10 ms: 698.1632 MB/s, read at once
+            Assert.Equal(698.1632D, C(f, "nudLatencyMBps").Value)
             C(f, "nudDatasetSize").Value = 10D                 ' 10 GB = 10240 MB
             For i = 1 To 6 : Click(C(f, "clNextStep")) : Next
             Dim t = Function(g As String) CDbl(C(f, g).NumericIndicators("Indicator1").Value)
