@@ -275,6 +275,9 @@ Public Class SdsOutputTests
         Using s = File.Create(answered)
             wb.Write(s)
         End Using
+        ' Mono's file dialog starts in the folder it last used; one since deleted (another checkout's) sends it to a
+        ' Desktop folder that may not exist, behind a message box.
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("SetValue").Invoke(Nothing, {"FileDialog", "LastFolder", Path.GetTempPath()})
         Dim import = GetType(Plugin_RDS_Questionaire.frmStart).Assembly.GetType("Plugin_RDS_Questionaire.ReadQuestionaire").GetMethod("ImportQuestionaire", BindingFlags.NonPublic Or BindingFlags.Static)
         Dim seen = WithDialogs(Sub() import.Invoke(Nothing, {project}),
                                Sub(d)
