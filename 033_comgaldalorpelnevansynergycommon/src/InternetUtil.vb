@@ -123,6 +123,8 @@ Public Class InternetUtil
             response = CType(Instance.getHttpWebResponse(request), HttpWebResponse)
             Dim sr As StreamReader = New StreamReader(response.GetResponseStream)
             strResponse = sr.ReadToEnd()
+            ' Mono holds the connection of a response whose stream stays open, so a third request to a host would wait forever.
+            sr.Close()
         End If
         Return response
     End Function
@@ -160,6 +162,7 @@ Public Class InternetUtil
             Dim response As HttpWebResponse = CType(getHttpWebResponse(request), HttpWebResponse)
             Dim sr As StreamReader = New StreamReader(response.GetResponseStream)
             Dim strReply As String = sr.ReadToEnd()
+            sr.Close()
             If (response.StatusCode = HttpStatusCode.OK) Then
                 strResponse = strReply
             End If

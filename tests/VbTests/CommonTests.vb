@@ -116,10 +116,14 @@ Public Class CommonTests
         WithProxyServer(Sub(ctx)
                             ctx.Response.StatusCode = If(ctx.Request.Url.Host = "synergy.vendor.example", 200, 404)
                             Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("<SynergyVersion />")
+                            ctx.Response.ContentLength64 = reply.Length
                             ctx.Response.OutputStream.Write(reply, 0, reply.Length)
                         End Sub,
                         Sub()
-                            Assert.Equal(LoginUtil.LoginContext.EXTERNAL, CType(LoginUtil.Instance, LoginUtil).detectContext())
+                            ' Asked again, as each Tools › Attempt Reset User Context does: every answer frees its connection.
+                            For i As Integer = 1 To 3
+                                Assert.Equal(LoginUtil.LoginContext.EXTERNAL, CType(LoginUtil.Instance, LoginUtil).detectContext())
+                            Next
                             Assert.Equal("External, not signed in", LoginUtil.Instance.ContextString)
                         End Sub)
     End Sub
