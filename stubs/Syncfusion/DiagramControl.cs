@@ -101,31 +101,30 @@ namespace Syncfusion.Windows.Forms.Diagram.Controls
             selection.Clear();
         }
 
-        /// <summary>Draws the whole model (not the selection) at its own coordinates.</summary>
+        /// <summary>Draws the whole model (not the selection) from its bounding rectangle's corner, onto a canvas of the bounding size.</summary>
         public void ExportDiagramToGraphics(Graphics g)
         {
             RectangleF r = model.GetBoundingRect();
             System.Drawing.Drawing2D.GraphicsState state = g.Save();
-            g.TranslateTransform(-Math.Min(0, r.X), -Math.Min(0, r.Y));
+            g.TranslateTransform(-r.X, -r.Y);
             model.Draw(g);
             g.Restore(state);
         }
 
-        /// <summary>A document printing the model on one page at the view's print zoom (shrunk to fit when larger).</summary>
+        /// <summary>A document printing the model's picture, as the screen shows it, on one page at the view's print zoom (shrunk to fit when larger).</summary>
         public PrintDocument CreatePrintDocument()
         {
             PrintDocument doc = new PrintDocument();
             if (View.PageSettings != null) doc.DefaultPageSettings = View.PageSettings;
             doc.PrintPage += (s, e) =>
             {
-                RectangleF r = model.GetBoundingRect();
-                float zoom = View.PrintZoom / 100f;
-                if (r.Width * zoom > e.MarginBounds.Width || r.Height * zoom > e.MarginBounds.Height)
-                    zoom = Math.Min(e.MarginBounds.Width / Math.Max(1, r.Width), e.MarginBounds.Height / Math.Max(1, r.Height));
-                e.Graphics.TranslateTransform(e.MarginBounds.Left, e.MarginBounds.Top);
-                e.Graphics.ScaleTransform(zoom, zoom);
-                e.Graphics.TranslateTransform(-r.X, -r.Y);
-                model.Draw(e.Graphics);
+                using (Image img = View.ExportDiagramAsImage(false))
+                {
+                    float zoom = View.PrintZoom / 100f;
+                    if (img.Width * zoom > e.MarginBounds.Width || img.Height * zoom > e.MarginBounds.Height)
+                        zoom = Math.Min(e.MarginBounds.Width / (float)img.Width, e.MarginBounds.Height / (float)img.Height);
+                    e.Graphics.DrawImage(img, e.MarginBounds.Left, e.MarginBounds.Top, img.Width * zoom, img.Height * zoom);
+                }
                 e.HasMorePages = false;
             };
             return doc;

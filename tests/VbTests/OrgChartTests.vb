@@ -41,6 +41,19 @@ Public Class OrgChartTests
             Using img As Image = Image.FromFile(png)
                 Assert.True(img.Width > 200)
             End Using
+
+            ' Export › Scalable Vector Graphic: the chart, away from the page's corner, fills the picture of its size.
+            Dim svg As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".svg")
+            CType(C(f, "SaveFileDialog1"), SaveFileDialog).FileName = svg
+            WhenShown(Of frmExport)(Sub(x)
+                                        CType(C(x, "rbSVG"), RadioButton).Checked = True
+                                        Click(C(x, "bbExport"))
+                                        WhenShown(Of Form)(Sub(d) d.AcceptButton.PerformClick(), Function(d) d.Modal AndAlso d IsNot x)
+                                    End Sub)
+            Click(C(f, "bbExport"))
+            Using img As New Bitmap(New IO.MemoryStream(Convert.FromBase64String(Text.RegularExpressions.Regex.Match(IO.File.ReadAllText(svg), "base64,([^""]+)").Groups(1).Value)))
+                Assert.NotEqual(Color.White.ToArgb(), img.GetPixel(img.Width \ 2, img.Height \ 2).ToArgb())
+            End Using
         End Using
     End Sub
 

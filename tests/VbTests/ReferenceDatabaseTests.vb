@@ -12,11 +12,11 @@ Friend Module PluginForms
     Public Function CallPrivate(ByVal o As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return o.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(o, args)
     End Function
-    ' Runs act on the first open form of type T once a modal dialog is up.
-    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+    ' Runs act on the first open form of type T (that fits where, when given) once a modal dialog is up.
+    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T), Optional ByVal where As Func(Of T, Boolean) = Nothing)
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
-                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(If(where, Function(x) True))
                                 If f IsNot Nothing Then tm.Stop() : act(f)
                             End Sub
         tm.Start()
