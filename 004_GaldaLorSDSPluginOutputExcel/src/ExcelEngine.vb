@@ -106,13 +106,13 @@ Public Class ExcelEngine
         If Not Directory.Exists(fd) Then
             Directory.CreateDirectory(fd)
         End If
-        ' A failed save only shows a message; execution continues, the reference is cleared
-        ' and the folder is still opened.
+        ' A failed save is passed on to the caller; the reference is not cleared and the
+        ' folder is not opened.
         Try
             ' The Excel2003 format matches the .xls extension chosen for the path.
             objWorkbook.Save(fp, FileFormatType.Excel2003)
         Catch ex
-            MsgBox("Another instance of Excel is open with the same filename.")
+            Throw
         End Try
 
         objWorkbook = Nothing
@@ -197,7 +197,7 @@ Public Class ExcelEngine
             ' read back after the call, in the unit field's unit.
             spcCal.GetFlexvolSpaceByAggr(row.AggregateID, FVTotalUsedSizeInGB, FVTotalReservedSizeInGB, FVVirualSize, unit)
             Dim AggrSizeTotalInGB As Long = 0
-            Dim AggrSizeInGB As Long = spcCal.AggrUsableSize(row, unit)
+            Dim AggrSizeInGB As Double = spcCal.AggrUsableSize(row, unit)
 
             AggrSizeInGB = String.Format("{0:f}", AggrSizeInGB)
             FVTotalUsedSizeInGB = String.Format("{0:f}", FVTotalUsedSizeInGB)

@@ -248,6 +248,16 @@ Public Class SdsOutputTests
     End Sub
 
     <Fact>
+    Public Sub Excel_FailedSaveIsReportedNotCompleted()
+        Dim file = Path.Combine(outDir, "Acme", "Lab", "Excel", "Acme_Lab.xls")
+        Dim completed = WithDialogs(Sub() Call New GaldaLor.SDS.Plugin_Output_Excel.ExcelEngine(project.FilerDS).RunExcelOutput(), Sub(d) d.DialogResult = DialogResult.OK)
+        IO.File.Delete(file) : Directory.CreateDirectory(file)  ' the workbook cannot be written there
+        Dim seen = WithDialogs(Sub() Call New GaldaLor.SDS.Plugin_Output_Excel.ExcelEngine(project.FilerDS).RunExcelOutput(), Sub(d) d.DialogResult = DialogResult.OK)
+        Assert.Single(seen)                                      ' the error only, no completion box
+        Assert.NotEqual(completed.Single(), seen(0))
+    End Sub
+
+    <Fact>
     Public Sub Word_SortedOutputOrdersVolumesByName()
         Dim ds = project.FilerDS
         Dim v = ds.FlexVol.NewFlexVolRow()
