@@ -119,6 +119,7 @@ Partial Public Class frmDeDupulicationVisualizer
         End If
         ' Closed on both paths, whether or not a value was accepted.
         frm.Close()
+        frm.Dispose()
 
 
     End Sub
@@ -137,6 +138,7 @@ Partial Public Class frmDeDupulicationVisualizer
             Recalculate()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -153,6 +155,7 @@ Partial Public Class frmDeDupulicationVisualizer
             Recalculate()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -169,6 +172,7 @@ Partial Public Class frmDeDupulicationVisualizer
             Recalculate()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -185,6 +189,7 @@ Partial Public Class frmDeDupulicationVisualizer
             Recalculate()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -201,6 +206,7 @@ Partial Public Class frmDeDupulicationVisualizer
             Recalculate()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -217,6 +223,7 @@ Partial Public Class frmDeDupulicationVisualizer
             Recalculate()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -233,6 +240,7 @@ Partial Public Class frmDeDupulicationVisualizer
             Recalculate()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -250,6 +258,7 @@ Partial Public Class frmDeDupulicationVisualizer
 
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
