@@ -116,18 +116,22 @@ Partial Public Class frmSnapCalcWizard
         ' divided by latency in seconds, over 10^6, giving MB/s. Example: 1994752 bytes at 20 ms
         ' is 99,737,600 B/s, or about 99.74 MB/s.
         dblConvertMbToKBpsRealWorldTime = ((((windowSize * 8) / (networkLatency / 1000)) / 8) / 1000) / 1000
-        ' A latency of 0 gives Infinity, and the control is then not updated. Later steps then use
-        ' whatever value it last held.
+        ' A latency of 0 leaves no ceiling, so the control takes its Maximum, or 0 when the window
+        ' size is also 0.
         If Not Double.IsNaN(dblConvertMbToKBpsRealWorldTime) And Not Double.IsInfinity(dblConvertMbToKBpsRealWorldTime) Then
             Me.nudLatencyMBps.Value = dblConvertMbToKBpsRealWorldTime
+        Else
+            Me.nudLatencyMBps.Value = If(windowSize = 0, 0D, Me.nudLatencyMBps.Maximum)
         End If
 
         ' Packet-loss model of achievable rate built from latency and loss percent. With 0% loss
-        ' the denominator is 0, so the result is Infinity. The guard below then skips the update,
-        ' and the control keeps its previous value.
+        ' the denominator is 0, so the result is Infinity. The control is then set to its Maximum,
+        ' as no loss limit applies.
         dblConvertMbToKBpsRealWorldTime = 1000 / (networkLatency * Math.Sqrt(4 * packetloss / 300) + 0.5 * (3 * Math.Sqrt(6 * packetloss / 800)) * packetloss / 100 * (1 + 32 * packetloss / 100 * packetloss / 100)) * 1500 / 1024 / 1000
         If Not Double.IsNaN(dblConvertMbToKBpsRealWorldTime) And Not Double.IsInfinity(dblConvertMbToKBpsRealWorldTime) Then
             Me.nudLatencyPacketLossMBps.Value = dblConvertMbToKBpsRealWorldTime
+        Else
+            Me.nudLatencyPacketLossMBps.Value = Me.nudLatencyPacketLossMBps.Maximum
         End If
 
         ' The transfer size is first expressed in MB in both time variables. They become seconds
@@ -162,7 +166,11 @@ Partial Public Class frmSnapCalcWizard
 
         ' Example: 2048 MB at 10 MB/s gives 204.8 s. The label below shows this full figure before
         ' it is split up.
-        timeInSecondsTRT = timeInSecondsTRT / Math.Min(Me.nudEffectiveMBps.Value, Me.nudLatencyMBps.Value)
+        If Math.Min(Me.nudEffectiveMBps.Value, Me.nudLatencyMBps.Value) > 0 Then
+            timeInSecondsTRT = timeInSecondsTRT / Math.Min(Me.nudEffectiveMBps.Value, Me.nudLatencyMBps.Value)
+        Else
+            timeInSecondsTRT = 0
+        End If
         Me.lblNetTransferTimeIgnoringPacketlossSeconds.Text = "Ignoring Packet Loss"
         Me.lblNetTransferTimeIgnoringPacketlossSeconds2.Text = String.Format("{0:N2} sec", timeInSecondsTRT)
         ' Peels off whole days, then hours, then minutes, leaving fractional seconds for the last
