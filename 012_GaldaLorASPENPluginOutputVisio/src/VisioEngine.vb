@@ -206,12 +206,12 @@ Public Module VisioEngine
         If Not System.IO.Directory.Exists(visioDir) Then
             System.IO.Directory.CreateDirectory(visioDir)
         End If
-        ' Any SaveAs failure, whatever its cause, shows the same message and is not rethrown, so
-        ' Explorer still opens and the run is still timed and logged.
+        ' Any SaveAs failure is rethrown with its cause, so Explorer does not open and the run is
+        ' not timed or logged.
         Try
             docObj.SaveAs(VisionFile)
         Catch fileexist As Exception
-            MsgBox("Another instance of visio is open with the same filename.")
+            Throw New Exception("Cannot save Visio file " & VisionFile & "." & vbLf & fileexist.Message, fileexist)
         End Try
 
         ' This only drops the module's handle; Quit is not called, so the Visio instance is not
