@@ -108,8 +108,10 @@ Module Visio_LogicalView
             Me.SpaceGuaranteed = guaranteed
             ' Long divided by Long with / gives a Double, which is then stored in a Long. For
             ' example, allocated 300 and usable 1200 give 25.
-            Me.PctAllocated = allocated / usablesize * 100
-            Me.PctGuaranteed = guaranteed / usablesize * 100
+            If usablesize <> 0 Then
+                Me.PctAllocated = allocated / usablesize * 100
+                Me.PctGuaranteed = guaranteed / usablesize * 100
+            End If
             Me.Disks = disks
             Me.DiskSize = disksize
             Me.w = 228
@@ -187,8 +189,8 @@ Module Visio_LogicalView
             Dim coloumPos As Long = 0  'defines the vertical postion, one column can have n luns and the max luns are 3
             Dim volHeight As Double
             Dim shelfPos As Long = 0
-            ' Indexed by shelf number, not by column. It is allocated once, and entries past shelf
-            ' 0 are not cleared when a new block starts.
+            ' Indexed by shelf number, not by column. It is allocated once and cleared whenever a
+            ' new block starts.
             Dim sc_col_h(200) As Double 'the height of each subcolumn in a shelf
             Dim volcount As Long = 0
             Dim shelfHeight As Double = 0
@@ -253,6 +255,7 @@ Module Visio_LogicalView
                         shelfPos = 0
                         rowPos = 0
                         volcount = 0
+                        Array.Clear(sc_col_h, 0, sc_col_h.Length)
                         sc_col_h(shelfPos) = volHeight
                         cont = New AggrSubContainer()
                         ypos = 0
@@ -321,7 +324,7 @@ Module Visio_LogicalView
                         shelfPos = 0
                         rowPos = 0
                         volcount = 0
-                        sc_col_h(shelfPos) = 0
+                        Array.Clear(sc_col_h, 0, sc_col_h.Length)
                         limit = (192 - 26)
                         cont = New AggrSubContainer()
 
@@ -347,12 +350,12 @@ Module Visio_LogicalView
                             volcount = volcount + 1
                             drawnLunHeight = drawnLunHeight + x_h
                             lunsDrawn = lunsDrawn + lunsToDraw
-                            shelfPos = Math.Floor(volcount / 3)
-                            rowPos = volcount Mod 3
-
                             If (sc_col_h(shelfPos) < x_h) Then
                                 sc_col_h(shelfPos) = x_h
                             End If
+
+                            shelfPos = Math.Floor(volcount / 3)
+                            rowPos = volcount Mod 3
 
                             lunstartindex = lunsDrawn
 
@@ -400,7 +403,7 @@ Module Visio_LogicalView
         Public ReadOnly Property Height() As Double
             Get
                 Dim h As Double
-                h = x2 - x1
+                h = y2 - y1
                 If (h < 0) Then
                     h = -h
                 End If
@@ -412,7 +415,7 @@ Module Visio_LogicalView
         Public ReadOnly Property Width() As Double
             Get
                 Dim w As Double
-                w = y2 - y1
+                w = x2 - x1
                 If (w < 0) Then
                     w = -w
                 End If
@@ -709,8 +712,8 @@ Module Visio_LogicalView
 
         ''' <summary>
         ''' Orders by LUN count ascending and breaks ties with a case-insensitive name compare. The
-        ''' root checks come last and override both. x is checked before y, so 999 is returned when
-        ''' both are root.
+        ''' root checks come last and override both when only one of the two is root. When both are
+        ''' root, the LUN count and name order applies.
         ''' </summary>
         Public Function Compare(ByVal x As CalreRix.FilerDataSet.FlexVolRow, ByVal y As CalreRix.FilerDataSet.FlexVolRow) As Integer Implements System.Collections.Generic.IComparer(Of CalreRix.FilerDataSet.FlexVolRow).Compare
             'volume can be 
@@ -726,10 +729,10 @@ Module Visio_LogicalView
                 ciComp = New System.Collections.CaseInsensitiveComparer()
                 z_l = ciComp.Compare(x.Name, y.Name)
             End If
-            If x.RootVolume Then
+            If x.RootVolume AndAlso Not y.RootVolume Then
                 z_l = -999
             End If
-            If y.RootVolume Then
+            If y.RootVolume AndAlso Not x.RootVolume Then
                 z_l = 999
             End If
             Return z_l
@@ -883,7 +886,7 @@ Module Visio_LogicalView
             ElseIf (LUNUsableSpace = 0 And prov_space > 0) Then
                 Me.provisionedPct = 100
             Else
-                Me.provisionedPct = prov_space / LUNUsableSpace
+                Me.provisionedPct = prov_space / LUNUsableSpace * 100
             End If
 
         End Sub
@@ -911,6 +914,20 @@ Module Visio_LogicalView
             ' the space the layout reserved.
             Me.h = getVolHeight(numberOfLuns)
             Me.Unit = volRow.Unit
+
+            Dim prov_space As Double
+            Dim sc As CalreRix.SpaceCalculator
+            sc = New CalreRix.SpaceCalculator(volRow.Table.DataSet)
+            sc.getLUNSpaceByVol(volRow.FlexVolID, volRow.FractionalReserve, 0, prov_space, 0, 0, 0, Unit)
+            Dim LUNUsableSpace As Double
+            LUNUsableSpace = CalreRix.WAFL.ConvertSize(volRow.Size * (1 - volRow.SnapReserve), volRow.Unit, Unit)
+            If (LUNUsableSpace = 0 And prov_space = 0) Then
+                Me.provisionedPct = 0
+            ElseIf (LUNUsableSpace = 0 And prov_space > 0) Then
+                Me.provisionedPct = 100
+            Else
+                Me.provisionedPct = prov_space / LUNUsableSpace * 100
+            End If
 
             If (lunStartIndex > 0) Then
                 isContinued = True

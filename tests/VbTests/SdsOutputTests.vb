@@ -215,6 +215,7 @@ Public Class SdsOutputTests
     Public Sub Visio_AdvancedViewsChosenInOptions()
         Dim ds = project.FilerDS
         ds.StorageSystem(0).PrimaryFilerID = ds.Filer(0).FilerID : ds.StorageSystem(0).Clustered = False : ds.StorageSystem(0).ClusterName = "fas1" : ds.StorageSystem(0).Model = "FAS3070"
+        ds.LUN(0).Size = 800 : ds.LUN(0).Unit = "GB"              ' 800 GB of vol1's 1.6 TB usable: 49 % provisioned
         SDS_Globals.Feature_Advanced = True
         Dim seen = WithDialogs(Sub() GaldaLor.ASPEN.Plugin_Output_Visio.VisioEngine.RunVisioOutput(project),
                                Sub(d)
@@ -234,6 +235,7 @@ Public Class SdsOutputTests
         Dim texts = pages(2).Descendants("Text").Select(Function(t) t.Value).ToList()
         Assert.Contains("Aggregate:aggr1", texts)
         Assert.Contains(texts, Function(t) t.StartsWith("Space Provisioned: 2048GB"))   ' vol1's 2 TB
+        Assert.Contains(texts, Function(t) t.EndsWith("2TB(49%)"))
     End Sub
 
     <Fact>
