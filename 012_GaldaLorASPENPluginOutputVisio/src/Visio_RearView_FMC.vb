@@ -51,16 +51,15 @@ Module Visio_RearView_FMC
         ' cleared for each system, so names from one cluster never resolve to shapes on an earlier
         ' page.
         For Each drStorageSys As FilerDataSet.StorageSystemRow In VisioEngine.drStorageSystem
-            ' These Return statements leave the whole sub, not just this iteration, so the first
-            ' system whose fabric metro-cluster flag is null or False also stops drawing for every
-            ' system after it.
+            ' These Continue For statements skip only this iteration, so a system whose fabric
+            ' metro-cluster flag is null or False gets no page while later systems are still drawn.
             If Not (drStorageSys.IsFabricMetroClusterNull()) Then
 
                 If drStorageSys.FabricMetroCluster = False Then
-                    Return
+                    Continue For
                 End If
             Else
-                Return
+                Continue For
             End If
 
 
@@ -260,7 +259,7 @@ Module Visio_RearView_FMC
                         If Not (FCFilerPort Is Nothing) AndAlso (FCFilerPort.Slot <> 0) Then
                             Visio_Utils.PCICardShapes.TryGetValue(FCFilerPort.FilerRow.Hostname & ":" & CInt(FCFilerPort.Slot), FCswitchShapeB)
                             Visio_Utils.DrawFCLineFMC(FCswitchShapeA, "Connections.Port" & drFCSwitchPort.Name, FCswitchShapeB, "Connections.Port_" & FCFilerPort.PortName.Substring(1, 1), "Blue")
-                        Else
+                        ElseIf Not (FCFilerPort Is Nothing) Then
                             ' Slot 0 sends the line to the controller shape itself, at a
                             ' connection point built from the full port name, such as
                             ' "Connections.Port_0c".
