@@ -58,8 +58,8 @@ Module Visio_RearView_V2
             Is10Shelves = False
             IsDS4243Shelve = False
             If Not drCluster.IsFabricMetroClusterNull AndAlso drCluster.FabricMetroCluster = True Then
-                ' Exit Sub leaves DoRearView itself, not just this iteration of the loop.
-                Exit Sub
+                ' Continue For skips only this storage system and goes on to the next one.
+                Continue For
             Else
                 LoopCount = FilerDS.ShelfStack.Select("ClusterID = " & drCluster.ClusterID).Length
             End If
@@ -406,7 +406,9 @@ Module Visio_RearView_V2
             ' Only the last shelf in a stack gets the blue outbound cables back to the
             ' controllers, using the same onboard or PCI card port rules as the inbound cables.
             If dbTools.isShelfLastInStack(drDiskShelf.DiskShelfID) Then
-                ControllerShapes.TryGetValue(strOutLoopInfoCon0, backShelfHeadShape1)
+                If strOutLoopInfoCon0 IsNot Nothing Then
+                    ControllerShapes.TryGetValue(strOutLoopInfoCon0, backShelfHeadShape1)
+                End If
                 If strOutLoopInfoCon1 IsNot Nothing Then
                     ControllerShapes.TryGetValue(strOutLoopInfoCon1, backShelfHeadShape2)
                 End If
