@@ -102,10 +102,10 @@ Public Module Visio_Utils
         Dim cellFrmla As String
         ' A Visio cell formula is read as literal text only inside double quotes. A project named
         ' P1 is therefore written as the five-character formula "P1", quotes included.
-        cellFrmla = """" & project & """"
+        cellFrmla = """" & Replace(project, """", """""") & """"
         make_border.Cells("Prop.Project.value").formula = cellFrmla
         index = 1
-        cellFrmla = """" & title & """"
+        cellFrmla = """" & Replace(title, """", """""") & """"
         make_border.Cells("Prop.Title.value").formula = cellFrmla
         index = 2
         ' The Page property is always set to 1, however many pages the document has.
@@ -619,7 +619,7 @@ Public Module Visio_Utils
             If isDS4243shelve Then
                 shape3 = VisioEngine.currentPageObj.DrawRectangle(x + first_col_width, y + 7, x + tbl_width, y + 5.5)
             Else
-                shape3 = VisioEngine.currentPageObj.DrawRectangle(x + first_col_width, y - 1.5, x + tbl_width, y - 3)
+                shape3 = VisioEngine.currentPageObj.DrawRectangle(x + first_col_width, y, x + tbl_width, y - 1.5)
             End If
             shape3.Text = out_a_port
             shape3.TextStyle = "Net Normal"
