@@ -58,7 +58,7 @@ Public Class frmAddNote
         ' Length is measured before the key lands, so at 2047 characters one more key is accepted
         ' and the note can reach 2048.
         If Len(Me.rtbNote.Text) < 2048 Then
-            If Len(Me.rtbNote.Text) < 1 Then
+            If Me.rtbNote.SelectionStart = 0 Then
                 'Don't allow any spaces for the first character as the first character must be of type alpha
                 If e.KeyChar > Chr(64) And e.KeyChar < Chr(91) Then
                     Return
@@ -67,7 +67,7 @@ Public Class frmAddNote
                     Return
                 End If
             Else
-                ' A non-empty note accepts codes 35–59, 63–90 and 97–122 plus space, !, - and ~,
+                ' Past the first position a note accepts codes 35–59, 63–90 and 97–122 plus space, !, - and ~,
                 ' so a double quote (34) or < = > (60–62) is dropped.
                 If e.KeyChar > Chr(34) And e.KeyChar < Chr(60) Then
                     Return
@@ -101,7 +101,7 @@ Public Class frmAddNote
             ' Every character of the whole text is checked, not only the pasted part.
             For TestCount = 1 To Len(orgstring)
                 myChar = Mid(orgstring, TestCount, 1)
-                If ValidateCharacter(myChar) = True Then
+                If ValidateCharacter(myChar) = True Or myChar = "ë" Then
                     Select Case myChar
                         Case Is = "<"
                             myChar = "("
@@ -120,6 +120,7 @@ Public Class frmAddNote
                     newstring += vbCrLf 'replaces invalid characters with a new line.
                 End If
             Next
+            If Len(newstring) > 2048 Then newstring = Mid(newstring, 1, 2048)
             Me.rtbNote.Text = newstring
             Me.PasteEvent = False
         End If
