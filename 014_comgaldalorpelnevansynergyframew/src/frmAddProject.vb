@@ -83,7 +83,7 @@ Public Class frmAddProject
                 ' dropped.
                 If Len(tbProjectName.Text) < 256 Then
 
-                    If Len(tbProjectName.Text) < 1 Then
+                    If tbProjectName.SelectionStart = 0 Then
                         ' The first character must be A–Z or a–z.
                         If e.KeyChar > "@" And e.KeyChar < "[" Then
                         ElseIf e.KeyChar > "`" And e.KeyChar < "{" Then
