@@ -162,7 +162,7 @@ Public Class frmAddSolution
                 sResult &= sChar
             Else
                 bInvalid = True
-                If i <= iCursor Then
+                If i < iCursor Then
                     iCursor -= 1
                 End If
             End If
