@@ -33,6 +33,7 @@ Public Class frmCheckforUpdates
 
         ' ShowDialog(Me) blocks here until the checker closes, with this window as its owner.
         Dim oFormResult As DialogResult = ofrmCheckforUpdates.ShowDialog(Me)
+        ofrmCheckforUpdates.Dispose()
 
         ' Any result other than No, including Cancel from the title-bar close, leaves the
         ' application running.
