@@ -131,6 +131,7 @@ Partial Public Class frmMainSynergy
         ' carries over.
         Dim fOpt = New frmOptions
         fOpt.ShowDialog(Me)
+        fOpt.Dispose()
 
 
     End Sub
@@ -202,7 +203,7 @@ Partial Public Class frmMainSynergy
                 If Not (OpenFileDialog1.FileName = "") Then
                     Dim strNewLocation As String = OpenFileDialog1.FileName
                     Dim strMsg As String = "Would you like to set '" & strNewLocation & "'" & vbCrLf & "as the default Synergy 'My Portfolio'?"
-                    Dim PortfolioMsgBoxResult As MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Set Default Synergy 'My Portfolio'?")
+                    Dim PortfolioMsgBoxResult As MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Set Default Synergy 'My Portfolio'?")
 
                     ' The chosen file is opened whether or not the user agrees to make it the
                     ' default. Answering No only skips persisting it.
@@ -265,7 +266,7 @@ Partial Public Class frmMainSynergy
 
             Dim strMsg As String = "Would you like to set '" & strNewLocation & "'" & vbCrLf & "as the default Synergy 'My Portfolio'?"
             MyMsgBoxResult = MsgBoxResult.No
-            MyMsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Set Default Synergy 'My Portfolio'?")
+            MyMsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Set Default Synergy 'My Portfolio'?")
 
             ' Set the default portfolio now if the user desired to
             If (MyMsgBoxResult = MsgBoxResult.Yes) Then
@@ -601,6 +602,7 @@ Partial Public Class frmMainSynergy
             If msg.NewMessages() Then
                 msg.ShowDialog(Me)
             End If
+            msg.Dispose()
 
             ' Usage timing starts only after the startup dialogs above have closed.
             startUsageTimeCounter()
@@ -703,7 +705,7 @@ Partial Public Class frmMainSynergy
 
             Dim strMsg As String = "Would you like to set '" & strNewLocation & "'" & vbCrLf & "as the default Synergy 'My Portfolio'?"
             MyMsgBoxResult = MsgBoxResult.No
-            MyMsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Set Default Synergy 'My Portfolio'?")
+            MyMsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Set Default Synergy 'My Portfolio'?")
 
             ' Set the default portfolio now if the user desired to
             If (MyMsgBoxResult = MsgBoxResult.Yes) Then
@@ -960,7 +962,7 @@ Partial Public Class frmMainSynergy
         Dim lSeconds As Long = lIdleTime / 1000
         Dim idler As pluginAPI.SynergyForm
 
-        If (modCommon.bDeveloperFlag) AndAlso usageCounter.handleIdleChanged(bIdle, lSeconds) Then
+        If usageCounter.handleIdleChanged(bIdle, lSeconds) AndAlso (modCommon.bDeveloperFlag) Then
             Console.WriteLine(String.Format("{0}   {1}   total idle:  {2}", DateTime.Now.ToLongTimeString(), IIf(usageCounter.IsIdle, "Idle", "Active"), usageCounter.TotalIdleTime))
         End If
 
@@ -1137,6 +1139,7 @@ Partial Public Class frmMainSynergy
         Dim frm = New frmMessageOfTheDay
         ' The menu entry always shows the dialog, unlike startup, which first checks NewMessages.
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 
 End Class
