@@ -138,6 +138,10 @@ Public Class frmMessageOfTheDay
 
     Private Sub frmMessageOfTheDay_Closing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         e.Cancel = Not closeOk
+        If closeOk AndAlso motds IsNot Nothing AndAlso motds.Count > 0 Then
+            SynergySettings.Instance.setValue("MessageOfTheDay", LAST_OPTIONAL_KEY, lastOptional)
+            SynergySettings.Instance.setValue("MessageOfTheDay", LAST_ACKED_KEY, lastAcked)
+        End If
     End Sub
 
     ''' <summary>
@@ -158,6 +162,7 @@ Public Class frmMessageOfTheDay
 
         Catch e As Exception
             Console.WriteLine("MOTD load failed : " & e.ToString)
+            bNewMessages = False
         End Try
 
         Return bReturn
@@ -305,8 +310,8 @@ Public Class frmMessageOfTheDay
                     motdsMsgsNew.Add(newMotd)
                 End If
 
-                If ack And id > newLastMustAckId Then
-                    newLastMustAckId = id
+                If ack Then
+                    newLastMustAckId = Math.Max(newLastMustAckId, id)
                 ElseIf id > newLastOptional Then
                     newLastOptional = id
                 End If

@@ -187,4 +187,32 @@ Public Class FrameworkTests
                             End Using
                         End Sub)
     End Sub
+
+    ' Required messages listed out of id order raise no optional count: once every required one is
+    ' acknowledged and the only optional one is read, no more non-required messages are reported.
+    <Fact>
+    Public Sub MessageOfTheDayCountsNoOptionalMessageForARequiredOne()
+        Dim settings As SynergySettings = SynergySettings.Instance
+        Dim oldAcked As Integer = CInt(settings.getValue("MessageOfTheDay", "nLastAcked", -1)), oldOptional As Integer = CInt(settings.getValue("MessageOfTheDay", "nLastOptional", 0))
+        settings.setValue("MessageOfTheDay", "nLastAcked", 1001)
+        settings.setValue("MessageOfTheDay", "nLastOptional", 0)
+        Try
+            WithProxyServer(Sub(ctx)
+                                Dim reply() As Byte = Text.Encoding.UTF8.GetBytes("<MessageOfTheDay><Message><ID>1001</ID><MustAcknowledge>Yes</MustAcknowledge><URL>http://synergy.example/1001.html</URL></Message>" &
+                                    "<Message><ID>1000</ID><MustAcknowledge>Yes</MustAcknowledge><URL>http://synergy.example/1000.html</URL></Message>" &
+                                    "<Message><ID>1</ID><MustAcknowledge>No</MustAcknowledge><URL>http://synergy.example/1.html</URL></Message></MessageOfTheDay>")
+                                ctx.Response.OutputStream.Write(reply, 0, reply.Length)
+                            End Sub,
+                            Sub()
+                                Using f As New frmMessageOfTheDay
+                                    Assert.True(f.NewMessages)
+                                    f.Show()
+                                    Assert.Equal("", f.Controls.Find("lblInstructions", True)(0).Text)
+                                End Using
+                            End Sub)
+        Finally
+            settings.setValue("MessageOfTheDay", "nLastAcked", oldAcked)
+            settings.setValue("MessageOfTheDay", "nLastOptional", oldOptional)
+        End Try
+    End Sub
 End Class
