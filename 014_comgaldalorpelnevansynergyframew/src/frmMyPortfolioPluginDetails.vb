@@ -36,12 +36,12 @@ Public Class frmMyPortfolioPluginDetails
 
         ' When the node is new, the hidden-data option and the selected tab go back to their
         ' defaults. If the box was checked, unchecking it raises CheckedChanged, which calls this
-        ' method with the previous node, since mpData has not been updated yet. That nested output
-        ' is replaced below because each view is cleared before it is filled.
+        ' method with the new node, since mpData is updated just before the box is unchecked.
         If Not mpNode Is mpData Then
 
             ' Different data - reset the class-level data
 
+            mpData = mpNode
             chkDisplayHiddenData.Checked = False  ' this will automatically refresh the views
             tabControl.SelectTab(0)  ' selects the first tab
 
