@@ -158,6 +158,9 @@ Public Class frmMyPortfolioSolutionDetails
             ' value "West:2".
             intTmp = strTmp.IndexOf(":")
             'If intTmp is less than 0, then the ":" is not in the string
+            If intTmp < 0 Then
+                Continue For
+            End If
 
             Dim strKey As String = strTmp.Substring(0, intTmp).Trim
             Dim strValue As String = strTmp.Substring(intTmp + 1).Trim
