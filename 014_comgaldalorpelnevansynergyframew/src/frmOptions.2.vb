@@ -266,7 +266,7 @@ Partial Public Class frmOptions
             Case 2 ' Español
                 lblLocalizationLanguageSample.Text = "la vaca saltó sobre la luna"
             Case 3 ' Deutsch
-                lblLocalizationLanguageSample.Text = "de koe die over de maan is gesprongen"
+                lblLocalizationLanguageSample.Text = "die Kuh sprang über den Mond"
             Case 4 ' Français
                 lblLocalizationLanguageSample.Text = "la vache sautée au-dessus de la lune"
             Case 5 ' Italiano
@@ -403,7 +403,7 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' Filters typing into the suffix box. Enter, Backspace and Chr(127) always pass. Otherwise the
     ''' text must be shorter than 256 characters, the first character must be a digit from 1 to 9,
-    ''' and later characters may be 0 to 9. For example, "0" typed into an empty box is rejected and
+    ''' and later characters may be 0 to 9. For example, "0" typed at the start of the box is rejected and
     ''' "10" is accepted.
     ''' </summary>
     Private Sub tbAutoCompleteNumericalSuffix_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbAutoCompleteNumericalSuffix.KeyPress
@@ -416,7 +416,7 @@ Partial Public Class frmOptions
             ' Zero is number "48"
             ' "9" is number 57
             ' ":" is number 58
-            If Len(tbAutoCompleteNumericalSuffix.Text) < 1 Then
+            If tbAutoCompleteNumericalSuffix.SelectionStart = 0 Then
                 ' The strict greater-than leaves out Chr(48), so a leading zero cannot be typed.
                 If (e.KeyChar > Chr(48) And e.KeyChar < Chr(58)) Then
                     Exit Sub
@@ -447,6 +447,7 @@ Partial Public Class frmOptions
             Me.Refresh()
         End If
         d.Close()
+        d.Dispose()
     End Sub
 
     Private Sub tbAutoCompleteNumericalSuffix_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbAutoCompleteNumericalSuffix.TextChanged
@@ -472,8 +473,8 @@ Partial Public Class frmOptions
             ' "[" is number 91
             ' "`" is number 96  
             ' "{" is number 123
-            If Len(tbAutoCompleteBaseNameTradVol.Text) < 1 Then
-                ' On an empty box the digit range is absent, so a name can only start with a
+            If tbAutoCompleteBaseNameTradVol.SelectionStart = 0 Then
+                ' At the first position the digit range is absent, so a name can only start with a
                 ' letter or an underscore.
                 If e.KeyChar = Chr(95) Then Exit Sub
                 If (e.KeyChar > Chr(64) And e.KeyChar < Chr(91)) Then Exit Sub
@@ -513,7 +514,7 @@ Partial Public Class frmOptions
             ' "[" is number 91
             ' "`" is number 96  
             ' "{" is number 123
-            If Len(tbAutoCompleteBaseNameAggregate.Text) < 1 Then
+            If tbAutoCompleteBaseNameAggregate.SelectionStart = 0 Then
                 If e.KeyChar = Chr(95) Then Exit Sub
                 If (e.KeyChar > Chr(64) And e.KeyChar < Chr(91)) Then Exit Sub
                 If (e.KeyChar > Chr(96) And e.KeyChar < Chr(123)) Then Exit Sub
