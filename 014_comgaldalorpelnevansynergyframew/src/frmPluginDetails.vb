@@ -87,7 +87,7 @@ Public Class frmPluginDetails
         '' Handle click on link cell
         Dim col As DataGridViewColumn = grdPluginDetails.Columns(e.ColumnIndex)
         Dim sValue As String
-        If col.Name = "colWebsite" Then
+        If col.Name = "colWebsite" AndAlso e.RowIndex >= 0 Then
             ' The cast is valid only because colWebsite is a link column.
             Dim lc As DataGridViewLinkCell = grdPluginDetails.Rows(e.RowIndex).Cells(e.ColumnIndex)
             sValue = lc.Value.ToString
