@@ -146,7 +146,7 @@ Partial Public Class frmProjects
         ' Yes ends it only if the save leaves btnSave disabled.
         While btnSave.Enabled
             sText = "Synergy 'My Portfolio' has changed." & vbCrLf & vbCrLf & "Do you want to save changes you made to '" & Me.Tag & "'?"
-            iAns = MsgBox(sText, MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Save Synergy 'My Portfolio' Changes?")
+            iAns = MsgBox(sText, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Save Synergy 'My Portfolio' Changes?")
             If iAns = MsgBoxResult.Yes Then
                 saveMyPortfolio(tvProjects, Trim(Me.Tag))
             Else
