@@ -27,12 +27,8 @@ Partial Public Class frmProjects
 
             Dim mpService As MyPortfolioServices
             Dim sname As String
-            ' ToString on a TextBox gives the type name followed by ", Text: " and the text, so
-            ' the name is taken from after the first colon: for "System.Windows.Forms.TextBox,
-            ' Text: Email" the colon is at 35 and Mid from 37 yields "Email".
-            sname = dlg.tbServiceName.ToString()
-            Dim iColonIndex As Integer = InStr(sname, ":")
-            sname = Trim(Mid(sname, iColonIndex + 2))
+            ' The name is the text box's Text with surrounding blanks trimmed.
+            sname = Trim(dlg.tbServiceName.Text)
 
             ' The new services object is given the selected node's model object as parent, and the
             ' factory builds its tree node under the selected tree node, so model and view gain
@@ -49,6 +45,7 @@ Partial Public Class frmProjects
         End If
 
         dlg.Close()
+        dlg.Dispose()
 
     End Sub
 
@@ -71,7 +68,7 @@ Partial Public Class frmProjects
             Dim strTitle As String = String.Format("Delete {0}?", strNodeType)
 
             ' DefaultButton2 makes No the default answer, so pressing Enter keeps the node.
-            resMbx = MsgBox(msg, MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, strTitle)
+            resMbx = MsgBox(msg, MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, strTitle)
             If resMbx = vbYes Then
                 If Not MPNode.Parent Is Nothing AndAlso Not MPNode.Parent.Children Is Nothing Then
                     MPNode.Parent.Children.Remove(MPNode)
@@ -278,6 +275,9 @@ Partial Public Class frmProjects
 
                 Me.btnSave.Enabled = True
 
+                If Me.m_CutCopyNode = 1 Then
+                    Me.m_OldSelectNode = Nothing
+                End If
             End If
 
         End If
@@ -361,6 +361,7 @@ Partial Public Class frmProjects
         End If
 
         dlg.Close()
+        dlg.Dispose()
 
         Return nodeNote
 
@@ -469,7 +470,7 @@ Partial Public Class frmProjects
                 ' lies under the first root node; otherwise the result is placed as if no parent
                 ' had been given.
                 tnNewParent = CType(findTreeNode(mplParent.PorfolioNode, Me.tvProjects.Nodes(0)), TreeNodeAdv)
-                If Not TypeOf (tnNewParent.Tag) Is MyPortfolioDataContainer Then
+                If tnNewParent Is Nothing OrElse Not TypeOf (tnNewParent.Tag) Is MyPortfolioDataContainer Then
                     tnNewParent = Nothing
                 End If
 
@@ -592,9 +593,11 @@ Partial Public Class frmProjects
 
                 Next
 
-                ' The tree node's position is read before it is removed, so the replacement
-                ' appears in the same place.
-                insertIndex = tnOld.Index
+                ' The tree node's position is read before it is removed, so a replacement under
+                ' the same parent appears in the same place.
+                If tnOld.Parent Is tnNewParent Then
+                    insertIndex = tnOld.Index
+                End If
                 tnOld.Remove()
 
             End If

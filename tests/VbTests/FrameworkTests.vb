@@ -108,6 +108,13 @@ Public Class FrameworkTests
         cancel.Stop()
         t.Start()
         Assert.Equal(New String() {"frmSelectAuthoritativeData"}, pasteAsked)
+        ' A cut node is pasted once: a second paste elsewhere leaves it where the first one put it.
+        Dim moved As MyPortfolioDataRootNode = root.Children(2).Children.OfType(Of MyPortfolioDataRootNode)().Single()
+        onNode("handleContextMenuCutNode", moved)
+        onNode("handleContextMenuPasteNode", root.Children(0))
+        onNode("handleContextMenuPasteNode", root.Children(1))
+        Assert.Same(root.Children(0), moved.Parent)
+        Assert.Empty(root.Children(1).Children.OfType(Of MyPortfolioDataRootNode)())
         Dim folder As New MyPortfolioFolder(root.Children(0), False)
         folder.Label = "Customer A"
         frm.saveMyPortfolio()
