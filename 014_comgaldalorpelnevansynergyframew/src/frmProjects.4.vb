@@ -28,6 +28,7 @@ Partial Public Class frmProjects
                 End If
                 ' The dialog is closed explicitly whether it returned OK or not.
                 frmRenameFolder.Close()
+                frmRenameFolder.Dispose()
             End If
         End If
     End Sub
@@ -102,6 +103,7 @@ Partial Public Class frmProjects
                     End If
                 End If
                 frmRenameSolution.Close()
+                frmRenameSolution.Dispose()
             End If
         End If
     End Sub
@@ -143,11 +145,10 @@ Partial Public Class frmProjects
         dlgProjectAppointment.ShowDialog(Me)
         If Len(dlgProjectAppointment.tbAppointmentName.Text) > 0 Then
             Dim mpNewAppt As New pluginAPI.MyPortfolioAppointment(CType(tNode.Tag, pluginAPI.MyPortfolioNode))
-            ' The name is recovered from the control's ToString output by taking everything after
-            ' the first colon and the space that follows it, then trimming; "X, Text: Kickoff"
-            ' yields "Kickoff".
-            Dim sTemp As String = dlgProjectAppointment.tbAppointmentName.ToString
-            sTemp = Trim(Mid(sTemp, InStr(sTemp, ":") + 2))
+            ' The name is taken from the control's Text, then trimmed; " Kickoff " yields
+            ' "Kickoff".
+            Dim sTemp As String = dlgProjectAppointment.tbAppointmentName.Text
+            sTemp = Trim(sTemp)
             mpNewAppt.Label = sTemp
             mpNewAppt.DateTime = dlgProjectAppointment.dtpAppointmentDate.Value
             mpNewAppt.RemindMe = dlgProjectAppointment.cbRemindMe.Checked
@@ -158,6 +159,7 @@ Partial Public Class frmProjects
             tnNew.BringIntoView()
             btnSave.Enabled = True
         End If
+        dlgProjectAppointment.Dispose()
     End Sub
 
     Private Sub mnuAppointmentsDeleteAppointment_Click(sender As System.Object, e As System.EventArgs) Handles mnuAppointmentsDeleteAppointment.Click
