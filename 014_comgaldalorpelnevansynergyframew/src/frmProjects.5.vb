@@ -532,11 +532,9 @@ Partial Public Class frmProjects
         Dim frmProject As New frmAddProject
         frmProject.ShowDialog(parentWnd)
         If Len(Trim(frmProject.tbProjectName.Text)) > 0 Then
-            ' TextBox.ToString yields the type name followed by ", Text: " and the text. Cutting
-            ' two characters past the first colon leaves just the entered name, which is then
-            ' trimmed.
-            Dim str As String = frmProject.tbProjectName.ToString
-            str = Trim(Mid(str, InStr(str, ":") + 2))
+            ' The entered name is read from the text box and then trimmed.
+            Dim str As String = frmProject.tbProjectName.Text
+            str = Trim(str)
 
             Dim tnProject As TreeNodeAdv
             ' The model folder is attached to parentNode. Its tree node is added under whichever
@@ -550,6 +548,7 @@ Partial Public Class frmProjects
 
         End If
         frmProject.Close()
+        frmProject.Dispose()
         Return myNew
 
     End Function
@@ -581,6 +580,7 @@ Partial Public Class frmProjects
             End If
         End If
         frmAdd.Close()
+        frmAdd.Dispose()
         Return myNew
     End Function
 #End Region
