@@ -111,9 +111,10 @@ Partial Public Class frmProjects
                         tvProjects.SelectedNode.Text = tmp.TextData
                         btnSave.Enabled = True
                     End If
-                    ' Dialogs are created on every double-click and closed here after their values
-                    ' have been read.
+                    ' Dialogs are created on every double-click and closed and disposed here after
+                    ' their values have been read.
                     frmAddHardware.Close()
+                    frmAddHardware.Dispose()
                 ElseIf tmpType Is GetType(MyPortfolioSoftware) Then
                     ' Same rename flow as hardware, using the software dialog.
                     Dim orig As String
@@ -128,6 +129,7 @@ Partial Public Class frmProjects
                         btnSave.Enabled = True
                     End If
                     frmAddSoftware.Close()
+                    frmAddSoftware.Dispose()
 
                 ElseIf tmpType Is GetType(MyPortfolioServices) Then
                     ' Same rename flow as hardware, using the services dialog.
@@ -143,6 +145,7 @@ Partial Public Class frmProjects
                         btnSave.Enabled = True
                     End If
                     frmAddService.Close()
+                    frmAddService.Dispose()
                 ElseIf tmpType Is GetType(MyPortfolioAppointment) Then
                     ' Appointments are rebuilt as a new tree node rather than renamed in place.
                     handle_Edit_Appointment(tvProjects.SelectedNode)
@@ -224,6 +227,7 @@ Partial Public Class frmProjects
             updateDetails()
         End If
         frmAA.Close()
+        frmAA.Dispose()
     End Sub
 
     ''' <summary>
@@ -262,7 +266,7 @@ Partial Public Class frmProjects
             currentSourceNode = tvProjects.SelectedNode
 
             ' check to make sure something is selected and new destination differ from whats dragged
-            If nodeFilteredDestination IsNot Nothing AndAlso (Not nodeFilteredDestination Is currentSourceNode.Parent And Not nodeFilteredDestination.IsParent(currentSourceNode)) Then
+            If nodeFilteredDestination IsNot Nothing AndAlso (Not nodeFilteredDestination Is currentSourceNode.Parent And Not nodeFilteredDestination.IsParent(currentSourceNode)) AndAlso Not isSameOrDescendant(nodeFilteredDestination, currentSourceNode) Then
                 ' Whether the destination may hold the dragged item is decided by the model
                 ' objects in the Tags, not by the tree nodes.
                 RtnVal = currentSourceNode.Tag.isValidParent(nodeFilteredDestination.Tag)
@@ -284,6 +288,15 @@ Partial Public Class frmProjects
         End If
 
     End Sub
+
+    Private Function isSameOrDescendant(ByVal node As TreeNodeAdv, ByVal ancestor As TreeNodeAdv) As Boolean
+        Dim walk As TreeNodeAdv = node
+        While walk IsNot Nothing
+            If walk Is ancestor Then Return True
+            walk = walk.Parent
+        End While
+        Return False
+    End Function
 
     ''' <summary>
     ''' Moves by cloning: a copy of the source model is made and attached under the destination,
@@ -639,12 +652,8 @@ Partial Public Class frmProjects
         Dim frmAddHardware2 As New frmAddHardware
         frmAddHardware2.ShowDialog(Me)
         If frmAddHardware2.tbHardwareName.Text <> frmAddHardware2.tbOriginalHardwareName.Text Then
-            ' TextBox.ToString returns the type name followed by ", Text: " and the text; for
-            ' "System.Windows.Forms.TextBox, Text: Router" the first colon is the one after
-            ' "Text", and Mid from two past it gives "Router".
-            Dim node_name As String = frmAddHardware2.tbHardwareName.ToString
-            Dim index As Integer = InStr(node_name, ":")
-            node_name = Trim(Mid(node_name, index + 2))
+            ' The name is the text box's Text with surrounding blanks trimmed.
+            Dim node_name As String = Trim(frmAddHardware2.tbHardwareName.Text)
             ' The new hardware model is given the selected node's model object, and the factory is
             ' given the selected tree node, as its parent.
             Dim mp As New MyPortfolioHardware(CType(tvProjects.SelectedNode.Tag, MyPortfolioNode))
@@ -658,6 +667,7 @@ Partial Public Class frmProjects
             btnSave.Enabled = True
         End If
         frmAddHardware2.Close()
+        frmAddHardware2.Dispose()
     End Sub
 
     ''' <summary>
@@ -667,10 +677,8 @@ Partial Public Class frmProjects
         Dim frmAddSoftware2 As New frmAddSoftware
         frmAddSoftware2.ShowDialog(Me)
         If frmAddSoftware2.tbSoftwareName.Text <> frmAddSoftware2.tbOriginalSoftwareName.Text Then
-            ' Same ToString parsing as for hardware, taking the text after "Text: ".
-            Dim node_name As String = frmAddSoftware2.tbSoftwareName.ToString
-            Dim index As Integer = InStr(node_name, ":")
-            node_name = Trim(Mid(node_name, index + 2))
+            ' Same as for hardware, taking the trimmed Text.
+            Dim node_name As String = Trim(frmAddSoftware2.tbSoftwareName.Text)
             Dim mp As New MyPortfolioSoftware(CType(tvProjects.SelectedNode.Tag, MyPortfolioNode))
             mp.Label = node_name
             mp.TextData = node_name
@@ -680,6 +688,7 @@ Partial Public Class frmProjects
             btnSave.Enabled = True
         End If
         frmAddSoftware2.Close()
+        frmAddSoftware2.Dispose()
     End Sub
 
 
