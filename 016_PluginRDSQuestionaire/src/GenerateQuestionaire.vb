@@ -30,7 +30,10 @@ Module GenerateQuestionaire
 
         Dim r As DialogResult = f.ShowDialog
         ' Cancelling here returns before any workbook is opened or any folder is created.
-        If r <> Windows.Forms.DialogResult.OK Then Exit Sub
+        If r <> Windows.Forms.DialogResult.OK Then
+            f.Dispose()
+            Exit Sub
+        End If
 
         Dim modulelist() As String = New String() { _
            "Base", _
@@ -56,6 +59,7 @@ Module GenerateQuestionaire
         Catch ex As FileNotFoundException
             MsgBox("Questionaire template is missing. Please contact Synergy group for help.")
             wb = Nothing
+            f.Dispose()
             Exit Sub
         End Try
 
@@ -116,6 +120,8 @@ Module GenerateQuestionaire
             ws.Cells.HideColumn(0)
 
         Next
+
+        f.Dispose()
 
         wb.Worksheets.ActiveSheetIndex = 1
 
