@@ -87,7 +87,8 @@ Public Module ReadQuestionaire
 
                 ' For a multi-cell name such as "_SAN_Hosts", Split gives "", "SAN" and "Hosts",
                 ' so index 1 is the sheet and index 2 the key. A multi-cell name with fewer than
-                ' two underscores throws here.
+                ' two underscores is skipped here.
+                If splitarray.Length < 3 Then Continue For
                 Dim worksheetname As String = splitarray(1)
                 Dim keyname As String = splitarray(2)
 

@@ -283,6 +283,10 @@ Public Class SdsOutputTests
             wb = New HSSFWorkbook(s)
         End Using
         wb.GetSheet("Site Info").GetRow(1).GetCell(2).SetCellValue("Main office")
+        ' A multi-cell name with a single underscore has no sheet/key pair; it is passed over.
+        Dim notes = wb.CreateName()
+        notes.NameName = "_Notes"
+        notes.RefersToFormula = "'Site Info'!$C$2:$C$3"
         Dim answered = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
         Using s = File.Create(answered)
             wb.Write(s)
