@@ -152,11 +152,12 @@ Public MustInherit Class frmPerformanceSizing
     Private Sub WebBrowser1_NewWindow(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles WebBrowser1.NewWindow
         Dim newAddress As String = WebBrowser1.StatusText.ToString()
         WebBrowser1.Navigate(newAddress)
+        e.Cancel = True
     End Sub
     Private Sub webBrowser1_ProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles WebBrowser1.ProgressChanged
         ' Scales progress to a percentage: 50 of 200 gives 25, which shows the bar. A zero
         ' maximum, or a current value above the maximum, leaves the previous value in place.
-        If Not e.MaximumProgress = 0 And e.MaximumProgress >= e.CurrentProgress Then
+        If Not e.MaximumProgress = 0 And e.MaximumProgress >= e.CurrentProgress And e.CurrentProgress >= 0 Then
             ToolStripProgressBar1.Value = Convert.ToInt32(100 * e.CurrentProgress / e.MaximumProgress)
         End If
 
