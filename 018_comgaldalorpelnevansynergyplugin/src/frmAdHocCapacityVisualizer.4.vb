@@ -318,6 +318,8 @@ Partial Public Class frmAdHocCapacityVisualizer
                 chartCapacityAllocations.Series("Default").Points(2).YValues(0) = chartCapacityAllocations.Series("Default").Points(2).XValue
             Else
 
+                chartCapacityAllocations.Series("Default").Points(1).Empty = False
+
                 ' Outside EMC the copy space is a percentage reserve taken from the knob. A knob
                 ' at 0 or below gives no reserve.
                 If gcKnobPctSnapShotReserve.CircularGauges("Default").Knobs("Default").Value > 0 Then

@@ -56,6 +56,15 @@ Public Class AdHocCapacityTests
             Assert.Equal({30, 29}, gauges.Take(2).Select(Function(g) Num(f, g)))
             Pick(f, "cbRAIDType", "RAID-6")
             Assert.Equal({8, 51, 8.568, 7.283, 0.729, 8.76, 6.554}, gauges.Select(Function(g) Num(f, g)))
+            ' The allocation pie leaves the BCV copy out for EMC and shows the snapshot reserve again for GaldaLor.
+            Dim copySlice = Function() CType(C(f, "chartCapacityAllocations"), Dundas.Charting.WinControl.Chart).Series("Default").Points(1)
+            Assert.True(copySlice().Empty)
+            Pick(f, "cbVendor", "GaldaLor")
+            Pick(f, "cbOperatingSystem", "GaldaLor OS 7.3")
+            Pick(f, "cbPlatform", "FAS2050")
+            Pick(f, "cbQtyShelves", "2")
+            Assert.False(copySlice().Empty)
+            Assert.True(copySlice().YValues(0) > 0)
         End Using
     End Sub
 End Class
