@@ -176,6 +176,8 @@ Partial Public Class frmAdHocCapacityVisualizer
         PluginUtil.exportToXML(CType(tvAdHocCapacityVisualizer.Nodes(0).Tag, MyPortfolioNode), "Export Ad Hoc Capacity Visualization to XML")
     End Sub
 
+    Private Declare Function DeleteGdiObject Lib "gdi32.dll" Alias "DeleteObject" (ByVal hObject As IntPtr) As Boolean
+
     ''' <summary>
     ''' Renders a window into a new Image. It makes a bitmap of the requested size compatible with
     ''' the screen DC, wraps it as an Image, and sends WM_PRINT to the window using the HDC of a
@@ -190,6 +192,7 @@ Partial Public Class frmAdHocCapacityVisualizer
         Dim hde As IntPtr = GetDC(IntPtr.Zero)
         Dim hbm As IntPtr = CreateCompatibleBitmap(hde, width, height)
         Dim img As Image = Image.FromHbitmap(hbm)
+        DeleteGdiObject(hbm)
         Dim g As Graphics = Graphics.FromImage(img)
 
         'this is your rasterized bit surface
@@ -198,6 +201,7 @@ Partial Public Class frmAdHocCapacityVisualizer
         ' before ReleaseHdc.
         SendMessage(handle, WM_PRINT, hdc, PRF_FLAGS)
         g.ReleaseHdc(hdc)
+        g.Dispose()
 
         ReleaseDC(IntPtr.Zero, hde)
         Return img
@@ -364,7 +368,7 @@ Partial Public Class frmAdHocCapacityVisualizer
             ' The whole node is fetched, not only its text, because getLabelValue may need its
             ' Label.
             mpnode = mpSource.UserSelections.FindChildNodeByType("nodeRAIDType", False)
-            uiState = mpnode.TextData
+            uiState = If(mpnode IsNot Nothing, mpnode.TextData, Nothing)
             If uiState IsNot Nothing Then
                 ' When the stored RAID text equals the vendor text, the value comes from the
                 ' label: "RAID Type: Abc" gives "Abc".
@@ -570,6 +574,7 @@ Partial Public Class frmAdHocCapacityVisualizer
             nUpDnPctSnapShotReserve.Value = CDec(frm.getValue())
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     Private Sub clHotSpares_Click(sender As System.Object, e As System.EventArgs) Handles clHotSpares.Click
@@ -584,6 +589,7 @@ Partial Public Class frmAdHocCapacityVisualizer
             nUpDnHotSpares.Value = aValue
         End If
         frm.Close()
+        frm.Dispose()
 
     End Sub
 
@@ -600,6 +606,7 @@ Partial Public Class frmAdHocCapacityVisualizer
             Me.Refresh()
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
 
