@@ -45,6 +45,7 @@ Public Class frmAdHocCapacityVisualizerPrint
             e.HasMorePages = True
         Else
             e.HasMorePages = False
+            StringToPrint = Me.tbNumbers.Text
         End If
 
     End Sub
