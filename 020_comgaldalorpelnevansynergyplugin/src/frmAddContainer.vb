@@ -132,7 +132,7 @@ Public Class frmAddContainer
         Me.gcKnobPctSnapShotReserve.CircularGauges("Default").Knobs("Default").Value = PublicDefaultPctSnapShotReserve
         Me.gcPctFSReserve.NumericIndicators("Indicator1").Value = 10
 
-        ToolTip1.SetToolTip(clDefaultSnapshotReserve, "Reset to default of " & Me.gcPctFSReserve.NumericIndicators("Indicator1").Value & "%")
+        ToolTip1.SetToolTip(clDefaultSnapshotReserve, "Reset to default of " & PublicDefaultPctSnapShotReserve & "%")
 
         ' With localMaxCapacity 16 and type "LUN", this reads "Maximum LUN Size" on one line and
         ' "(16 TB)" on the next. The gauge scale is capped at the same 16.
@@ -245,8 +245,8 @@ Public Class frmAddContainer
         End If
 
         ' The test uses the text length before the new key is added. Keys are accepted only while
-        ' the box holds fewer than 256 characters.
-        If Len(tbContainerName.Text) < 256 Then
+        ' the box holds fewer than 255 characters.
+        If Len(tbContainerName.Text) < 255 Then
             ' The letter-or-underscore rule applies only while the box is empty. For example, "9"
             ' typed into an empty box is discarded, but "9" typed after "a" is kept.
             If Len(tbContainerName.Text) < 1 Then
