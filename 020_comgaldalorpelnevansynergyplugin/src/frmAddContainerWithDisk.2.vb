@@ -126,10 +126,10 @@ Partial Public Class frmAddContainerWithDisk
         cbRAIDType.Text = "RAID-DP"
 
 
-        ' The FS reserve readout is fixed at 10 here, and the tooltip text is built from that
-        ' readout.
+        ' The FS reserve readout is fixed at 10 here, and the tooltip text is built from the
+        ' snapshot reserve default.
         gcPctFSReserve.NumericIndicators.Item("Indicator1").Value = 10
-        ToolTip1.SetToolTip(Me.clDefaultSnapshotReserve, "Reset to default of " + CStr(gcPctFSReserve.NumericIndicators.Item("Indicator1").Value) + "%")
+        ToolTip1.SetToolTip(Me.clDefaultSnapshotReserve, "Reset to default of " + CStr(PublicDefaultPctSnapShotReserve) + "%")
 
         ' With container type "Aggregate" and a maximum of 16, the label reads "Maximum Aggregate
         ' Size" and then "(16 TB)" on a second line.
@@ -206,6 +206,7 @@ Partial Public Class frmAddContainerWithDisk
         End If
 
         frmEnter.Close()
+        frmEnter.Dispose()
     End Sub
 
     ''' <summary>
