@@ -209,7 +209,7 @@ Partial Public Class frmAddContainerWithDisk
         If iData > 0 And Not pbNameWarning.Visible And Not pbLowDriveQuantityWarning.Visible Then
             btOK.Enabled = True
         Else
-            btOK.Enabled = True
+            btOK.Enabled = False
         End If
     End Sub
 
@@ -219,7 +219,7 @@ Partial Public Class frmAddContainerWithDisk
 
     ''' <summary>
     ''' Accepts only Enter, Backspace and Delete (127), plus name characters while the text is under
-    ''' 256 characters; every other key is replaced with Chr(0).
+    ''' 255 characters; every other key is replaced with Chr(0).
     ''' </summary>
     Private Sub tbContainerName_KeyPress( _
         ByVal sender As System.Object, _
@@ -230,7 +230,7 @@ Partial Public Class frmAddContainerWithDisk
         If e.KeyChar = Chr(127) Then Exit Sub
         ' The first-character rule depends on the text length, not the caret, so it applies only
         ' while the box is empty: "9" is refused there, while "a9" can be typed.
-        If Len(tbContainerName.Text) < 256 Then
+        If Len(tbContainerName.Text) < 255 Then
             If Len(tbContainerName.Text) < 1 Then
                 If e.KeyChar = "_" Then Exit Sub
                 ' The exclusive ranges mean A–Z here, a–z below, and 0–9 in the later-character
@@ -253,7 +253,7 @@ Partial Public Class frmAddContainerWithDisk
 
     End Sub
     ''' <summary>
-    ''' Keeps the name icon in step as the text changes, without running Recalculate.
+    ''' Keeps the name icon and OK in step as the text changes, without running Recalculate.
     ''' </summary>
     Private Sub tbContainerName_TextChanged( _
         ByVal sender As System.Object, _
@@ -264,6 +264,7 @@ Partial Public Class frmAddContainerWithDisk
         Else
             pbNameWarning.Visible = True
         End If
+        btOK.Enabled = gcTotalDataDrives.NumericIndicators.Item("Indicator1").Value > 0 And Not pbNameWarning.Visible And Not pbLowDriveQuantityWarning.Visible
     End Sub
 #End Region
 

@@ -28,12 +28,14 @@ Public Class AdvancedCapacityTests
 
             ' RAID-DP is the RAID type chosen at first: one group of 10 disks has two parity disks.
             Dim parity As Double
+            Dim okEnabled As Boolean
             WhenShown(Of frmAddContainerWithDisk)(Sub(d)
                                                       CType(C(d, "lbAvailableDisk"), ListBox).SelectedIndex = 0
                                                       CType(C(d, "gcDiskQuantity"), Dundas.Gauges.WinControl.GaugeContainer).NumericIndicators("Indicator1").Value = 10
                                                       Click(C(d, "clAllocate"))
                                                       parity = CType(C(d, "gcTotalParityDrives"), Dundas.Gauges.WinControl.GaugeContainer).NumericIndicators("Indicator1").Value
                                                       CType(C(d, "tbContainerName"), TextBox).Text = "aggr1"
+                                                      okEnabled = CType(C(d, "btOK"), Button).Enabled
                                                       Click(C(d, "btOK"))
                                                   End Sub)
             Click(C(f, "clAddAggregate"))
@@ -41,6 +43,7 @@ Public Class AdvancedCapacityTests
             Assert.Contains("aggr1", all)
             Assert.Contains("Hot Spares: 4", all)
             Assert.Equal(2.0, parity)
+            Assert.True(okEnabled)                               ' the name typed after allocating enables OK
             Assert.Contains("RAID: RAID-DP", all)
 
             ' Right-click on the aggregate opens its menu; its Add FlexVol puts a FlexVol (no disks) under it.
