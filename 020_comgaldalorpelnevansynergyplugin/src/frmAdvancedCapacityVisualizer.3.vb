@@ -259,7 +259,7 @@ Partial Public Class frmAdvancedCapacityVisualizer
 					bHideProvisioning = False
 
 					nTradVolCount = CInt(GetContainerTypeCount(acDataModel, ContainerType.TraditionalVol))
-					nFlexVolCount = CInt(GetContainerTypeCount(acDataModel, ContainerType.FlexVol))
+					nFlexVolCount = CInt(GetContainerTypeCount(acDataModel, ContainerType.Aggregate))
 					If nTradVolCount > 0 Then
 						bShow_LUN = True
 						bHideLUNProvisioning = False
@@ -502,6 +502,7 @@ Partial Public Class frmAdvancedCapacityVisualizer
 			' Close runs whether or not the dialog was accepted, and only after the selected drive
 			' and quantity have been read from it.
 			frmAddDiskDrive.Close()
+			frmAddDiskDrive.Dispose()
 		Else
 			' Reached when the gauge pointer already equals or exceeds the platform maximum; no
 			' dialog opens and only a warning is shown, split over two lines by vbCrLf.
