@@ -1982,6 +1982,7 @@ Partial Class frmAdvancedCapacityVisualizer
         '
         'mnuMetaLUNLUNProvisioning
         '
+        Me.mnuMetaLUNLUNProvisioning.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuMetaLUNLUNProvisioningAddMetaLUN})
         Me.mnuMetaLUNLUNProvisioning.Image = CType(resources.GetObject("mnuMetaLUNLUNProvisioning.Image"), System.Drawing.Image)
         Me.mnuMetaLUNLUNProvisioning.Name = "mnuMetaLUNLUNProvisioning"
         Me.mnuMetaLUNLUNProvisioning.Size = New System.Drawing.Size(191, 24)
@@ -2209,6 +2210,7 @@ Partial Class frmAdvancedCapacityVisualizer
         '
         'mnuLunsLUNProvisioning
         '
+        Me.mnuLunsLUNProvisioning.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuLunsLUNProvisioningAddLUN})
         Me.mnuLunsLUNProvisioning.Image = CType(resources.GetObject("mnuLunsLUNProvisioning.Image"), System.Drawing.Image)
         Me.mnuLunsLUNProvisioning.Name = "mnuLunsLUNProvisioning"
         Me.mnuLunsLUNProvisioning.Size = New System.Drawing.Size(191, 24)
