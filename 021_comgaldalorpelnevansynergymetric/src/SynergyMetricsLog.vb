@@ -64,19 +64,20 @@ Partial Public Class SynergyMetricsLog
 
         SyncLock lckLog
             Try
-                Dim fs As FileStream = New FileStream(strFileName, FileMode.Append, FileAccess.Write, FileShare.Read)
-                If fs IsNot Nothing Then
-                    Dim sw As StreamWriter = New StreamWriter(fs)
-                    If sw IsNot Nothing Then
-                        Dim arrParms() As Object = _
-                            New Object() {ControlChars.Tab, getUnixTime(), strID, nCode, nSubCode, strData}
-                        Dim strNextRecord As String = String.Format(strMetricRecordFormat, arrParms)
+                Using fs As FileStream = New FileStream(strFileName, FileMode.Append, FileAccess.Write, FileShare.Read)
+                    If fs IsNot Nothing Then
+                        Dim sw As StreamWriter = New StreamWriter(fs)
+                        If sw IsNot Nothing Then
+                            Dim arrParms() As Object = _
+                                New Object() {ControlChars.Tab, getUnixTime(), strID, nCode, nSubCode, strData}
+                            Dim strNextRecord As String = String.Format(strMetricRecordFormat, arrParms)
 
-                        sw.WriteLine(strNextRecord)
-                        sw.Close()
-                        bSuccess = True
+                            sw.WriteLine(strNextRecord)
+                            sw.Close()
+                            bSuccess = True
+                        End If
                     End If
-                End If
+                End Using
             Catch ex As Exception
             End Try
         End SyncLock
