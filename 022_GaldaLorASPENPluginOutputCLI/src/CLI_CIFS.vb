@@ -217,6 +217,7 @@ Module CLI_CIFS
 
         Dim allCifsShares As New List(Of String)
         Dim aclDone As New List(Of String)
+        Dim addedShares As New List(Of String)
 
         allCifsShares.Clear()
         aclDone.Clear()
@@ -257,9 +258,10 @@ Module CLI_CIFS
                 ' always appended here.
                 volname = helper.GetVolumeNamebyID(vc.VolumeID) & "$"
                 newname = hostname & "_" & volname
-                If Not allCifsShares.Contains(newname) Then   ' if output list doesn't contain this share
+                If Not addedShares.Contains(newname) Then   ' if output list doesn't contain this share
                     newvolcmd = "cifs shares -add " & volname & " /vol/" & helper.GetVolumeNamebyID(vc.VolumeID) & " -f"
                     print_to_file(filename, newvolcmd)
+                    addedShares.Add(newname)
                 End If
 
                 If vc.PresetValue = "SDW" Then
@@ -369,7 +371,7 @@ Module CLI_CIFS
                     End If
                     print_to_file(filename, cmd)
                     If Not helper.FindEveryoneFullControlACL(CIFSShare.CIFSShareID) Then
-                        cmd = "cifs access -delete " & CIFSShare.Name & " Everyone " & """" & "Full Control" & """"
+                        cmd = "vfiler run " & vFilerName.Name & " " & "cifs access -delete " & CIFSShare.Name & " Everyone " & """" & "Full Control" & """"
                         print_to_file(filename, cmd)
                     End If
                 End If
