@@ -94,9 +94,9 @@ Module CLI_FlexVols
                         End If
                     End If
                     ' Volumes marked as already existing get a vol size line instead of vol
-                    ' create, built from the same pieces in the same order.
+                    ' create, with only the name and the size.
                     If FlexVolRow.ExistingObject Then
-                        MyOutputString = "vol size " & FlexVolRow.Name & defaultReserve & FlexVolRow.expAggregate & " " & FlexVolRow.Size & ASPEN_Util.ConvertToShortUnit(FlexVolRow.Unit)
+                        MyOutputString = "vol size " & FlexVolRow.Name & " " & FlexVolRow.Size & ASPEN_Util.ConvertToShortUnit(FlexVolRow.Unit)
                     Else
                         ' Example: name "data1", Guarantee "none", expAggregate "aggr1" and Size
                         ' 200 give "vol create data1 -s none aggr1 200" plus the short unit.
@@ -562,19 +562,19 @@ Module CLI_FlexVols
                         MyCreateUcode = True
                     Else
                         'see if the volume has LUNs if so set create_ucode to on.
-                        If FlexVolRow.GetLUNRows.Length > 0 Then
+                        If GetSourceFlexVolRow(FilerDS, FlexVolRow).GetLUNRows.Length > 0 Then
                             MyCreateUcode = True
                         End If
                     End If
                 Else
                     'see if the volume has LUNs if so set create_ucode to on.
-                    If FlexVolRow.GetLUNRows.Length > 0 Then
+                    If GetSourceFlexVolRow(FilerDS, FlexVolRow).GetLUNRows.Length > 0 Then
                         MyCreateUcode = True
                     End If
                 End If
             Else
                 'see if the volume has LUNs if so set create_ucode to on.
-                If FlexVolRow.GetLUNRows.Length > 0 Then
+                If GetSourceFlexVolRow(FilerDS, FlexVolRow).GetLUNRows.Length > 0 Then
                     MyCreateUcode = True
                 End If
             End If
@@ -613,4 +613,16 @@ Module CLI_FlexVols
         Next
 
     End Sub
+
+    ''' <summary>
+    ''' Returns the row in the data set's FlexVol table that has the same key as the given copy.
+    ''' </summary>
+    Private Function GetSourceFlexVolRow(ByVal FilerDS As FilerDataSet, ByVal FlexVolRow As FilerDataSet.FlexVolRow) As FilerDataSet.FlexVolRow
+        Dim keyColumns As DataColumn() = FilerDS.FlexVol.PrimaryKey
+        Dim keyValues(keyColumns.Length - 1) As Object
+        For i As Integer = 0 To keyColumns.Length - 1
+            keyValues(i) = FlexVolRow(keyColumns(i).ColumnName)
+        Next
+        Return CType(FilerDS.FlexVol.Rows.Find(keyValues), FilerDataSet.FlexVolRow)
+    End Function
 End Module

@@ -119,6 +119,8 @@ Public Class SdsTests
         Assert.Contains("snap reserve -A aggr1 5", lines)
         Assert.Contains("fcp set cfmode single_image", lines)
         Assert.Contains("qtree create /vol/vol1/q1", lines)
+        ' vol1 holds a LUN, so its volume options turn create_ucode on.
+        Assert.Contains("vol options vol1 create_ucode on", lines)
         ' The LUN's own mapping is written even with no further iGroup mappings.
         Assert.Contains(lines, Function(s) s.StartsWith("lun map /vol/vol1/") AndAlso s.EndsWith(" ig1 3"))
         Assert.Contains("Validate Output", seen)
