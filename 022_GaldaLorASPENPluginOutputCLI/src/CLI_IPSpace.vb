@@ -36,8 +36,8 @@ Module CLI_IPSpace
 			' The default-ipspace row never gets a create command of its own.
 			If row.Name <> "default-ipspace" Then	' Can't create the default IPSpace
 				command = "ipspace create " & row.Name
+				print_to_file(fName, command)
 			End If
-			print_to_file(fName, command)
 		Next
 
 	End Sub
