@@ -151,6 +151,7 @@ Module CLI_LUNs
 			If row.MappedTo = "" Then
 				' do nothing if lun is not mapped
 			ElseIf row.PresetValue = "SDW" Or row.PresetValue = "SDW_Cluster" Then
+				command = ""
 				' This is the filer's hostname, used as the server part of the LUN path.
 				hostName = helper.GetHostnamebyFilerID(row.FilerID)
 				volName = FilerDS.FlexVol.FindByFlexVolID(row.VolumeID).Name
@@ -205,7 +206,9 @@ Module CLI_LUNs
 				End If
 				' Double quotes are removed from MappedTo to form the file name.
 				fName = row.MappedTo.Replace("""", "") & "_snapdrive.txt"
-				print_to_file(fName, command)
+				If command <> "" Then
+					print_to_file(fName, command)
+				End If
 			End If
 		Next
 	End Sub
