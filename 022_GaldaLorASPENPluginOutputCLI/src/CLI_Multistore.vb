@@ -64,8 +64,8 @@ Module CLI_Multistore
 				For Each owner As CalreRix.FilerDataSet.FlexVolRow In FilerDS.FlexVol.Select("vFilerID = " & row.vFilerID)
 					command = command & "/vol/" & owner.Name & " "
 				Next
+				print_to_file(fName, command)
 			End If
-			print_to_file(fName, command)
 		Next
 	End Sub
 
@@ -93,8 +93,8 @@ Module CLI_Multistore
 					If row.protoNFS Then command = command & "proto=nfs "
 					If row.protoRSH Then command = command & "proto=rsh "
 
+					print_to_file(fName, command)
 				End If
-				print_to_file(fName, command)
 				If row.Name <> "vfiler0" Then
 					' The disallow line lists the disabled protocols, so each of the six protocols
 					' appears in exactly one of the two lines.
@@ -108,9 +108,9 @@ Module CLI_Multistore
 					' When all six protocols are enabled, the disallow line would name no
 					' protocol, so the command is emptied.
 					If row.protoCIFS AndAlso row.protoFTP AndAlso row.protoHTTP AndAlso row.protoiSCSI AndAlso row.protoNFS AndAlso row.protoRSH Then command = ""
+					print_to_file(fName, command)
 				End If
 			End If
-			print_to_file(fName, command)
 		Next
 
 	End Sub
@@ -133,9 +133,9 @@ Module CLI_Multistore
 					' For example, source vfiler vf1 and a DR row on filer f2 give "vfiler dr
 					' configure vf1@f2", written to f2's command file.
 					command = "vfiler dr configure " & sourceVF & "@" & filername
+					print_to_file(fName, command)
 				End If
 			End If
-			print_to_file(fName, command)
 		Next
 	End Sub
 
