@@ -158,7 +158,7 @@ Public Module CLI_Output_Engine
           open_file_writers(j).WriteLine(output)
         Catch ex As Exception
           MsgBox("Could not write output to " & outputfilefullpath & "(" & j & ")" & vbLf & "(" & output & ")" & vbLf & ex.StackTrace)
-          cleanup_open_files()
+          Throw
         End Try
         used_earlier = True
       End If
@@ -170,14 +170,14 @@ Public Module CLI_Output_Engine
     ' is replaced on the first write of this run.
     open_file_writers(open_files) = New System.IO.StreamWriter(outputfilefullpath)
     open_file_list(open_files) = outputfile
+    open_files = open_files + 1
 
     Try
-      open_file_writers(open_files).WriteLine(output)
+      open_file_writers(open_files - 1).WriteLine(output)
     Catch ex As Exception
-      MsgBox("Could not write output to " & outputfilefullpath & "(" & open_files & ")" & vbLf & "(" & output & ")" & vbLf & ex.StackTrace)
-      cleanup_open_files()
+      MsgBox("Could not write output to " & outputfilefullpath & "(" & open_files - 1 & ")" & vbLf & "(" & output & ")" & vbLf & ex.StackTrace)
+      Throw
     End Try
-    open_files = open_files + 1
   End Sub
   ''' <summary>
   ''' Closing each writer flushes it; resetting the count makes the next write start a fresh list of
