@@ -380,7 +380,7 @@ Partial Public Class frmVTLCapacity
         ' smaller; if enough full groups exist, that many give up one disk each, so 10 full and 4
         ' left becomes 6 large groups of 9 plus 5 small groups of 8, using all 94 disks.
         Dim numSpareDisksInLast = (maxDiskPerLD - 1) - numRgSmallType
-        If numSpareDisksInLast <= numRgLargeType Then
+        If numRgSmallType > 0 AndAlso numSpareDisksInLast <= numRgLargeType Then
             numRgLargeType = numRgLargeType - numSpareDisksInLast
             numRgSmallType = numSpareDisksInLast + 1
         Else

@@ -181,6 +181,10 @@ Public Class VTLCapacityTests
             Assert.Equal({"9.98", "19.95", "29.93"}, {C(f, "lblVal1to1").Text, C(f, "lblVal2to1").Text, C(f, "lblValCustTo1").Text})
             Assert.Equal({"24", "48"}, {C(f, "lblNumTapes1to1").Text, C(f, "lblNumTapes2to1").Text})
             Click(C(f, "bbCopyToMyPortfolio"))
+            ' 3 spares leave 25 disks: five full 4+1 groups, none split into smaller ones
+            C(f, "nUpDnHotSpares").Value = 3
+            Assert.Equal({5.0, 0.0}, {C(f, "gcRgLargeNum").NumericIndicators("Indicator1").Value, C(f, "gcRgSmallNum").NumericIndicators("Indicator1").Value})
+            Assert.Equal("9.50", C(f, "lblVal1to1").Text)
         End Using
         ' the copy in My Portfolio reopens with the same choices and figures
         Using f As New VTLCapacityPlugin.frmVTLCapacity(plugin, NullOwner.Copied)
