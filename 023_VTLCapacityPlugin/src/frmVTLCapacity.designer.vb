@@ -1812,7 +1812,7 @@ Partial Public Class frmVTLCapacity
 		Me.Name = "frmVTLCapacity"
 		Me.TabText = "VTL Capacity Planner"
 		Me.Text = "VTL Capacity Planner"
-		Me.TransparencyKey = System.Drawing.Color.White
+		Me.TransparencyKey = System.Drawing.Color.Empty
 		Me.gbConfigOpt.ResumeLayout(False)
 		Me.gbConfigOpt.PerformLayout()
 		CType(Me.gcNumCont, System.ComponentModel.ISupportInitialize).EndInit()
