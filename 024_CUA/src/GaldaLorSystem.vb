@@ -2,8 +2,8 @@
 ''' Holds one storage system's description as plain get/set properties over private backing fields:
 ''' platform, names, IDs, serial number, partner details, capacities and drive counts. No property
 ''' validates, derives or links values; each getter returns exactly what was last set, or the type's
-''' default. clusterNode is exposed as String but stored as Boolean, so every assignment goes
-''' through VB's string-to-Boolean conversion and reads come back as "True" or "False".
+''' default. clusterNode is exposed and stored as String, so it reads back the text last assigned,
+''' or "False" when it has never been set.
 ''' </summary>
 Public Class GaldaLorSystem
 
@@ -12,7 +12,7 @@ Public Class GaldaLorSystem
     Private systemID_value As String
     Private serialNumber_value As String
     Private DOT_value As String
-    Private clusterNode_value As Boolean
+    Private clusterNode_value As String = "False"
     Private partnerSystemName_value As String
     Private partnerSystemID_value As String
     Private maxRawCapacity_GB_value As Integer
