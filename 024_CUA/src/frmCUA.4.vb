@@ -282,6 +282,7 @@ Partial Public Class frmCUA
 
         CUAStatus.Items.Clear()
         systemTree.Nodes.Clear()
+        partnerTree.Nodes.Clear()
 
     End Sub
 
