@@ -8,7 +8,7 @@ Partial Public Class frmCUA
     'The test system collections - they are cloned for each test
 
     ''' <summary>
-    ''' The bar's minimum and value are set before its maximum, and the section bar replaces the
+    ''' The bar's minimum and maximum are set before its value, and the section bar replaces the
     ''' search bar while a section loads.
     ''' </summary>
     Private Sub asupsectionloader1_ProgressReported(ByVal sender As Object, ByVal e As com.galdalor.pelnevan.synergy.AsupWrangler.ProgressReportedEventArgs) Handles AsupSectionLoader1.ProgressReported
@@ -16,8 +16,8 @@ Partial Public Class frmCUA
         asupProgressBar.Visible = False
         sectionProgressBar.Visible = True
         sectionProgressBar.Minimum = e.Minimum
-        sectionProgressBar.Value = e.Value
         sectionProgressBar.Maximum = e.Maximum
+        sectionProgressBar.Value = e.Value
     End Sub
     Private Sub asupsectionload1_LoadCompleted(ByVal sender As Object, ByVal e As com.galdalor.pelnevan.synergy.AsupWrangler.LoadCompletedEventArgs) Handles AsupSectionLoader1.LoadCompleted
         Dim SysConfigString As String
@@ -47,7 +47,7 @@ Partial Public Class frmCUA
         configLineCount = BindingSource1.Find("Section", "SYSCONFIG-A")
         ' The writer is opened before the check, so sysconfig.txt is created or truncated even
         ' when the section is missing, and both branches must close it.
-        Dim sysconfigWriter As StreamWriter = New StreamWriter(configFileName)
+        Using sysconfigWriter As StreamWriter = New StreamWriter(configFileName)
         linesComplete = False
         If configLineCount > -1 Then
             fromAsupSearch = True
@@ -76,7 +76,7 @@ Partial Public Class frmCUA
                         ' A line is treated as continued if it contains the header marker or
                         ' "System ID", or if it ends with a comma. Only one further line is
                         ' appended, so a record split over three lines stays partly split.
-                        If InStr(SysConfigString, "GALDALOR") > 0 Or InStr(SysConfigString, "System ID") > 0 Or Strings.Right(SysConfigString, 1) = "," Then
+                        If (InStr(SysConfigString, "GALDALOR") > 0 Or InStr(SysConfigString, "System ID") > 0 Or Strings.Right(SysConfigString, 1) = ",") And Not configReader.EndOfStream Then
                             ' This reads an extra line inside the loop, which moves the reader
                             ' ahead, so the EndOfStream test below then applies to the line after
                             ' the joined one.
@@ -112,6 +112,7 @@ Partial Public Class frmCUA
             sysconfigWriter.Close()
             MsgBox("SYSCONFIG-A section not found in asup")
         End If
+        End Using
 
     End Sub
 
@@ -152,18 +153,18 @@ Partial Public Class frmCUA
             'parse the drive capacity field into GB and RPM chunks
             Do
                 ' GB digits are all characters before the first "G", and at least one character is
-                ' always taken; for "600GB/15K" this gives GBs = "600". The text must contain a
-                ' "G" after its first character for this loop to end.
+                ' always taken; for "600GB/15K" this gives GBs = "600". Without a "G" after its
+                ' first character, the rest of the text is taken.
                 GBs = GBs + Mid(capacityCombo.Text, i, 1)
                 i += 1
-            Loop Until Mid(capacityCombo.Text, i, 1) = "G"
+            Loop Until Mid(capacityCombo.Text, i, 1) = "G" Or i > Len(capacityCombo.Text)
             ' RPM digits start just after the first "/" and run up to the next "K", so "600GB/15K"
             ' gives RPMs = "15".
             i = InStr(capacityCombo.Text, "/") + 1
             Do
                 RPMs = RPMs + Mid(capacityCombo.Text, i, 1)
                 i += 1
-            Loop Until Mid(capacityCombo.Text, i, 1) = "K"
+            Loop Until Mid(capacityCombo.Text, i, 1) = "K" Or i > Len(capacityCombo.Text)
 
             'Add the objects to the datagrid
             Dim row() As String = {itemQuantity.Text, driveTypeCombo.Text, GBs, RPMs, loopCombo.Text, DisttoNextShelfComboBox1.Text}
@@ -268,10 +269,9 @@ Partial Public Class frmCUA
 
             If okToProceed Then
                 For i = 0 To upgradeGrid.Rows.Count - 1
-                    ' newLoop starts as True and becomes False at the first row whose loop choice
-                    ' is "New". It is never reset, so that row and every later row are passed to
-                    ' addShelves as False.
-                    If upgradeGrid.Rows(i).Cells("existingLoop").Value = "New" Then newLoop = False
+                    ' newLoop is set for each row: False when its loop choice is "New", otherwise
+                    ' True, and is passed to addShelves.
+                    If upgradeGrid.Rows(i).Cells("existingLoop").Value = "New" Then newLoop = False Else newLoop = True
                     ' Rows are planned in grid order against the same test collections, so ports
                     ' and loops used by earlier rows are not available to later ones.
                     addShelves(CInt(upgradeGrid.Rows(i).Cells("Quantity").Value), CStr(upgradeGrid.Rows(i).Cells("driveType").Value), CInt(upgradeGrid.Rows(i).Cells("capacity").Value), newLoop, CStr(upgradeGrid.Rows(i).Cells("DisttoNextShelf").Value))
@@ -508,8 +508,8 @@ Partial Public Class frmCUA
             'Now add a single slot of 4, if we need more ports
             If unusedSlots > 0 And Not loopAvailable Then
                 ' A new four-port adapter is modelled as four ports numbered and keyed by their
-                ' position, for example 8 through 11 when 8 ports already exist, plus one new loop
-                ' on the first port.
+                ' position, for example 8 through 11 when 8 ports already exist, plus new linked
+                ' loops on the first port and on the next free port.
                 Dim newPortA As New port
                 Dim newPortB As New port
                 Dim newPortC As New port
@@ -536,6 +536,16 @@ Partial Public Class frmCUA
                 newLoop.AportNumber = newPortA.portNumber
                 testLoops.Add(newLoop, testLoops.Count.ToString)
                 aLoopNumber = testLoops.Count - 1  'just created a new disk loop!
+                unusedSlots = unusedSlots - 1
+                newPortA.portStatus = "<UP>"
+                portsUnused = portsUnused + 3
+                aPort = CInt(newPortA.portNumber)
+                bPort = CInt(getBPort(aPort, newShelfType))
+                bLoopNumber = testLoops.Count - 1  'just created a new disk loop!
+                testLoops(aLoopNumber + 1).BportNumber = testLoops(bLoopNumber + 1).AportNumber
+                testLoops(bLoopNumber + 1).BportNumber = testLoops(aLoopNumber + 1).AportNumber
+                loopFound = True
+                loopAvailable = True
 
             End If
             ' addShelf receives shelfCounter, so each shelf is numbered by its position within
