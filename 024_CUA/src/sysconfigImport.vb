@@ -234,6 +234,8 @@ Module sysconfigImport
             If Not configReader.EndOfStream Then
                 line = configReader.ReadLine.ToString.Trim
                 lineNumber = lineNumber + 1
+            Else
+                Exit Do
             End If
 
         Loop Until Left(line, 4) = "slot"
@@ -787,9 +789,8 @@ Module sysconfigImport
                     firstDrive = 96
             End Select
 
-            ' k, the shelf's order within the loop, is what getDrives stores as each drive's shelf
-            ' address.
-            Call getDrives(drives, firstDrive, portText, inSynergy, SynergyDB, boundPlatform, driveCount, loopCount, shelfCount, k, currentRawCapacity)
+            ' The shelf ID read above is what getDrives stores as each drive's shelf address.
+            Call getDrives(drives, firstDrive, portText, inSynergy, SynergyDB, boundPlatform, driveCount, loopCount, shelfCount, shelfAddress, currentRawCapacity)
 
             shelfCount = shelfCount + 1
 
