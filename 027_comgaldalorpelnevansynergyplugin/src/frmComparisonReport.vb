@@ -285,7 +285,7 @@ Public Class frmComparisonReport
             & "and all of its sub project folders and objects?"
 
         ' DefaultButton2 makes No the default, so pressing Enter does not delete.
-        answer = MsgBox(strPrompt, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, _
+        answer = MsgBox(strPrompt, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
              "Delete Capacity Comparison Report Resource?")
 
         If answer = MsgBoxResult.Yes Then
