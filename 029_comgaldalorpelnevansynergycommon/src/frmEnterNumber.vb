@@ -321,6 +321,7 @@ Public Class frmEnterNumber
 
         ' In Enter mode no arithmetic is done; the value is only redisplayed and the next digit
         ' starts a new number.
+        Try
         Select Case CalculatorMode
             Case CalcMode.Add
                 ActiveNumber = PreviousNumber + ActiveNumber
@@ -337,6 +338,10 @@ Public Class frmEnterNumber
                     MsgBox("Division by zero not permitted.")
                 End If
         End Select
+        Catch ex As OverflowException
+            ' The shown value is kept when the result does not fit, but the mode is still reset below.
+            MsgBox("Result is too large.")
+        End Try
 
         gcNumber.NumericIndicators("Indicator1").Value = ActiveNumber
         gcNumber.Refresh()
