@@ -139,10 +139,10 @@ Partial Public Class frmIndustryComparativeCapacityVisualizer
         ' Best Practices Competition charts
         ' =================================
 
-        values = {18, 16.1022, 6.70925, 0.67138625, 18, 6.03786375}
+        values = {18, 16.1022, 6.70925, 0.67138625, 0, 6.03786375}
 
-        ' The competition's best-practice values are plotted as given. Snapshot is rounded to 18
-        ' and net usable to 6.04.
+        ' The competition's best-practice values are plotted as given. Snapshot is 0, and net
+        ' usable 6.70925 - 0.67138625 - 0 = 6.03786375 is rounded to 6.04.
         chartBestPracticesCompetition.Series("Marketing").Points(0).YValues(0) = Math.Round(values(0), 2)
         chartBestPracticesCompetition.Series("Right Sized").Points(0).YValues(0) = Math.Round(values(1), 2)
         chartBestPracticesCompetition.Series("Usable").Points(0).YValues(0) = Math.Round(values(2), 2)
