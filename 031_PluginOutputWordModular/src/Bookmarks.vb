@@ -34,10 +34,12 @@ Public Module Bookmarks
 
         ' The container paragraph that receives the bookmark tags that have to be kept.
         Dim containerNode As Paragraph = Nothing
-        ' If the bookmark end node has no siblings after it and is not in the last paragraph,
-        ' the first paragraph found from the current node onward becomes the container;
+        ' If the bookmark end node has no siblings after it, is not in the last paragraph and
+        ' the current node is not inside the paragraph of the bookmark end node, the first
+        ' paragraph found from the current node onward becomes the container;
         ' otherwise the parent of the bookmark end node is the container.
-        If bookmarkEndNode.NextSibling Is Nothing AndAlso bookmarkEndNode.ParentNode IsNot lastParagraph Then
+        If bookmarkEndNode.NextSibling Is Nothing AndAlso bookmarkEndNode.ParentNode IsNot lastParagraph AndAlso
+            currentNode.GetAncestor(NodeType.Paragraph) IsNot bookmarkEndNode.ParentNode Then
 
             ' The collecting walk below starts after currentNode, so moving currentNode onto this
             ' paragraph keeps the container out of the removal list.

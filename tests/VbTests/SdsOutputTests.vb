@@ -190,6 +190,27 @@ Public Class SdsOutputTests
         Assert.Contains("End of document for Acme", text)
         Assert.Null(project.FilerDS.Tables("AggregateView"))      ' the views are removed again
     End Sub
+
+    <Fact>
+    Public Sub Word_EmptyTableBookmarkRemovedWithItsText()
+        ' "Shelves: <DiskShelf>shelf list</DiskShelf>" ends its paragraph, and a paragraph follows; the project has no shelves.
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".doc")
+        Dim W = Function(t As String) New DocumentFormat.OpenXml.Wordprocessing.Run(New DocumentFormat.OpenXml.Wordprocessing.Text(t) With {.Space = DocumentFormat.OpenXml.SpaceProcessingModeValues.Preserve})
+        Using d = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Create(file, DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+            d.AddMainDocumentPart().Document = New DocumentFormat.OpenXml.Wordprocessing.Document(New DocumentFormat.OpenXml.Wordprocessing.Body(
+                New DocumentFormat.OpenXml.Wordprocessing.Paragraph(W("Shelves: "), New DocumentFormat.OpenXml.Wordprocessing.BookmarkStart With {.Id = "1", .Name = "DiskShelf"}, W("shelf list"), New DocumentFormat.OpenXml.Wordprocessing.BookmarkEnd With {.Id = "1"}),
+                New DocumentFormat.OpenXml.Wordprocessing.Paragraph(W("Volumes"))))
+        End Using
+        Dim doc As New Aspose.Words.Document(file)
+        Plugin_Output_Word_Modular.ModularWord.CycleBookmarks(doc, project.FilerDS)
+        doc.Save(file)
+        Dim text As String
+        Using d = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(file, False)
+            text = String.Concat(d.MainDocumentPart.Document.Body.Descendants(Of DocumentFormat.OpenXml.Wordprocessing.Text)().Select(Function(x) x.Text))
+        End Using
+        IO.File.Delete(file)
+        Assert.Equal("Shelves: Volumes", text)
+    End Sub
     <Fact>
     Public Sub Visio_FrontViewListsCabinetControllerAndShelf()
         Dim ds = project.FilerDS

@@ -35,6 +35,13 @@ namespace Aspose.Words
 
         public DocumentBase Document { get { return Owner; } }
 
+        /// <summary>The nearest enclosing node of the given type, or null.</summary>
+        public CompositeNode GetAncestor(NodeType ancestorType)
+        {
+            for (var p = Parent; p != null; p = p.Parent) if (p.NodeType == ancestorType) return p;
+            return null;
+        }
+
         public Node NextSibling
         {
             get
