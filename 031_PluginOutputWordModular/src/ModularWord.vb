@@ -256,6 +256,7 @@ Public Module ModularWord
                         ' AppendContent changes which paragraph is last.
                         Dim mergeSourceParagraph As Paragraph = destSection.Body.FirstParagraph.Clone(True)
                         Dim mergeDestinationParagraph As Paragraph = destDoc.LastSection.Body.LastParagraph
+                        destSection.Body.FirstParagraph.Remove()
 
                         'Append the content of the section to the destination document.
                         destDoc.LastSection.AppendContent(destSection)
@@ -263,9 +264,9 @@ Public Module ModularWord
                         'Migrate inline nodes from the cloned first paragraph to the end
                         'of the destination paragraph.
                         'Note: A paragraph only consists of run nodes as well as bookmarks, etc.
-                        For Each childNode As Node In mergeSourceParagraph.ChildNodes
-                            mergeDestinationParagraph.AppendChild(childNode)
-                        Next
+                        While mergeSourceParagraph.HasChildNodes
+                            mergeDestinationParagraph.AppendChild(mergeSourceParagraph.FirstChild)
+                        End While
 
                     Else
                         ' Later sections of the same source are appended as separate sections

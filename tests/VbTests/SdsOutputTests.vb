@@ -188,6 +188,7 @@ Public Class SdsOutputTests
         Assert.Contains("fas1FAS30707.3", text)
         Assert.Contains("vol12TB", text)
         Assert.Contains("End of document for Acme", text)
+        Assert.Equal(text.IndexOf("Storage Controllers"), text.LastIndexOf("Storage Controllers"))   ' a module's first paragraph is merged once, not also appended
         Assert.Null(project.FilerDS.Tables("AggregateView"))      ' the views are removed again
     End Sub
 

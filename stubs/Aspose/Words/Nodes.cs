@@ -130,6 +130,8 @@ namespace Aspose.Words
 
         public bool HasChildNodes { get { return Children.Count > 0; } }
 
+        public Node FirstChild { get { return Children.Count > 0 ? Children[0] : null; } }
+
         /// <summary>The child nodes; enumeration goes over the children as they were when it began.</summary>
         public NodeCollection ChildNodes { get { return new NodeCollection(this); } }
 
