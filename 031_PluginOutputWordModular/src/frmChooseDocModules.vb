@@ -126,8 +126,8 @@ Public Class frmChooseDocModules
             End If
 
             Dim tn As Syncfusion.Windows.Forms.Tools.TreeNodeAdv = New Syncfusion.Windows.Forms.Tools.TreeNodeAdv()
-            ' This text is the key that Remove_Doc and the preset loader use to find the node
-            ' again. If two folders hold the same file name, the first match in search order wins.
+            ' This text is the key that the preset loader uses to find the node again. If two
+            ' folders hold the same file name, the first match in search order wins.
             tn.Text = PageInfo(0)
             tn.Tag = New DocInfo(file, DocType.Doc)
             tn.ShowCheckBox = False
@@ -244,13 +244,13 @@ Public Class frmChooseDocModules
     End Sub
 
     ''' <summary>
-    ''' The left node is found again by text and re-enabled. The right node is removed only when
-    ''' that lookup succeeds.
+    ''' The left node is found again by its file path and re-enabled. The right node is removed
+    ''' only when that lookup succeeds.
     ''' </summary>
     Private Sub Remove_Doc(ByVal tn2 As Syncfusion.Windows.Forms.Tools.TreeNodeAdv)
 
         If Not tn2 Is Nothing Then
-            Dim tn1 As Syncfusion.Windows.Forms.Tools.TreeNodeAdv = FindTreeNode(tn2.Text, DocType.Doc, TreeViewAdv1.Root)
+            Dim tn1 As Syncfusion.Windows.Forms.Tools.TreeNodeAdv = FindDocNodeByPath(CType(tn2.Tag, DocInfo).Doc, TreeViewAdv1.Root)
             If Not tn1 Is Nothing Then
                 tn1.Enabled = True
                 tn2.Remove()
@@ -258,6 +258,15 @@ Public Class frmChooseDocModules
         End If
 
     End Sub
+
+    Private Function FindDocNodeByPath(ByVal Path As String, ByVal myNode As Syncfusion.Windows.Forms.Tools.TreeNodeAdv) As Syncfusion.Windows.Forms.Tools.TreeNodeAdv
+        For Each CN As Syncfusion.Windows.Forms.Tools.TreeNodeAdv In myNode.Nodes
+            If CType(CN.Tag, DocInfo).Type = DocType.Doc AndAlso CType(CN.Tag, DocInfo).Doc = Path Then Return CN
+            Dim found As Syncfusion.Windows.Forms.Tools.TreeNodeAdv = FindDocNodeByPath(Path, CN)
+            If Not found Is Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' Up and Down are enabled by the node's position: Up is disabled for the first node and Down
@@ -394,6 +403,7 @@ Public Class frmChooseDocModules
         ' requires, and members are taken in ascending Order.
         For Each PresetRow As DocsDataSet.PresetMembersRow In Me.DocsDataSet.PresetMembers.Select("Preset = '" & Replace(CStr(ComboBox1.SelectedValue), "'", "''") & "'", "Order ASC")
             Dim DocRow As DocsDataSet.DocListRow = Me.DocsDataSet.DocList.FindByDocName(PresetRow.DocName)
+            If DocRow Is Nothing Then Continue For
             ' Members with no matching module under the current language are skipped without a
             ' message.
             Dim DocNode = FindTreeNode(DocRow.DocName, DocType.Doc, TreeViewAdv1.Root)
