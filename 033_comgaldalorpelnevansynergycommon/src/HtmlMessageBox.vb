@@ -41,8 +41,9 @@ Public Class HtmlMessageBox
     Public Shared Function ShowMessage(ByVal owner As System.Windows.Forms.IWin32Window, ByVal title As String, ByVal message As String, Optional ByVal buttons() As String = Nothing, Optional ByVal defaultButton As Integer = 0) As Integer 'result is index into buttons array of the one that was clicked, or -1 if the user clicked the close icon (X)
         ' Each call builds a fresh dialog. The value returned is the clicked button index, not a
         ' DialogResult.
-        Dim msgbox As HtmlMessageBox = New HtmlMessageBox(title, message, buttons, defaultButton)
-        Return msgbox.ShowDialog(owner)
+        Using msgbox As HtmlMessageBox = New HtmlMessageBox(title, message, buttons, defaultButton)
+            Return msgbox.ShowDialog(owner)
+        End Using
     End Function
 
     Public Sub New(ByVal title As String, ByVal message As String, Optional ByVal buttons() As String = Nothing, Optional ByVal defaultButton As Integer = 0)
