@@ -598,6 +598,8 @@ Public Class LoginUtil
 
             End If
 
+            hrLoginResponse.Close()
+
             ' Unhook SSL callback
             iu.restoreHttpsCallback()
 
