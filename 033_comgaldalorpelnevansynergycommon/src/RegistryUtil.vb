@@ -13,8 +13,12 @@ Public Class RegistryUtil
 
     Public Shared Function checkFileAssociations() As Boolean
         Dim rkClassesRoot As RegistryKey = Registry.ClassesRoot
+        Dim rkELDataExtension As RegistryKey = Nothing, rkELDataType As RegistryKey = Nothing
+        Dim rkIcon As RegistryKey = Nothing, rkShell As RegistryKey = Nothing, rkVerb As RegistryKey = Nothing
+        Dim rkCommand As RegistryKey = Nothing, rkELDataContentType As RegistryKey = Nothing
 
-        Dim rkELDataExtension As RegistryKey = rkClassesRoot.OpenSubKey(EL_DATA_EXTENSION)
+        Try
+        rkELDataExtension = rkClassesRoot.OpenSubKey(EL_DATA_EXTENSION)
         If (rkELDataExtension Is Nothing) Then
             Return False
         End If
@@ -29,7 +33,7 @@ Public Class RegistryUtil
             Return False
         End If
 
-        Dim rkELDataType As RegistryKey = rkClassesRoot.OpenSubKey(EL_DATA_TYPE)
+        rkELDataType = rkClassesRoot.OpenSubKey(EL_DATA_TYPE)
         If (rkELDataType Is Nothing) Then
             Return False
         End If
@@ -39,7 +43,7 @@ Public Class RegistryUtil
             Return False
         End If
 
-        Dim rkIcon As RegistryKey = rkELDataType.OpenSubKey("DefaultIcon")
+        rkIcon = rkELDataType.OpenSubKey("DefaultIcon")
         If (rkIcon Is Nothing) Then
             Return False
         End If
@@ -50,12 +54,12 @@ Public Class RegistryUtil
             Return False
         End If
 
-        Dim rkShell As RegistryKey = rkELDataType.OpenSubKey("shell")
+        rkShell = rkELDataType.OpenSubKey("shell")
         If (rkShell Is Nothing) Then
             Return False
         End If
 
-        Dim rkVerb As RegistryKey = rkShell.OpenSubKey("open")
+        rkVerb = rkShell.OpenSubKey("open")
         If (rkVerb Is Nothing) Then
             Return False
         End If
@@ -65,7 +69,7 @@ Public Class RegistryUtil
             Return False
         End If
 
-        Dim rkCommand As RegistryKey = rkVerb.OpenSubKey("command")
+        rkCommand = rkVerb.OpenSubKey("command")
         If (rkCommand Is Nothing) Then
             Return False
         End If
@@ -80,7 +84,7 @@ Public Class RegistryUtil
         Dim strELDataContentType As String
         strELDataContentType = "MIME\Database\Content Type\" & EL_MIME_TYPE
 
-        Dim rkELDataContentType As RegistryKey = rkClassesRoot.OpenSubKey(strELDataContentType)
+        rkELDataContentType = rkClassesRoot.OpenSubKey(strELDataContentType)
         If (rkELDataContentType Is Nothing) Then
             Return False
         End If
@@ -91,6 +95,9 @@ Public Class RegistryUtil
         End If
 
         Return True
+        Finally
+            closeKeys(rkELDataExtension, rkELDataType, rkIcon, rkShell, rkVerb, rkCommand, rkELDataContentType)
+        End Try
 
     End Function
 
@@ -101,12 +108,15 @@ Public Class RegistryUtil
 
         ' default to fail
         Dim bSuccess As Boolean = False
+        Dim rkTypeInfo As RegistryKey = Nothing, rkFileType As RegistryKey = Nothing, rkIcon As RegistryKey = Nothing
+        Dim rkShell As RegistryKey = Nothing, rkOpen As RegistryKey = Nothing, rkCommand As RegistryKey = Nothing
+        Dim rkELContentType As RegistryKey = Nothing
 
         Try
             Dim rkClassesRoot As RegistryKey = Registry.ClassesRoot
 
             ' put in file association
-            Dim rkTypeInfo As RegistryKey = _
+            rkTypeInfo = _
                 openCreateRegistryKey(rkClassesRoot, EL_DATA_EXTENSION, True, True)
             Dim bUseResources As Boolean = False
             If (rkTypeInfo Is Nothing) Then
@@ -124,7 +134,7 @@ Public Class RegistryUtil
                 rkTypeInfo.SetValue("Content Type", EL_MIME_TYPE)
             End If
 
-            Dim rkFileType As RegistryKey = _
+            rkFileType = _
                 openCreateRegistryKey(rkClassesRoot, EL_DATA_TYPE, True, True)
             If (rkFileType Is Nothing) Then
                 Return False
@@ -135,7 +145,7 @@ Public Class RegistryUtil
                 rkFileType.SetValue("", EL_DATA_DESCRIPTION)
             End If
 
-            Dim rkIcon As RegistryKey = _
+            rkIcon = _
                 openCreateRegistryKey(rkFileType, "DefaultIcon", True, True)
             If (rkIcon Is Nothing) Then
                 Return False
@@ -147,13 +157,13 @@ Public Class RegistryUtil
                 rkIcon.SetValue("", strSenderIcon)
             End If
 
-            Dim rkShell As RegistryKey = _
+            rkShell = _
                 openCreateRegistryKey(rkFileType, "shell", True, True)
             If (rkShell Is Nothing) Then
                 Return False
             End If
 
-            Dim rkOpen As RegistryKey = _
+            rkOpen = _
                 openCreateRegistryKey(rkShell, "open", True, True)
             If (rkOpen Is Nothing) Then
                 Return False
@@ -165,7 +175,7 @@ Public Class RegistryUtil
             End If
 
             ' setup command
-            Dim rkCommand As RegistryKey = _
+            rkCommand = _
                 openCreateRegistryKey(rkOpen, "command", True, True)
             If (rkCommand Is Nothing) Then
                 Return False
@@ -181,7 +191,7 @@ Public Class RegistryUtil
             Dim strELDataContentType As String
             strELDataContentType = "MIME\Database\Content Type\" & EL_MIME_TYPE
 
-            Dim rkELContentType As RegistryKey = _
+            rkELContentType = _
                 rkClassesRoot.OpenSubKey(strELDataContentType, True)
             If (rkELContentType Is Nothing) Then
                 rkELContentType = rkClassesRoot.CreateSubKey( _
@@ -200,6 +210,8 @@ Public Class RegistryUtil
 
         Catch ex As Exception
             bSuccess = False
+        Finally
+            closeKeys(rkTypeInfo, rkFileType, rkIcon, rkShell, rkOpen, rkCommand, rkELContentType)
         End Try
 
         Return bSuccess
@@ -225,4 +237,12 @@ Public Class RegistryUtil
         Return rkey
 
     End Function
+
+    Private Shared Sub closeKeys(ByVal ParamArray keys() As RegistryKey)
+        For Each rk As RegistryKey In keys
+            If (Not (rk Is Nothing)) Then
+                rk.Close()
+            End If
+        Next
+    End Sub
 End Class
