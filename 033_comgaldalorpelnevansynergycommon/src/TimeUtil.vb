@@ -15,7 +15,7 @@ Public Class TimeUtil
     End Function
 
     Shared Function getElapsedMilliseconds(ByVal dateStart As DateTime)
-        Dim elapsedMilliSeconds As Integer
+        Dim elapsedMilliSeconds As Long
         elapsedMilliSeconds = Math.Floor((DateTime.Now() - dateStart).TotalMilliseconds)
         Return elapsedMilliSeconds
     End Function
