@@ -26,7 +26,7 @@ Public Module modKeyboardUtil
         lRet = ToAscii(uKeyCode, uScanCode, abyKeyState, alKeyTransBuffer, 0)
 
         ' The buffer starts as zeros, so when ToAscii produces no character this returns ChrW(0).
-        Return ChrW(alKeyTransBuffer(0))
+        Return ChrW(alKeyTransBuffer(0) And &HFFFF)
 
     End Function
 
