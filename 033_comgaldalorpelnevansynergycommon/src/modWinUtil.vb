@@ -82,8 +82,8 @@ Public Module modWinUtil
 
     Public Declare Function SetWindowTheme Lib "uxtheme.dll" (ByVal hWnd As IntPtr, Optional ByRef pszSubAppName As String = "", Optional ByRef pszSubIdList As String = "") As Integer
     Private Declare Function GetLastInputInfo Lib "user32.dll" (ByRef plii As LASTINPUTINFO) As Integer
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Long, ByVal wParam As Long, ByVal lParam As Long) As Long
-    Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Long, ByVal hWndInsertAfter As Long, ByVal x As Long, ByVal y As Long, ByVal cx As Long, ByVal cy As Long, ByVal wFlags As Long) As Long
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As IntPtr, ByVal hWndInsertAfter As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
     Private Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
     Private Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
     Private Declare Function AdjustWindowRect Lib "user32" (ByRef lpRect As RECT, ByVal dwStyle As Integer, ByVal bMenu As Integer) As Integer
@@ -206,7 +206,7 @@ Public Module modWinUtil
         ' SWP_NOMOVE and SWP_NOSIZE make SetWindowPos ignore the zero position and size, so only
         ' the z-order changes.
         flags = SetWindowPosFlags.SWP_NOMOVE Or SetWindowPosFlags.SWP_NOSIZE
-        SetWindowPos(Handle, SetWindowPosFlags.HWND_NOTOPMOST, 0, 0, 0, 0, flags)
+        SetWindowPos(New IntPtr(Handle), New IntPtr(SetWindowPosFlags.HWND_NOTOPMOST), 0, 0, 0, 0, flags)
     End Sub
 
     Public Sub MakeWindowTopMost(ByVal Handle As Long)
@@ -215,13 +215,13 @@ Public Module modWinUtil
         flags = SetWindowPosFlags.SWP_NOMOVE Or SetWindowPosFlags.SWP_NOSIZE
         ' HWND_TOPMOST keeps the window above all non-topmost windows until MakeWindowNormal moves
         ' it back.
-        SetWindowPos(Handle, SetWindowPosFlags.HWND_TOPMOST, 0, 0, 0, 0, flags)
+        SetWindowPos(New IntPtr(Handle), New IntPtr(SetWindowPosFlags.HWND_TOPMOST), 0, 0, 0, 0, flags)
     End Sub
 
     Public Sub SetWindowRedraw(ByVal handle As Long, ByVal bRedraw As Boolean)
         ' A wParam of 1 allows drawing and 0 stops it; drawing stays off until a matching call
         ' passes True.
-        SendMessage(handle, WindowMessage.WM_SETREDRAW, IIf(bRedraw, 1, 0), 0)
+        SendMessage(New IntPtr(handle), WindowMessage.WM_SETREDRAW, New IntPtr(If(bRedraw, 1, 0)), IntPtr.Zero)
     End Sub
 
 
