@@ -6,18 +6,19 @@ Public Module modXmlExport
     ''' </summary>
     Public Sub exportPortfolioToXml(ByVal tv As TreeView, ByVal strTitle As String, ByVal strSchemaFilename As String)
 
-        Dim dlg As New SaveFileDialog
+        Using dlg As New SaveFileDialog
 
-        dlg.Title = strTitle
-        dlg.Filter = "XML files (*.xml)|*.xml|All Files (*.*)|*.*"
-        dlg.AddExtension = True
-        dlg.OverwritePrompt = True
-        dlg.FileName = ""
-        If (dlg.ShowDialog = DialogResult.OK) Then
-            If (dlg.FileName <> "") Then
-                modXmlExport.saveTreeViewAsXML(tv, Trim(dlg.FileName), strSchemaFilename)
+            dlg.Title = strTitle
+            dlg.Filter = "XML files (*.xml)|*.xml|All Files (*.*)|*.*"
+            dlg.AddExtension = True
+            dlg.OverwritePrompt = True
+            dlg.FileName = ""
+            If (dlg.ShowDialog = DialogResult.OK) Then
+                If (dlg.FileName <> "") Then
+                    modXmlExport.saveTreeViewAsXML(tv, Trim(dlg.FileName), strSchemaFilename)
+                End If
             End If
-        End If
+        End Using
 
     End Sub
 
