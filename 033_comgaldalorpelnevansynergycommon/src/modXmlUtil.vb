@@ -28,7 +28,7 @@ Public Module modXmlUtil
     Private Const nXmlUpdateInterval = 3600
 
     Public Const strDefaultLocale As String = "en-US"
-    Private lastUpdateCheck As DateTime = DateTime.Now
+    Private lastUpdateCheck As DateTime = DateTime.MinValue
     Private cultureEnUS As CultureInfo = CultureInfo.GetCultureInfo(strDefaultLocale)
     Public fmtEnUs As NumberFormatInfo = cultureEnUS.NumberFormat
     Public fmtDateEnUs As DateTimeFormatInfo = cultureEnUS.DateTimeFormat
@@ -62,10 +62,11 @@ Public Module modXmlUtil
 
         If (doc Is Nothing) Then
             Try
-                Dim reader As System.Xml.XmlReader = _
+                Using reader As System.Xml.XmlReader = _
                     System.Xml.XmlReader.Create(strFileName, xmlReaderSettings)
-                doc = New XmlDocument()
-                doc.Load(reader)
+                    doc = New XmlDocument()
+                    doc.Load(reader)
+                End Using
             Catch ex As Exception
                 doc = Nothing
             End Try
@@ -96,14 +97,15 @@ Public Module modXmlUtil
         Dim doc As XmlDocument = Nothing
         If (IsNothing(strFilename) = False) Then
             If (System.IO.File.Exists(strFilename)) Then
-                Dim infile As New FileStream(strFilename, _
+                Using infile As New FileStream(strFilename, _
                                             FileMode.Open, FileAccess.Read)
-                Dim unpack As New GZipStream(infile, _
+                    Using unpack As New GZipStream(infile, _
                                           CompressionMode.Decompress)
 
-                doc = New XmlDocument()
-                doc.Load(unpack)
-                unpack.Close()
+                        doc = New XmlDocument()
+                        doc.Load(unpack)
+                    End Using
+                End Using
 
             End If
         End If
@@ -116,13 +118,14 @@ Public Module modXmlUtil
 
         If ((IsNothing(strFilename) = False) And
             (IsNothing(strXML) = False)) Then
-            Dim outfile As New FileStream(strFilename, _
+            Using outfile As New FileStream(strFilename, _
                                          FileMode.Create, FileAccess.Write, FileShare.None)
-            Dim pack As New GZipStream(outfile, _
+                Dim pack As New GZipStream(outfile, _
                                         CompressionMode.Compress)
-            Dim writer As New StreamWriter(pack)
-            writer.WriteLine(strXML)
-            writer.Close()
+                Dim writer As New StreamWriter(pack)
+                writer.WriteLine(strXML)
+                writer.Close()
+            End Using
         End If
 
     End Sub
@@ -133,12 +136,13 @@ Public Module modXmlUtil
 
         If ((IsNothing(strFilename) = False) And
             (IsNothing(xmlDoc) = False)) Then
-            Dim outfile As New FileStream(strFilename, _
+            Using outfile As New FileStream(strFilename, _
                                          FileMode.Create, FileAccess.Write, FileShare.None)
-            Dim pack As New GZipStream(outfile, _
+                Dim pack As New GZipStream(outfile, _
                                         CompressionMode.Compress)
-            xmlDoc.Save(pack)
-            pack.Close()
+                xmlDoc.Save(pack)
+                pack.Close()
+            End Using
         End If
 
     End Sub
@@ -378,7 +382,7 @@ Public Module modXmlUtil
 
         If Not (strLatestFilename Is Nothing) Then
             ' check for file existing in BACKUP folder
-            Dim strBackupFilename As String = strXmlBackupDir & strLatestFilename
+            Dim strBackupFilename As String = Path.Combine(strXmlBackupDir, strLatestFilename)
             If (File.Exists(strBackupFilename) = False) Then
                 Dim html = GetPageHTML(strLatestXML)
                 If Not (html Is Nothing) Then
@@ -430,17 +434,19 @@ Public Module modXmlUtil
         Try
             Dim request As WebRequest = WebRequest.Create(URL)
             request.Timeout = TimeoutSeconds * 1000
-            Dim response As WebResponse = request.GetResponse()
-            Dim stream As Stream = response.GetResponseStream()
+            Using response As WebResponse = request.GetResponse()
+                Dim stream As Stream = response.GetResponseStream()
 
-            Dim enc As Encoding = Encoding.GetEncoding("utf-8")
-            Dim reader As StreamReader = New StreamReader(stream, enc)
-            strResource = reader.ReadToEnd()
+                Dim enc As Encoding = Encoding.GetEncoding("utf-8")
+                Using reader As StreamReader = New StreamReader(stream, enc)
+                    strResource = reader.ReadToEnd()
+                End Using
 
-            If (Not response Is Nothing) Then
-                ' Closes the response for next use.
-                response.Close()
-            End If
+                If (Not response Is Nothing) Then
+                    ' Closes the response for next use.
+                    response.Close()
+                End If
+            End Using
         Catch ex As Exception
             strResource = Nothing
         End Try
