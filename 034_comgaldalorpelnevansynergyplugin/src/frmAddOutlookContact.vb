@@ -65,6 +65,7 @@ Public Class frmAddOutlookContact
                     ' gives 100.
                     ProgressBarAdv1.Value = (j / colitemcount) * 100
                     ProgressBarAdv1.Refresh()
+                    Try
                     ' Each missing field gets placeholder text, so every row fills all four
                     ' columns.
                     If Not objitem.FullName Is Nothing Then
@@ -106,6 +107,10 @@ Public Class frmAddOutlookContact
                     item.SubItems.Add(strTitle)
                     item.SubItems.Add(strEmailaddress)
                     item.SubItems.Add(strPhoneNumber)
+                    Catch ex As MissingMemberException
+                        ' Items other than contacts, such as distribution lists, lack these
+                        ' members and are skipped.
+                    End Try
                 Next
 
                 colitemcount = Nothing
