@@ -7,6 +7,8 @@ Public Class frmOrgChart
    Inherits SynergyForm
    Private AutoFormat As Boolean = False
    Private bDisableUpdateTreeView As Boolean = False
+   Private hashVisiting As New Hashtable
+   Private fmtCloneLocale As System.Globalization.NumberFormatInfo = Nothing
 
 
 #Region "Form Methods"
@@ -540,8 +542,11 @@ Public Class frmOrgChart
                Exit Select
          End Select
          AddInfotoImage()
-         SaveImage(saveFileDialog.FileName, imageFormat)
-         RemoveInfofromImage()
+         Try
+            SaveImage(saveFileDialog.FileName, imageFormat)
+         Finally
+            RemoveInfofromImage()
+         End Try
       End If
    End Sub
 
@@ -549,7 +554,11 @@ Public Class frmOrgChart
 
       If imageformat IsNot System.Drawing.Imaging.ImageFormat.Emf Then
          Dim image As System.Drawing.Image = Diagram1.View.ExportDiagramAsImage(True)
-         image.Save(filename, imageformat)
+         Try
+            image.Save(filename, imageformat)
+         Finally
+            image.Dispose()
+         End Try
       Else
          SaveDiagramAsEmf(filename)
       End If
@@ -710,9 +719,14 @@ Public Class frmOrgChart
                If parentObject.GetType Is GetType(MyPortfolioNode) Then
                   Dim mp As MyPortfolioNode = parentObject
                   mpParent = mp
-               ElseIf parentObject.GetType Is GetType(Group) Then
+               ElseIf parentObject.GetType Is GetType(Group) AndAlso Not hashVisiting.Contains(grpNode) Then
                   Dim grp As Group = parentObject
-                  mpParent = CreateGroupDataNode(grp, hashCreatedNodes, hashParents)
+                  hashVisiting.Add(grpNode, grpNode)
+                  Try
+                     mpParent = CreateGroupDataNode(grp, hashCreatedNodes, hashParents)
+                  Finally
+                     hashVisiting.Remove(grpNode)
+                  End Try
 
                End If
             End If
@@ -781,7 +795,7 @@ Public Class frmOrgChart
    End Function
    Private Function CleanString(ByVal originalString As String) As Object
       'Remove Carriage Returns from the Line Feeds
-      If originalString.Contains(vbCrLf) Then
+      If originalString.EndsWith(vbCrLf) Then
          CleanString = Trim(Mid(originalString, 1, Len(originalString) - 2))
       Else
          CleanString = Trim(originalString)
@@ -833,8 +847,8 @@ Public Class frmOrgChart
                         nStartYLocation = InStr(strData, "{X=", CompareMethod.Binary)
                         nCommaLocation = InStr(strData, ", Y=", CompareMethod.Binary)
                         nEndYLocation = InStr(strData, "}", CompareMethod.Binary)
-                        x = CDbl(Mid(strData, nStartYLocation + 3, nCommaLocation - (nStartYLocation + 3)))
-                        y = CDbl(Mid(strData, nCommaLocation + 4, nEndYLocation - (nCommaLocation + 4)))
+                        x = Double.Parse(Mid(strData, nStartYLocation + 3, nCommaLocation - (nStartYLocation + 3)), fmtCloneLocale)
+                        y = Double.Parse(Mid(strData, nCommaLocation + 4, nEndYLocation - (nCommaLocation + 4)), fmtCloneLocale)
                   End Select
                Next
          End Select
@@ -974,6 +988,7 @@ Public Class frmOrgChart
       End If
    End Sub
    Private Sub CloneFromOldData(ByVal mpSource As MyPortfolioNode, ByVal groupParent As Group, ByVal fmtLocale As System.Globalization.NumberFormatInfo)
+      fmtCloneLocale = fmtLocale
       ' Loop through all of the Child Nodes
       If mpSource Is Nothing = False Then
          For Each mpNode As MyPortfolioNode In mpSource.Children

@@ -57,6 +57,22 @@ Public Class OrgChartTests
         End Using
     End Sub
 
+    ' A chart kept in the older form and saved on a German system reopens with its shapes in place.
+    <Fact>
+    Public Sub OlderChartSavedInGermanReopensInPlace()
+        Dim plugin As New OrgChartBuilderPlugin()
+        Dim factory As MyPortfolioNodeFactory = MyPortfolioNodeFactory.Instance
+        Dim data As MyPortfolioDataRootNode = factory.createDataRootNode(plugin)
+        data.Specifications.SetChildNodeData("specs.locale", "de-DE")
+        Dim dept As MyPortfolioNode = factory.createDataNode(data.Results, "nodeGroupDepartment", 27, Nothing, "", "")
+        Dim sel As MyPortfolioNode = factory.createDataNode(dept, "nodeOrgChartSelectionsRoot", 0, Nothing, "Org Chart Selections", Nothing)
+        factory.createDataNode(sel, "nodeLocationPinPoint", 0, "Location.PinPoint", "{X=250,5, Y=100}", "{X=250,5, Y=100}")
+        Using f As New frmOrgChart(plugin, data)
+            Dim d As Controls.Diagram = C(f, "Diagram1")
+            Assert.Equal(250.5F, d.Model.Nodes.OfType(Of Group)().Single().PinPoint.X)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub OutlookContactsAreListedWithPlaceholdersForMissingFields()
         Using dlg = OpenOutlookDialog("Zoe Quinn" & vbTab & "Architect" & vbTab & "zoe@example.com" & vbTab & vbTab & "555-0100" & vbLf & "Adam Bell" & vbLf)
