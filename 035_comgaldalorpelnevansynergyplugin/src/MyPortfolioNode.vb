@@ -176,10 +176,14 @@ Public Class MyPortfolioNode
             End If
 
             ' Add to new parent
-            mpnParent = value
-            ' The new value must be a node with a Children list, because Add is called on it
-            ' directly. Neither isValidParent nor AllowChildren is consulted here.
-            mpnParent.Children.Add(Me)
+            mpnParent = Nothing
+            ' The new value is joined only if it allows children and has a Children list;
+            ' otherwise the node stays parentless, as in the constructor. isValidParent is not
+            ' consulted here.
+            If (value IsNot Nothing AndAlso value.AllowChildren AndAlso value.Children IsNot Nothing) Then
+                mpnParent = value
+                mpnParent.Children.Add(Me)
+            End If
         End Set
     End Property
 

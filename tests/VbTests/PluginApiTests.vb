@@ -215,6 +215,16 @@ Public Class PluginApiTests
         frm.Dispose()
     End Sub
 
+    ' A node taken out of its folder leaves the folder and stands alone.
+    <Fact>
+    Public Sub NodeTakenOutOfItsFolderStandsAlone()
+        Dim folder As MyPortfolioNode = Factory.createNewPortfolio().Children(0)
+        Dim note As New MyPortfolioNote(folder)
+        note.Parent = Nothing
+        Assert.DoesNotContain(note, folder.Children)
+        Assert.Null(note.Parent)
+    End Sub
+
     <Fact>
     Public Sub PasteAndDrop_AcceptOnlyTheParentsTheMenusAddTo()
         Dim folder As MyPortfolioNode = Factory.createNewPortfolio().Children(0)
