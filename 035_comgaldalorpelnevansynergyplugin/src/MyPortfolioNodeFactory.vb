@@ -381,6 +381,10 @@ Public Class MyPortfolioNodeFactory
                     If (nodeParent IsNot Nothing) Then
                         Select Case (nodeParent.XmlTagName)
                             Case "Specifications"
+                                Dim objSpecsLocale As Object = modXmlUtil.Get_Child_Element_Attribute_Value(node.ParentNode, "nodeLocale", "text")
+                                If (objSpecsLocale IsNot Nothing) Then
+                                    fmtDate = CultureInfo.GetCultureInfo(CStr(objSpecsLocale)).DateTimeFormat
+                                End If
                                 Select Case (strNodeType)
                                     Case "nodeLanguage"
                                         ' These data elements were factory default values used to display Synergy startup codes, and are now overriden by live code

@@ -225,6 +225,20 @@ Public Class PluginApiTests
         Assert.Null(note.Parent)
     End Sub
 
+    ' A legacy portfolio saved on a German system has its creation date read in German form.
+    <Fact>
+    Public Sub LegacyDatesAreReadInTheLocaleTheyWereSavedIn()
+        Dim doc As New XmlDocument()
+        doc.LoadXml("<nodeAllProjects><nodeMyProjects text=""My Projects""><nodeOrgChartRoot text=""Chart""><nodeSpecifications>" &
+                    "<nodeLocale text=""de-DE""/><nodeDate text=""15.03.2010""/><nodeTime text=""09:30:00""/>" &
+                    "</nodeSpecifications></nodeOrgChartRoot></nodeMyProjects></nodeAllProjects>")
+        Dim root As MyPortfolioRoot = Factory.createFromXmlDocument(doc)
+        Dim found As New ArrayList
+        MyPortfolioUtil.findDataRootNodes(root, found, False)
+        Dim data As MyPortfolioDataRootNode = CType(Assert.Single(found.ToArray()), MyPortfolioDataRootNode)
+        Assert.Equal(New Date(2010, 3, 15, 9, 30, 0), data.Specifications.Created)
+    End Sub
+
     <Fact>
     Public Sub PasteAndDrop_AcceptOnlyTheParentsTheMenusAddTo()
         Dim folder As MyPortfolioNode = Factory.createNewPortfolio().Children(0)
