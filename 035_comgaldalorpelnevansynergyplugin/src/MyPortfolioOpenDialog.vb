@@ -99,12 +99,16 @@ Public Class MyPortfolioOpenDialog
     Private Sub RefreshTree()
         ' Rebuilds the whole tree from the provider on each call. Nodes(0) below is the new root
         ' node, which is expanded and selected so the Open button state is recomputed.
+        If PortfolioProvider Is Nothing Then
+            Return
+        End If
         Dim mprnRoot As MyPortfolioRoot = PortfolioProvider.GetMyPortfolioRootNode()
         If Not mprnRoot Is Nothing Then
             Dim tnaRoot As Syncfusion.Windows.Forms.Tools.TreeNodeAdv = MyPortfolioNodeFactory.Instance.createTreeNodeAdv(mprnRoot, Nothing, False, True)
-            If Not tnaRoot Is Nothing Then
-                PruneTreeNodes(tnaRoot)
+            If tnaRoot Is Nothing Then
+                Return
             End If
+            PruneTreeNodes(tnaRoot)
 
             tvPortfolioTree.BeginUpdate()
             tvPortfolioTree.Nodes.Clear()
@@ -190,7 +194,7 @@ Public Class MyPortfolioOpenDialog
         If Not tvPortfolioTree.SelectedNode Is Nothing Then
             tvPortfolioTree.EnsureVisible(tvPortfolioTree.SelectedNode)
             tvPortfolioTree.SelectedNode.BringIntoView()
-        Else
+        ElseIf tvPortfolioTree.Nodes.Count > 0 Then
             ' With no selection, the root node is scrolled into view instead.
             tvPortfolioTree.EnsureVisible(tvPortfolioTree.Nodes(0))
             tvPortfolioTree.Nodes(0).BringIntoView()
@@ -199,7 +203,9 @@ Public Class MyPortfolioOpenDialog
 
     Private Sub btnCollapseAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCollapseAll.Click
         tvPortfolioTree.CollapseAll()
-        tvPortfolioTree.SelectedNode = tvPortfolioTree.Nodes(0)
+        If tvPortfolioTree.Nodes.Count > 0 Then
+            tvPortfolioTree.SelectedNode = tvPortfolioTree.Nodes(0)
+        End If
     End Sub
 
     Private Sub tvPortfolioTree_AfterSelect(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tvPortfolioTree.AfterSelect
