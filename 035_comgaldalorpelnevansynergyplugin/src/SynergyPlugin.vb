@@ -348,6 +348,7 @@ Public MustInherit Class SynergyPlugin
                                 Dim strMsg As String = "Type '" + ptypPlugin.Name + "' from plugin '" +
                                                                         Me.getPluginName() + "' is not a subclass of " +
                                                                         "SynergyForm."
+                                Throw New ApplicationException(strMsg)
                             End If
                         End If
                     Catch eplg As Exception
