@@ -186,8 +186,8 @@ Public Class SynergyPluginManager
 
     ''' <summary>
     ''' Clears the list and then rebuilds it. It first scans the plugins folder under the
-    ''' application directory. If the process's current directory differs from the application
-    ''' directory, it then scans the whole current-directory tree. Because duplicate ids are
+    ''' application directory. In debug builds, if the process's current directory differs from the
+    ''' application directory, it then scans the whole current-directory tree. Because duplicate ids are
     ''' skipped, the location scanned first wins for any id.
     ''' </summary>
     Private Sub loadPlugins()
@@ -200,12 +200,14 @@ Public Class SynergyPluginManager
         loadPlugins(dirInfo)
 
         ' debugging with plughins in STOCK directory
+#If DEBUG Then
         Dim dirParent As DirectoryInfo = New DirectoryInfo(AssemblyUtil.Instance.getApplicationDirectory())
         Dim dirCurrent As DirectoryInfo = New DirectoryInfo(Directory.GetCurrentDirectory())
 
         If (Not (dirParent.FullName = dirCurrent.FullName)) Then
             loadPlugins(dirCurrent)
         End If
+#End If
     End Sub
 
     ' Loads plugins recursively from a directory.
