@@ -87,10 +87,9 @@ Partial Class frmCapacityWizard
             Dim lParenthesisEnd As Integer = InStr(lblDiskDriveMix.Text, ")")
             Dim sDriveText As String = Mid(lblDiskDriveMix.Text, lParenthesisStart + 1, lParenthesisEnd - lParenthesisStart - 1)
 
-            ' The leading // makes XPath search the whole owning document rather than only
-            ' nodePlatform's children, so the first nodeDiskDrive anywhere whose text child
-            ' matches is used.
-            Dim nodeDriveSpec As XmlNode = nodePlatform.SelectSingleNode("//nodeDiskDrive[text=""" & sDriveText & """]")
+            ' The leading .// keeps the XPath search within nodePlatform's descendants, so the
+            ' first nodeDiskDrive under the selected platform whose text child matches is used.
+            Dim nodeDriveSpec As XmlNode = nodePlatform.SelectSingleNode(".//nodeDiskDrive[text=""" & sDriveText & """]")
             If nodeDriveSpec IsNot Nothing Then
                 ' The right-sized capacity drives the data disk count and usable space, while the
                 ' marketing capacity is used only for the raw figures.
