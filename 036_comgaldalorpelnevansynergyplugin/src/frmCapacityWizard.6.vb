@@ -44,6 +44,7 @@ Partial Public Class frmCapacityWizard
       Me.Refresh()
     End If
     frmEnterNumber.Close()
+    frmEnterNumber.Dispose()
     PopulatePlatformList()
   End Sub
 
