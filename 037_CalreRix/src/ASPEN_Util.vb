@@ -346,8 +346,7 @@ Public Module ASPEN_Util
 
     ''' <summary>
     ''' Each unit occupies the inclusive slot range from Slot to Slot + RU - 1; a unit is reported
-    ''' as colliding when either end of the item's range falls inside the compared unit's range in
-    ''' the same cabinet.
+    ''' as colliding when the item's range overlaps the compared unit's range in the same cabinet.
     ''' </summary>
     Public Function CabinetCollision(ByVal ItemCabinet As String, _
            ByVal ItemSlot As Long, ByVal ItemRU As Long, _
@@ -378,6 +377,8 @@ Public Module ASPEN_Util
         If ItemUpperSlot >= CompareLowerSlot And ItemUpperSlot <= CompareUpperSlot Then
             Return True
         ElseIf ItemLowerSlot <= CompareUpperSlot And ItemLowerSlot >= CompareLowerSlot Then
+            Return True
+        ElseIf ItemLowerSlot <= CompareLowerSlot And ItemUpperSlot >= CompareUpperSlot Then
             Return True
         End If
         Return False
@@ -602,7 +603,7 @@ Public Module ASPEN_Util
         Dim strProjName, strCustName, strSaveDir As String
         strCustName = Trim(customerName)
         strProjName = Trim(projectName)
-        If strCustName Is Nothing Or strProjName Is Nothing Then
+        If strCustName = "" Or strProjName = "" Then
             MsgBox("No company or project information saved.")
             GenerateSaveDirStandAlone = Nothing
             Exit Function
@@ -627,7 +628,8 @@ Public Module ASPEN_Util
     ''====================================================
     Public Function GetNextInstance(ByVal FilerDS As FilerDataSet, ByVal dr As DataRow, ByVal Name As String, ByVal myType As SDS_Globals.NodeType) As Long
         ' Counts the rows already named Name followed by "(" under the same filer, and under the
-        ' same volume for LUNs and qtrees, then returns that count plus one: with "vol(1)" and
+        ' same volume for LUNs and qtrees, then returns one more than the larger of that count and
+        ' the highest numeric suffix found: with "vol(1)" and
         ' "vol(2)" present, "vol" gives 3. Node types other than these three return 0. dr must
         ' have a FilerID column, and a VolumeID column for LUN and Qtree.
         Dim FilerID As Long = dr("FilerID")
@@ -637,15 +639,25 @@ Public Module ASPEN_Util
         Dim MyVolumeID As Long
         Select Case myType
             Case SDS_Globals.NodeType.FlexVolume
-                Return FilerDS.FlexVol.Select("FilerID = " + CStr(FilerID) + " AND Name like '" + FilterName + "(%'").Length + 1
+                Return GetNextSuffix(FilerDS.FlexVol.Select("FilerID = " + CStr(FilerID) + " AND Name like '" + FilterName + "(%'"), Name)
             Case SDS_Globals.NodeType.LUN
                 MyVolumeID = dr("VolumeID")
-                Return FilerDS.LUN.Select("FilerID = " + CStr(FilerID) + " AND VolumeID = " + CStr(MyVolumeID) + " AND Name like '" + FilterName + "(%'").Length + 1
+                Return GetNextSuffix(FilerDS.LUN.Select("FilerID = " + CStr(FilerID) + " AND VolumeID = " + CStr(MyVolumeID) + " AND Name like '" + FilterName + "(%'"), Name)
             Case SDS_Globals.NodeType.Qtree
                 MyVolumeID = dr("VolumeID")
-                Return FilerDS.Qtree.Select("FilerID = " + CStr(FilerID) + " AND VolumeID = " + CStr(MyVolumeID) + " AND Name like '" + FilterName + "(%'").Length + 1
+                Return GetNextSuffix(FilerDS.Qtree.Select("FilerID = " + CStr(FilerID) + " AND VolumeID = " + CStr(MyVolumeID) + " AND Name like '" + FilterName + "(%'"), Name)
         End Select
 
+    End Function
+
+    Private Function GetNextSuffix(ByVal rows As DataRow(), ByVal Name As String) As Long
+        Dim maxSuffix As Long = rows.Length
+        For Each row As DataRow In rows
+            Dim rowName As String = CStr(row("Name"))
+            Dim suffix As Long
+            If rowName.Length > Len(Name) + 1 AndAlso rowName.EndsWith(")") AndAlso Long.TryParse(rowName.Substring(Len(Name) + 1, rowName.Length - Len(Name) - 2), suffix) AndAlso suffix > maxSuffix Then maxSuffix = suffix
+        Next
+        Return maxSuffix + 1
     End Function
 
     ''====================================================
@@ -706,9 +718,9 @@ Public Module ASPEN_Util
         Dim myBackupDir As String = GenerateSaveDir(Basedir, Company, Project) + "\RecentSaveFiles"
         Dim curTime As DateTime = DateTime.Now
         ' The time stamp is passed as the version, so the name becomes
-        ' Company_Project_<stamp>.bak.ads; the parts are not zero-padded, so month 3, day 7 at
-        ' 9:05:02 contributes "37_952" after the year.
-        Dim mySaveFileName As String = GenerateSaveFileName(Basedir, Company, Project, CStr(curTime.Year) + CStr(curTime.Month) + CStr(curTime.Day) + "_" + CStr(curTime.Hour) + CStr(curTime.Minute) + CStr(curTime.Second) + ".bak")
+        ' Company_Project_<stamp>.bak.ads; the parts are zero-padded, so month 3, day 7 at
+        ' 9:05:02 contributes "0307_090502" after the year.
+        Dim mySaveFileName As String = GenerateSaveFileName(Basedir, Company, Project, CStr(curTime.Year) + curTime.Month.ToString("00") + curTime.Day.ToString("00") + "_" + curTime.Hour.ToString("00") + curTime.Minute.ToString("00") + curTime.Second.ToString("00") + ".bak")
         Dim myBackupFileName As String = myBackupDir + "\" + mySaveFileName
         If Not Directory.Exists(FixFileName(myBackupDir)) Then Directory.CreateDirectory(FixFileName(myBackupDir))
         Dim di As New DirectoryInfo(FixFileName(myBackupDir))
@@ -723,10 +735,10 @@ Public Module ASPEN_Util
             If Not fi(4).FullName.Contains("_AutoGenerate") Then File.Delete(fi(4).FullName)
         End If
 
-        If File.Exists(FixFileName(OriginalFile)) Then
+        If File.Exists(FixFileName(OriginalFile)) AndAlso Not File.Exists(FixFileName(myBackupFileName)) Then
             ' The current save file is moved, not copied, so after this call it no longer exists
-            ' at OriginalFile; File.Move throws if a backup with the same time-stamped name
-            ' already exists.
+            ' at OriginalFile. A backup already made in the same second is kept, and the file
+            ' then stays to be overwritten by the save.
             File.Move(FixFileName(OriginalFile), FixFileName(myBackupFileName))
         End If
     End Sub
@@ -824,7 +836,10 @@ Public Module ASPEN_Util
             ' VB string literals have no escapes, so this replaces two backslashes with one in a
             ' single pass: "P1\\RecentSaveFiles" becomes "P1\RecentSaveFiles", and four
             ' backslashes in a row become two.
+            ' A leading pair of backslashes, as in a network share path, is kept.
+            Dim isNetworkPath As Boolean = filename.StartsWith("\\")
             filename = filename.Replace("\\", "\")
+            If isNetworkPath Then filename = "\" + filename
         End If
         Return filename
     End Function
@@ -878,16 +893,16 @@ Public Module ASPEN_Util
     ''====================================================
     Public Function getNumberOfSpareDisks(ByVal diskcount As Integer) As Integer
         ' No disks need no spares, up to 100 disks need 2, and above 100 one more spare is added
-        ' for roughly every 84 further disks. The division is floating point and CInt rounds to
-        ' the nearest integer: 101 gives 3, 300 gives 4 ((300 - 100) / 84 = 2.38, rounded to 2,
-        ' plus 2), and 350 gives 5.
+        ' for roughly every 84 further disks. The division is floating point and the quotient is
+        ' rounded down: 101 gives 3, 300 gives 4 ((300 - 100) / 84 = 2.38, rounded down to 2,
+        ' plus 2), and 350 gives 4.
         If diskcount = 0 Then
             getNumberOfSpareDisks = 0
         Else
             getNumberOfSpareDisks = 2
             If diskcount > 100 Then
                 Dim temp As Double = CDbl(diskcount - 100) / 84
-                Dim num As Integer = CInt((diskcount - 100) / 84)
+                Dim num As Integer = CInt(Math.Floor(temp))
                 ' When the excess is an exact multiple of 84, the count is lowered by one: 268
                 ' gives temp = num = 2, so num becomes 1 and the result is 2 + 2 = 4.
                 If temp >= 1 AndAlso temp = num Then

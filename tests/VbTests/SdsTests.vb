@@ -85,6 +85,12 @@ Public Class SdsTests
         Assert.Equal("aggr1", g.project.FilerDS.Aggregate(0).Name)
         ' Loading rewrites the file and keeps the old one under the loaded project's RecentSaveFiles.
         Assert.Single(Directory.GetFiles(Path.Combine(outDir, "Acme", "Lab", "RecentSaveFiles"), "Acme_Lab_*.bak.ads"))
+        ' Saving again at once (its backup falls in the same second) still saves.
+        g.project.FilerDS.Aggregate(0).Name = "aggr2"
+        g.SaveProject()
+        Dim back As New FilerDataSet()
+        back.ReadXml(f.projectFile)
+        Assert.Equal("aggr2", back.Aggregate(0).Name)
     End Sub
 
     <Fact>
@@ -105,6 +111,14 @@ Public Class SdsTests
         Dim errs = f.project.ErrDS.List.Select("ErrorWarning = 'Error'").Select(Function(r) CStr(r("Description"))).ToList()
         Assert.Contains("Aggregate aggr1 100+% full.", errs)
         Assert.Empty(seen)
+    End Sub
+
+    <Fact>
+    Public Sub ErrorCheck_SpareMinimumGrowsWithDisksAndASlotRangeInsideAnotherCollides()
+        ' The spare minimum never drops as disks are added: 184 needs no fewer than 183.
+        Assert.True(ASPEN_Util.getNumberOfSpareDisks(184) >= ASPEN_Util.getNumberOfSpareDisks(183))
+        ' A 4-unit shelf at slot 10 covers the 1-unit controller at slot 11.
+        Assert.True(ASPEN_Util.CabinetCollision("1", 10, 4, "1", 11, 1))
     End Sub
 
     <Fact>
