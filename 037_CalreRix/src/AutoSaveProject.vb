@@ -88,7 +88,11 @@ Public Class AutoSaveProject
             ' Constraints are off so a file whose rows break the dataset's keys or relations can
             ' still load for the comparison.
             OutputFilerDS.EnforceConstraints = False
-            OutputFilerDS.ReadXml(FixFileName(filename))
+            Try
+                OutputFilerDS.ReadXml(FixFileName(filename))
+            Catch ex As Exception
+                Return False
+            End Try
             OutputFilerDS.AcceptChanges()
             retValue = CheckIsProjectUpdated(OutputFilerDS)
             OutputFilerDS = Nothing
@@ -204,10 +208,13 @@ Public Class AutoSaveProject
                     ElseIf primaryKeys(i).DataType.Name = "Char" Then
                         filter = filter & primaryKeys(i).ColumnName & " = '" & savedRow(primaryKeys(i).ColumnName).ToString().Replace("'", "''") & "'"
                     End If
-                    If i <> primaryKeys.Length - 1 Then
+                    If i <> primaryKeys.Length - 1 AndAlso filter <> "" AndAlso Not filter.EndsWith(" AND ") Then
                         filter &= " AND "
                     End If
                 Next
+                If filter.EndsWith(" AND ") Then
+                    filter = filter.Substring(0, filter.Length - 5)
+                End If
                 ' A saved row with no match in the live table is passed over, so only row counts
                 ' and matched rows decide the result.
                 currentRows = filerDS.Tables(tableName).Select(filter)
