@@ -1322,15 +1322,15 @@ Public Class DBHelper
         ' And binds tighter than Or, so the test is (not the checked model And slot > 39) Or
         ' (checked model And slot > 38). With a first shelf of that model, slot 39 counts as a
         ' collision; with another model it does not.
-        If (Not diskshelf(0).ShelfModel.Contains("DS4243")) And (slot > 39) Or (diskshelf(0).ShelfModel.Contains("DS4243") And slot > 38) Then
+        If diskshelf.Length > 0 AndAlso ((Not diskshelf(0).ShelfModel.Contains("DS4243")) And (slot > 39) Or (diskshelf(0).ShelfModel.Contains("DS4243") And slot > 38)) Then
             Return True
         End If
-        ' Finding the shelf being placed at the same cabinet and slot ends the whole check
-        ' with False, before the controllers are compared.
+        ' The shelf being placed, when found at the same cabinet and slot, is skipped and
+        ' the remaining shelves and controllers are still compared.
         For Each ds As FilerDataSet.DiskShelfRow In diskshelf
             If ds.DiskShelfID = diskShelfID AndAlso ds.Cabinet = cabinet AndAlso ds.CabinetSlot = slot Then
                 ' Dont check against myself
-                Return False
+                Continue For
             End If
             ' Once a shelf of the checked model has been seen, RU stays at 4 for every later
             ' comparison in the loop and for the controller checks below.
@@ -1452,7 +1452,7 @@ Public Class DBHelper
                 ' The sub-container total is divided by (1 - SnapReserve) to include the
                 ' snapshot reserve: 90 MB with SnapReserve 0.1 counts as 100 MB. The Double is
                 ' converted when it is added to the Long total.
-                size = size + GetVolumeSubContainerSize(VolRows(i).FlexVolID, VolRows(i).FractionalReserve) / (1 - VolRows(i).SnapReserve)
+                size = size + GetVolumeSubContainerSize(VolRows(i).FlexVolID, VolRows(i).FractionalReserve / 100) / (1 - VolRows(i).SnapReserve)
             End If
         Next
         Return size
@@ -2063,8 +2063,8 @@ Public Class DBHelper
             Case filerDS.Aggregate.TableName
                 parentidcol.Add("filerid", pid)
                 ' The copy returned here supplies the new AggregateID for the volume clones
-                ' below. If the copy fails, cloneStorageContainerRow returns Nothing and the
-                ' next use of naggr throws.
+                ' below. If the copy fails, cloneStorageContainerRow passes the exception on
+                ' to the caller.
                 Dim naggr As FilerDataSet.AggregateRow = cloneStorageContainerRow(srow, newname, parentidcol)
                 Dim dr1() As DataRow = srow.GetChildRows("FK_Aggregate_Flexvol")
                 For Each drow As DataRow In dr1
@@ -2225,8 +2225,7 @@ Public Class DBHelper
                     itags(filerDS.Aggregate.Columns("Name").Ordinal) = newName
                     For Each key In pdict.Keys
                         ' Each key must be a column of the table. Otherwise Columns(key) is
-                        ' Nothing, the exception is caught below, and the method returns
-                        ' Nothing.
+                        ' Nothing, and the exception is passed on to the caller.
                         itags(filerDS.Aggregate.Columns(key).Ordinal) = pdict.Item(key)
                     Next
                     nrow = filerDS.Aggregate.Rows.Add(itags)
@@ -2321,7 +2320,7 @@ Public Class DBHelper
 
             End Select
         Catch ex As Exception
-
+            Throw
         End Try
 
         Return nrow
