@@ -344,7 +344,7 @@ Public Module DataSet_Fixes
     Private Sub fixVFilerIDInFlexvol(ByVal filerDS As FilerDataSet, ByVal prow As FilerDataSet.ProjectRow)
 
         ' Skipped for projects stamped 4.7 or later; unstamped projects are always processed.
-        If (Not (prow.IsSDSVersionNumberNull)) AndAlso (prow.SDSVersionNumber >= 4.7) Then
+        If (prow IsNot Nothing) AndAlso (Not (prow.IsSDSVersionNumberNull)) AndAlso (prow.SDSVersionNumber >= 4.7) Then
             Return
         End If
         For Each fvrow As FilerDataSet.FlexVolRow In filerDS.FlexVol.Rows
@@ -369,7 +369,7 @@ Public Module DataSet_Fixes
 
         ' The test is strictly greater than 4.7, so a project at exactly 4.7 still gets this fix
         ' even though fixVFilerIDInFlexvol skips it.
-        If ((Not (prow.IsSDSVersionNumberNull)) AndAlso (prow.SDSVersionNumber > 4.7)) Then
+        If ((prow IsNot Nothing) AndAlso (Not (prow.IsSDSVersionNumberNull)) AndAlso (prow.SDSVersionNumber > 4.7)) Then
             Return
         End If
         For Each ssrow As FilerDataSet.StorageSystemRow In filerDS.StorageSystem.Rows
