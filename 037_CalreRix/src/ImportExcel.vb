@@ -283,7 +283,7 @@ Public Class ImportExcel
                     If primaryNewRecord Then
                         filerDS.Filer.AddFilerRow(filerRow0)
                     Else
-                        filerRow0.BeginEdit()
+                        filerRow0.EndEdit()
                     End If
                     ' CInt is needed because ArrayList.Contains compares with Equals. A boxed
                     ' UInteger never equals the Integer that GetFilerIDbyHostname returns in the
@@ -319,9 +319,9 @@ Public Class ImportExcel
                             End If
                         End If
                         filerRow1.SoftwareDiskOwnership = isHA
-                        ' The partner follows the primary's new-or-existing state. A new pair adds
-                        ' both filers, and an existing pair ends the edit on the partner.
-                        If primaryNewRecord Then
+                        ' A partner row that is not yet in the table is added, and an existing
+                        ' partner ends its edit.
+                        If filerRow1.RowState = DataRowState.Detached Then
                             filerDS.Filer.AddFilerRow(filerRow1)
                         Else
                             filerRow1.EndEdit()
@@ -373,7 +373,7 @@ Public Class ImportExcel
                             Dim numberOfShelf As Long = 0
                             Dim diskPerShelf As Long = 0
                             ' If the shelf count is not numeric, CLng throws before any shelf is
-                            ' added. The Catch below then drops the row without a message.
+                            ' added. The Catch below then reports the row.
                             numberOfShelf = CLng(NumberofShelves)
                             ' One shelf row is added per shelf. For example, "3" shelves with "24"
                             ' disks each gives three rows that each record 24 disks.
@@ -397,7 +397,7 @@ Public Class ImportExcel
                             filerDS.DiskShelf.AcceptChanges()
                             IsDisksImported = True
                         Catch ex As Exception
-
+                            MessageLog("Tab 'Disks' Row(" & rowIndex & ")-> Controller " & controllerName & ": " & ex.Message)
                         End Try
                     Else
                         MessageLog("Tab 'Disks' Row(" & rowIndex & ")-> Controller " & controllerName & " does not exists in the spreadsheet")
@@ -484,13 +484,10 @@ Public Class ImportExcel
                         row0.UsableSize = String.Format("{0:F0} GB", CLng(sc.AggrUsableSize(row0) / 1024))
 
                         Try
-                            ' The flag is set before the add. Together with the empty Catch, this
-                            ' lets a later Flexvol sheet run even if this add throws.
-                            IsAggregateImported = True
                             If newRecord Then
                                 filerDS.Aggregate.AddAggregateRow(row0)
                             Else
-                                row.EndEdit()
+                                row0.EndEdit()
                             End If
                             ' The group count is the disk count divided by the RG size, rounded
                             ' up. For example, 30 disks with RG size 16 gives 30 \ 16 = 1, plus 1
@@ -526,12 +523,13 @@ Public Class ImportExcel
                                 RGrow.AcceptChanges()
                                 RGDrow.AcceptChanges()
                             Next
+                            ' The flag and the ID are set only once the aggregate and its RAID
+                            ' groups are written, so the Flexvol sheet sees only those.
+                            IsAggregateImported = True
+                            arrAggregates.Add(row0.AggregateID)
                         Catch ex As Exception
-
+                            MessageLog("Tab 'Aggregate' Row(" & rowIndex & ")-> Aggregate " & aggregateName & ": " & ex.Message)
                         End Try
-                        ' The ID is recorded even if the Try block failed, so that row still
-                        ' counts as imported for the Flexvol sheet.
-                        arrAggregates.Add(row0.AggregateID)
                     Else
                         MessageLog("Tab 'Aggregate' Row(" & rowIndex & ")-> Controller " & controllerName & " does not exists in the spreadsheet")
                     End If
@@ -633,12 +631,12 @@ Public Class ImportExcel
                                     ' The flag is set only after the add or edit succeeds, so a
                                     ' failure here does not enable the Qtree and LUN sheets.
                                     IsFlexVolImported = True
+                                    ' The ID is recorded only after the add or edit succeeds, so
+                                    ' the Qtree and LUN sheets see only written volumes.
+                                    arrFlexVol.Add(row0.FlexVolID)
                                 Catch ex As Exception
-
+                                    MessageLog("Tab 'FlexVol' Row(" & rowIndex & ")-> Volume " & volumeName & ": " & ex.Message)
                                 End Try
-                                ' The ID is recorded after the Try block, so the Qtree and LUN
-                                ' sheets treat the volume as imported even if the add threw.
-                                arrFlexVol.Add(row0.FlexVolID)
                             Else
                                 MessageLog("Tab 'FlexVol' Row(" & rowIndex & ")-> Aggregate " & aggregateName & " does not exists in the spreadsheet")
                             End If
@@ -783,10 +781,12 @@ Public Class ImportExcel
                                             End If
                                         Else
                                             MessageLog("Tab 'LUN' Row(" & rowIndex & ")-> QTree " & qTree & " does not exists in the spreadsheet")
+                                            rowIndex += 1
                                             Continue For
                                         End If
                                     Else
                                         MessageLog("Tab 'LUN' Row(" & rowIndex & ")-> QTree " & qTree & " does not exists in the system")
+                                        rowIndex += 1
                                         Continue For
                                     End If
                                 Else
