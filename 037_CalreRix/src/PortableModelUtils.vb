@@ -31,7 +31,9 @@ Public Class PortableModelUtils
             ssRow.DM_OSId = os_id
             ' The platform id comes from the storage system's own Model, while ImportedModel below
             ' records the primary filer's model text as a fallback for the import side.
-            ssRow.DM_PlatformModelId = SynergyDataManager.getInstance.getGaldaLorPlatform(sdsSS.Model).PlatformModelId
+            If SynergyDataManager.getInstance.getGaldaLorPlatform(sdsSS.Model) IsNot Nothing Then
+                ssRow.DM_PlatformModelId = SynergyDataManager.getInstance.getGaldaLorPlatform(sdsSS.Model).PlatformModelId
+            End If
             ssRow.ImportedModel = FilerDS.Filer.FindByFilerID(sdsSS.PrimaryFilerID).Model
             ' The raw version string is kept alongside DM_OSId so ClonePortableModel can still
             ' recover the version when the id is -1.
@@ -70,11 +72,11 @@ Public Class PortableModelUtils
                         volRow.AggregateId = aggrRow.AggregateId
                         volRow.Name = sdsFlexVol.Name
                         volRow.SecurityStyle = sdsFlexVol.SecurityStyle
-                        ' Copied unchanged into the percent column; the import side divides it by
-                        ' 100 before storing it back.
-                        volRow.SnapReserve_Pct = sdsFlexVol.SnapReserve
-                        ' GetSizeInBytes returns the value WAFL.ConvertSize gives for unit "MB",
-                        ' and that number is stored here.
+                        ' Converted from a fraction to a percent for this column; the import side
+                        ' divides it by 100 before storing it back.
+                        volRow.SnapReserve_Pct = sdsFlexVol.SnapReserve * 100
+                        ' GetSizeInBytes scales the value WAFL.ConvertSize gives for unit "MB" to
+                        ' bytes, and that number is stored here.
                         volRow.ProvisionedSize_Bytes = GetSizeInBytes(sdsFlexVol.Size, sdsFlexVol.Unit)
                         volRow.CommaDelimitedOptions = GetVolCommaDelimitedOptions(sdsFlexVol)
                         volRow.CommaDelimitedStatus = GetVolCommaDelimitedStatus(sdsFlexVol)
@@ -183,7 +185,8 @@ Public Class PortableModelUtils
     Private Function GetAggrCommaDelimitedStatus(ByVal drAggregate As FilerDataSet.AggregateRow) As String
         Dim commadelimitedoptionstatus As String = ""
 
-        commadelimitedoptionstatus += drAggregate.RAIDType + ","
+        If Not drAggregate.IsRAIDTypeNull Then commadelimitedoptionstatus += drAggregate.RAIDType
+        commadelimitedoptionstatus += ","
         If drAggregate.RootAggr Then
             commadelimitedoptionstatus += "aggr"
         End If
@@ -193,8 +196,7 @@ Public Class PortableModelUtils
 
     ''' <summary>
     ''' Every key is always written with "on" or "off" when its column is set. For a null column
-    ''' only "Key=" is appended with no value or comma, so the next key follows directly, and the
-    ''' parser then sees a piece with two "=" signs and skips it.
+    ''' the key is left out.
     ''' </summary>
     Private Function GetVolCommaDelimitedOptions(ByVal drFlexVol As FilerDataSet.FlexVolRow) As String
         Dim comadelimitedoptions As String = ""
@@ -208,7 +210,7 @@ Public Class PortableModelUtils
             comadelimitedoptions += "off,"
         End If
 
-        comadelimitedoptions += "NoSnap="
+        If Not drFlexVol.IsNoSnapNull Then comadelimitedoptions += "NoSnap="
         If Not drFlexVol.IsNoSnapNull Then
             If drFlexVol.NoSnap Then
                 comadelimitedoptions += "on,"
@@ -217,7 +219,7 @@ Public Class PortableModelUtils
             End If
         End If
 
-        comadelimitedoptions += "NoSnapDir="
+        If Not drFlexVol.IsNoSnapDirNull Then comadelimitedoptions += "NoSnapDir="
         If Not drFlexVol.IsNoSnapDirNull Then
             If drFlexVol.NoSnapDir Then
                 comadelimitedoptions += "on,"
@@ -226,7 +228,7 @@ Public Class PortableModelUtils
             End If
         End If
 
-        comadelimitedoptions += "Create_Ucode="
+        If Not drFlexVol.IsCreateUcodeNull Then comadelimitedoptions += "Create_Ucode="
         If Not drFlexVol.IsCreateUcodeNull Then
             If drFlexVol.CreateUcode Then
                 comadelimitedoptions += "on,"
@@ -235,7 +237,7 @@ Public Class PortableModelUtils
             End If
         End If
 
-        comadelimitedoptions += "Convert_Ucode="
+        If Not drFlexVol.IsConvertUcodeNull Then comadelimitedoptions += "Convert_Ucode="
         If Not drFlexVol.IsConvertUcodeNull Then
             If drFlexVol.ConvertUcode Then
                 comadelimitedoptions += "on,"
@@ -244,7 +246,7 @@ Public Class PortableModelUtils
             End If
         End If
 
-        comadelimitedoptions += "NVFail="
+        If Not drFlexVol.IsNVFailNull Then comadelimitedoptions += "NVFail="
         If Not drFlexVol.IsNVFailNull Then
             If drFlexVol.NVFail Then
                 comadelimitedoptions += "on,"
@@ -308,14 +310,13 @@ Public Class PortableModelUtils
     End Function
 
     ''' <summary>
-    ''' Delegates to WAFL.ConvertSize with target unit "MB" and returns that result without further
-    ''' scaling.
+    ''' Delegates to WAFL.ConvertSize with target unit "MB" and scales that result to bytes.
     ''' </summary>
     Private Function GetSizeInBytes(ByVal Size As Long, ByVal Unit As String) As Long
         Dim sizeInBytes As Long
         Dim sizeInMB As Long
         sizeInMB = WAFL.ConvertSize(Size, Unit, "MB")
-        sizeInBytes = sizeInMB
+        sizeInBytes = sizeInMB * 1024 * 1024
 
         Return sizeInBytes
     End Function

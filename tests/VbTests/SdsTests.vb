@@ -158,6 +158,10 @@ Public Class SdsTests
         Assert.Equal("fas1", h.project.FilerDS.Filer(0).Hostname)
         Assert.Equal("aggr1", h.project.FilerDS.Aggregate(0).Name)
         t.Stop()
+        ' The volume keeps its size and snap reserve through the portable model (bytes, percent).
+        Dim vol1 = h.project.FilerDS.FlexVol.Cast(Of FilerDataSet.FlexVolRow)().Single(Function(v) v.Name = "vol1")
+        Assert.Equal("500 GB", vol1.Size & " " & vol1.Unit)
+        Assert.Equal(0.2, CDbl(vol1.SnapReserve), 3)
     End Sub
     ' Fills the shipped import workbook (headers in row 2 from column B) with a FAS3070 pair fas1/fas2.
     Private Function ImportWorkbook() As String
