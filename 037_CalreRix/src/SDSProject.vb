@@ -440,17 +440,23 @@ Public Class SDSProject
         Return createMyPortfolioDataNode(myplugin, mpRoot)
     End Function
 
+    Private customerFileWatcher As FileSystemWatcher
+
     ''' <summary>
-    ''' Watches only for last-write changes to customer.xml in the fixed folder. The watcher lives
-    ''' in a local variable and is reachable only through the handler it raises.
+    ''' Watches only for last-write changes to customer.xml in the fixed folder. The watcher is
+    ''' kept in a field, and any earlier watcher is disposed when a new one is started.
     ''' </summary>
     Public Sub Watch_CustomerFileUpdated()
+        If customerFileWatcher IsNot Nothing Then
+            customerFileWatcher.Dispose()
+        End If
         Dim sdsWatcher As New FileSystemWatcher
         sdsWatcher.Path = "C:\ASPEN"
         sdsWatcher.Filter = "customer.xml"
         sdsWatcher.EnableRaisingEvents = True
         sdsWatcher.NotifyFilter = System.IO.NotifyFilters.LastWrite
         AddHandler sdsWatcher.Changed, AddressOf onCustomerFileChangeHandler
+        customerFileWatcher = sdsWatcher
     End Sub
 
     Private Sub onCustomerFileChangeHandler(sender As Object, e As System.IO.FileSystemEventArgs)
