@@ -27,10 +27,10 @@ Public Class SpaceCalculator
 
         count = aggrs.Length
         For Each ar In aggrs
-            s = AggrUsableSize(ar, "MB")
-            size = size + s
+            s = s + AggrUsableSize(ar, "MB")
         Next
-        If unit <> "MB" Then size = WAFL.ConvertSize(size, "MB", unit)
+        If unit <> "MB" Then s = WAFL.ConvertSize(s, "MB", unit)
+        size = size + s
     End Sub
 
 
@@ -49,10 +49,10 @@ Public Class SpaceCalculator
 
         count = aggrs.Length
         For Each ar In aggrs
-            s = getAggrRawGBSize(ar)
-            size = size + s
+            s = s + getAggrRawGBSize(ar)
         Next
-        If unit <> "GB" Then size = WAFL.ConvertSize(size, "GB", unit)
+        If unit <> "GB" Then s = WAFL.ConvertSize(s, "GB", unit)
+        size = size + s
     End Sub
 
 
@@ -125,7 +125,7 @@ Public Class SpaceCalculator
         If Not fr.AutoSize Then
             s = WAFL.ConvertSize(fr.Size, fr.Unit, unit)
         Else
-            s = helper.GetVolumeSubContainerSize(fr.FlexVolID, fr.FractionalReserve, False) * (1 + fr.SnapReserve)
+            s = helper.GetVolumeSubContainerSize(fr.FlexVolID, fr.FractionalReserve / 100, False) * (1 + fr.SnapReserve)
             s = WAFL.ConvertSize(s, "MB", unit)
         End If
         Return s
@@ -191,7 +191,7 @@ Public Class SpaceCalculator
                     ' A fixed-size volume here excludes its snapshot reserve, where provisioned
                     ' space adds it: 100 GB with SnapReserve 0.2 counts as 80 GB. An autosized
                     ' volume counts its contents without any snapshot factor.
-                    If drFlexVol.AutoSize Then s = helper.GetVolumeSubContainerSize(drFlexVol.FlexVolID, drFlexVol.FractionalReserve, False) _
+                    If drFlexVol.AutoSize Then s = helper.GetVolumeSubContainerSize(drFlexVol.FlexVolID, drFlexVol.FractionalReserve / 100, False) _
                     Else s = WAFL.ConvertSize(drFlexVol.Size * (1 - drFlexVol.SnapReserve), drFlexVol.Unit, "MB")
                     size = size + WAFL.ConvertSize(s, "MB", arow.Unit)
                 Case 6 ' LUN
@@ -201,7 +201,7 @@ Public Class SpaceCalculator
                     ' A qtree has no size of its own, so the contents of its parent volume are
                     ' counted instead.
                     drFlexVol = Me.filerDS.Qtree.FindByQtreeID(drow.ContainerID).FlexVolRow
-                    s = helper.GetVolumeSubContainerSize(drFlexVol.FlexVolID, drFlexVol.FractionalReserve, False)
+                    s = helper.GetVolumeSubContainerSize(drFlexVol.FlexVolID, drFlexVol.FractionalReserve / 100, False)
                     size = size + WAFL.ConvertSize(s, "MB", arow.Unit)
 
 
