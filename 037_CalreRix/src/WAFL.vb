@@ -228,8 +228,8 @@ Public Module WAFL
 
         If Unit <> "GB" Then
             ' Size is converted to whole GB only after retSize is computed, so this affects only
-            ' the metadata tier; 1500 MB becomes about 1.46 GB, which CLng rounds to 1.
-            Size = CLng(UnitConvert(Unit, "GB") * Size)
+            ' the metadata tier; 1500 MB becomes about 1.46 GB, which is truncated to 1.
+            Size = CLng(Math.Floor(UnitConvert(Unit, "GB") * Size))
         End If
         ' When SpaceForSnapShots is 0, SnapReserveSize is already 0. This branch therefore adds
         ' metadata only to reserved LUNs without snapshot space: 20 MB under 2 GB, 100 MB under 10
