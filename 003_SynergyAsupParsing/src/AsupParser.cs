@@ -58,6 +58,7 @@ namespace Synergy.AsupParsing
 		public void Parse(AsupContents asup)
 		{
 			CurrentAsup = asup;
+			SendingController = null;
 			ScrapeAsupToSectionContent(asup);
 			ParseAsupInfo();
 
