@@ -126,7 +126,7 @@ namespace Synergy.AsupParsing.Expressions
         /// New for DataONTAP 7.3.X
         /// </summary>
         public static readonly Regex ModuleTypeInBlockHeader = new Regex(@"Module\stype:\s+
-             (?<module_type>\S+)",RegexOptions.IgnorePatternWhitespace);
+             (?<module_type>[^;\s]+)",RegexOptions.IgnorePatternWhitespace);
 
         /// <summary>
         /// New for DataONTAP 7.3.X
