@@ -66,6 +66,15 @@ namespace CsTests
         }
 
         [Fact]
+        public void DiskLinesOfAnyVendorAreReadFromSysconfigA()
+        {
+            var parser = new AsupParser();
+            parser.Parse(Read("AE2026121101", "SYSCONFIG-A", "GALDALOR", "TOSHIBA"));
+            var drive = parser.Model.DiskDrive.Rows.Cast<System.Data.DataRow>().Single(d => (string)d["ImportedSerialNumber"] == "SER01");
+            Assert.Equal("X276_FAL9E288F10", drive["ImportedModelIdentifier"]);
+        }
+
+        [Fact]
         public void ShelfListedTwiceInSysconfigMIsOneShelf()
         {
             var shelf = "!DS14-Mk2-FC!SHSER1!DS14-Mk2-FC!1212!\n!DS14-Mk2-FC-LRC!LRCSER1A!ESH4!14!\n";

@@ -61,7 +61,7 @@ namespace Synergy.AsupParsing.Expressions
             # 17  : GALDALOR   X276_FAL9E288F10 NA05 272.0GB 520B/sect (DH07P840B7ML)
             ^(\s+)?(?<device_number>\d+(\.\d+)?) # 16
             (\s+)?(?<col2>:) # :
-            \s+(?<col3>[^(Tape:)|^(Medium\s+Changer:)]\S+) # GALDALOR
+            \s+(?<col3>(?!Tape:|Medium\s+Changer:)\S+) # GALDALOR
             \s+(?<model_identifier>\S+) # X276_FAL9E288F10
             \s+(?<col5>\S+) # NA05
             \s+(?<col6>\S+) # 272.0GB
