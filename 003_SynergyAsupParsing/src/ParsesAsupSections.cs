@@ -17,6 +17,7 @@ namespace Synergy.AsupParsing
             : base(content)
         {
             this.parser = parser;
+            this.Content = content;
         }
 
         public PortableModel.ControllerRow SendingController {
