@@ -202,6 +202,7 @@ namespace Synergy.AsupParsing
 			} else {
 				// A "!" line whose key is not a shelf identifier closes the shelf context.
 				WrapShelfDefinition(true);
+				LookForShelfAndDiskDefinitions(line);
 			}
 		}
 		
