@@ -35,12 +35,14 @@ namespace Synergy.AsupParsing
             // taken for a volume line.
             if (line.Contains("Snapshot autodelete settings for"))
             {
+                _volumeAutoDeleteSettings = null;
                 NextLineHandler = LookForVolumeAutoDeleteSettings;
                 return;
             }
 
             if (line.Contains("Volume autosize settings"))
             {
+                _volumeAutoSizeSettings = null;
                 NextLineHandler = LookForVolumeAutoSizeSettings;
                 return;
             }
@@ -104,9 +106,8 @@ namespace Synergy.AsupParsing
                     throw Messenger.MakeRefusalException("traditional volumes not supported ({0} != flex)", _volumeName);
                 }
 
-                // Group 0 is the whole match, not the aggr group; an empty match or the literal
-                // <N/A> is refused.
-                if (match.Groups[0].Value.Equals(string.Empty) || match.Groups[0].Value.Equals("<N/A>"))
+                // An empty aggr group or the literal <N/A> in it is refused.
+                if (match.Groups["aggr"].Value.Equals(string.Empty) || match.Groups["aggr"].Value.Equals("<N/A>"))
                 {
                     throw Messenger.MakeRefusalException("can't find owning aggregate ({0})", _volumeName);
                 }
