@@ -47,7 +47,10 @@ namespace Synergy.AsupParsing.SanityChecks
 		
 		static bool CanIgnoreLackOfDiskDrivesInShelf(pm.PortableModel.ShelfRow shelf)
 		{
-
+			if (!NoDangerousNulls(shelf))
+			{
+				return false;
+			}
 			return CanIgnoreLackOfDiskDrivesBecauseFAS270(shelf) || CanIgnoreLackOfDiskDrivesBecauseFAS2000(shelf);
 		}
 
