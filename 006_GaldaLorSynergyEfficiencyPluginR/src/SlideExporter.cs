@@ -61,7 +61,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Reporting
 
 		public string GetFullTemplatePath()
 		{
-			string templateFile = "StorEffTemplate.ppt";
+			string templateFile = TemplateFileName;
 			var uri = new Uri(this.GetType().Assembly.EscapedCodeBase);
 			string execDir = Path.GetDirectoryName(uri.LocalPath);
 			string templateDir = Path.Combine(execDir, "DocumentTemplates");
