@@ -50,6 +50,16 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Reporting
 							// for each further one. An empty list changes nothing yet still
 							// reports success.
 							table.AddRow();
+							// Rows below the one being filled move down by one to make room.
+							for (int nRowMove = table.RowsNumber - 1; nRowMove > nObject + nRowFirst; nRowMove--) {
+								for (int nColumn = 0; nColumn < table.ColumnsNumber; nColumn++) {
+									Cell cellFrom = table.GetCell(nColumn, nRowMove - 1);
+									Cell cellTo = table.GetCell(nColumn, nRowMove);
+									if (cellFrom != null && cellTo != null && cellFrom.TextFrame != null) {
+										SetInnerText(cellTo, cellFrom.TextFrame.Text);
+									}
+								}
+							}
 						}
 
 						for (int nItem = 0; nItem < nColumnsMin; nItem++) {
