@@ -193,10 +193,13 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
                                                                      vPatchVersion.ToString(),
                                                                      bMandatory, strNotesURL);
                         dlgFound.Tag = Thread.CurrentThread;
-                        bgwWorker.ReportProgress((int)UpdateUtil.UpdateStatus.FOUND_INSTALLER, dlgFound);
+                        if (bgwWorker != null)
+                        {
+                            bgwWorker.ReportProgress((int)UpdateUtil.UpdateStatus.FOUND_INSTALLER, dlgFound);
 
-                        // wait 
-                        Thread.CurrentThread.Suspend();
+                            // wait 
+                            Thread.CurrentThread.Suspend();
+                        }
                         DialogResult dr = dlgFound.DialogResult;
 
                         if (dr == DialogResult.OK)
@@ -355,7 +358,7 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
 
             if ((strPatchURL != null) && (strLocalFile != null))
             {
-                if (strDescription != null)
+                if ((strDescription != null) && (bgwWorker != null))
                 {
                     string strMsg = String.Format(Resources.MSG_DOWNLOADING_PATCH, strDescription);
                     bgwWorker.ReportProgress((int)UpdateUtil.UpdateStatus.DLOAD_PATCH, strMsg);
@@ -521,14 +524,14 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
 
                                     if (bRequireExact)
                                     {
-                                        if (vFileVersion.CompareTo(vRequireVersion) == 0)
+                                        if ((vFileVersion != null) && (vFileVersion.CompareTo(vRequireVersion) == 0))
                                         {
                                             continue;
                                         }
                                         iResult = 1;       // required version not met, so the patch is skipped
                                         break;
                                     }
-                                    else if (vFileVersion.CompareTo(vRequireVersion) < 0)
+                                    else if ((vFileVersion == null) || (vFileVersion.CompareTo(vRequireVersion) < 0))
                                     {
                                         iResult = 1;       // required version not met, so the patch is skipped
                                         break;
@@ -546,14 +549,16 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
         private bool downloadPatch(string strURL, string strLocalFileName, bool bEncGzipFile)
         {
             Stream strmLocalFile = null;
+            HttpWebResponse wresp = null;
+            Stream strm = null;
             bool bLocalOpened = false;
             bool bResult = false;
 
             try
             {
                 HttpWebRequest wrReq = (HttpWebRequest)WebRequest.Create(strURL);
-                HttpWebResponse wresp = (HttpWebResponse)wrReq.GetResponse();
-                Stream strm = wresp.GetResponseStream();
+                wresp = (HttpWebResponse)wrReq.GetResponse();
+                strm = wresp.GetResponseStream();
 
                 if (bEncGzipFile)
                 {
@@ -597,6 +602,26 @@ namespace com.galdalor.pelnevan.synergy.bootstrap
                 if (bLocalOpened)
                 {
                     strmLocalFile.Close();
+                }
+                try
+                {
+                    if (strm != null)
+                    {
+                        strm.Close();
+                    }
+                }
+                catch (Exception)
+                {
+                }
+                try
+                {
+                    if (wresp != null)
+                    {
+                        wresp.Close();
+                    }
+                }
+                catch (Exception)
+                {
                 }
             }
 
