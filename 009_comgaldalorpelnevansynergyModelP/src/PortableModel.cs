@@ -55,8 +55,8 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability
 
             private static Regex importedDriveModelMatcher = new Regex(@"(X[0-9]+)(?:_[0-9]+)?");
 
-            private static ResultCache<string, int> previousModelIdMatches = new ResultCache<string, int>();
-            private static ResultCache<int, dbapi20.DataManagerBasics.DriveRow> previousModelRowMatches = new ResultCache<int, dbapi20.DataManagerBasics.DriveRow>();
+            private ResultCache<string, int> previousModelIdMatches = new ResultCache<string, int>();
+            private ResultCache<int, dbapi20.DataManagerBasics.DriveRow> previousModelRowMatches = new ResultCache<int, dbapi20.DataManagerBasics.DriveRow>();
 
             private DiskDriveDataTable tableDiskDrive;
 
