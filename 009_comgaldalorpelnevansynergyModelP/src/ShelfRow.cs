@@ -44,6 +44,8 @@ namespace com.galdalor.pelnevan.synergy.ModelPortability
             {
                 PortableModel importedModel = ((PortableModel)this.Table.DataSet);
                 dbapi20.DataManagerBasics.DriveRow driveModel = importedModel.DataManagerBasics.Drive.FindByPartNumber(drivePartNumber);
+                if (driveModel == null)
+                    throw new ArgumentException("Unknown drive part number: " + drivePartNumber, "drivePartNumber");
 
                 FillWithDisks(driveModel);
             }
