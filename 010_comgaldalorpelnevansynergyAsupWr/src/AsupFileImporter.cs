@@ -164,6 +164,7 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler {
                     int max = this.RegExpressions.Keys.Count;
                     int i = 0;
 
+                    try {
                     while (!AsupInfoReader.EndOfStream) {
                         // Trimming here lets the patterns' leading ^\s* match lines that were
                         // indented in the file.
@@ -179,8 +180,12 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler {
                                     if (m.Groups.Count - 1 == fields.Length) {
                                         i++;
 
+                                        // A repeated field keeps its first value, the one from
+                                        // the system's own header lines at the top of the file.
                                         for (int j = 1; j < m.Groups.Count; j++) {
-                                            scanResults.Add(fields[j - 1], m.Groups[j].Value);
+                                            if (!scanResults.ContainsKey(fields[j - 1])) {
+                                                scanResults.Add(fields[j - 1], m.Groups[j].Value);
+                                            }
                                         }
                                         break;
                                     }
@@ -193,7 +198,9 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler {
                         }
                     }
 
-                    AsupInfoReader.Close();
+                    } finally {
+                        AsupInfoReader.Close();
+                    }
 
                     // Output is one "name:value" line per field, for example
                     // "system_id:123\nhostname:nodeA\n".
@@ -291,11 +298,11 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler {
 
 
         /// <summary>
-        /// The ID must have at least ten characters; the eight after the two-letter prefix name the
+        /// Up to eight characters after the two-letter prefix name the
         /// subfolder, so "AE1234567890" gives ".../12345678/AE1234567890/".
         /// </summary>
         private string MakeFetchUrl(string strAsupID) {
-            string strGrepDir = strAsupID.Substring(2, 8);
+            string strGrepDir = strAsupID.Substring(2, Math.Min(8, strAsupID.Length - 2));
             return string.Format("{0}/{1}/{2}/", AsupFetchUrlBase, strGrepDir, strAsupID);
         }
 

@@ -171,5 +171,16 @@ namespace CsTests
             new SanityChecksAsupParsingResults(parser).Check();
             Assert.Equal(2, parser.Model.Controller.Rows.Count);
         }
+
+        [Fact]
+        public void FolderImportKeepsTheFirstValueOfARepeatedConfigurationLine()
+        {
+            string folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "asup" + Guid.NewGuid().ToString("N"))).FullName;
+            File.WriteAllText(Path.Combine(folder, "SYSCONFIG-A.txt"),
+                "System ID: 0118059971 (filer01); partner ID: 0118059813 (filer02)\n\t\tModel Name:         FAS3070\n\t\tModel Name:         X2054A\n");
+            string info = new AsupFileImporter().CreateSearchResultsFromFolder(folder).FoundAsup[0].Contents.SectionContents["asup_info"];
+            Assert.Contains("sys_model:FAS3070\n", info);
+            Assert.Contains("p0_system_id:0118059813\n", info);
+        }
     }
 }
