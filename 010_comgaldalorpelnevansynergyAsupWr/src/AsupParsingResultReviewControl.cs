@@ -48,10 +48,14 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
 					this.textAsupID1.Text = value.AsupID;
 					this.textHost1.Text = string.Format("{0} ({1})", value.HostName, value.HostSerial);
 
-                    // A null subject leaves whatever text the box already held.
+                    // A null subject empties the box.
                     if (value.Subject != null)
                     {
                         this.textSubject.Text = value.Subject;
+                    }
+                    else
+                    {
+                        this.textSubject.Text = string.Empty;
                     }
 
                     // The short date pattern follows the current culture.
