@@ -3,8 +3,8 @@
  * the background, then parse and review the result. Only one child control is shown at a time.
  * Each Switch method swaps the panel content, resets the status line and rebinds Back, Next and
  * Cancel by storing the action each click will run. The selected row travels through selectedAsup:
- * the search events set it, and the download worker and the parser read it. The download's
- * completion always leads to review, and accepting the review hands the row and the parsed model
+ * the search events set it, and the download worker and the parser read it. A download that does
+ * not fail leads to review, and accepting the review hands the row and the parsed model
  * to ResultsAccepted subscribers.
  */
 using com.galdalor.pelnevan.synergy.ModelPortability;
@@ -236,10 +236,10 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
             backgroundWorker.RunWorkerAsync();
             CancelButton.Visible = true;
             CancelButton.Enabled = true;
-            // Cancel here only requests a stop and re-enables Back and Next. The worker's
-            // completion still switches to review with whatever was loaded. Unlike the other
+            // Cancel here only requests a stop. The worker's completion still switches to review
+            // with whatever was loaded. Unlike the other
             // steps, this step shows Cancel even when CancelRequested has no subscribers.
-            whenCancelButtonClicked = () => { backgroundWorker.CancelAsync(); NextButton.Enabled = true; BackButton.Enabled = true; };
+            whenCancelButtonClicked = () => { backgroundWorker.CancelAsync(); CancelButton.Enabled = false; };
         }
 
         private void SwitchToReviewControl()
@@ -448,7 +448,15 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
 
         private void BackgroundWorker_RunWorkerCompleted(object sender, RunWorkerCompletedEventArgs e)
         {
-            // Every completion leads to review, including cancellation and errors.
+            // A finished or cancelled download leads to review; a failed one stays on this step.
+            if (e.Error != null)
+            {
+                progressControl.AddLine(string.Format("Download failed: {0}", e.Error.Message));
+                statusLabel.Text = "Download failed.";
+                BackButton.Enabled = true;
+                CancelButton.Enabled = false;
+                return;
+            }
             SwitchToReviewControl();
         }
 
