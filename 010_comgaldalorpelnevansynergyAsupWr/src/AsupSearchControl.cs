@@ -198,7 +198,12 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler {
 			string userCriteria = (string)e.Argument;
 			CancelWantedDelegate cancelCriteria = delegate { return this.backgroundSearcher.CancellationPending; };
 			e.Result = SearchCoordinator.SearchForSystemAndAsups(userCriteria, cancelCriteria);
+			// Kept here rather than in e.Cancel, which would hide what a cancelled search gathered
+			// from e.Result; the worker clears CancellationPending before RunWorkerCompleted.
+			searchWasCancelled = this.backgroundSearcher.CancellationPending;
 		}
+
+		private bool searchWasCancelled;
 
 		/// <summary>
 		/// Runs on the UI thread. UserState is the args forwarded by Searcher_ProgressReported, and
@@ -214,10 +219,10 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler {
 		}
 
 		private void BackgroundSearcher_RunWorkerCompleted(object sender, RunWorkerCompletedEventArgs e) {
-			if (e.Cancelled) {
+			if (e.Error == null && searchWasCancelled) {
 				OnCancelSucceeded(new EventArgs());
 			}
-			if (e.Result != null) {
+			if (e.Error == null && e.Result != null) {
 				asupSearchControlResults.ImportOtherResultsWithoutDuplication((AsupSearchResults)e.Result);
 			}
 
@@ -379,7 +384,7 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler {
 				gridFoundSystems.Enabled = true;
 				gridFoundSystems.Select();
 
-				if (gridFoundSystems.Rows.Count > 0) {
+				if (gridFoundSystems.Rows.Count > 0 && asupSearchControlResults.FoundAsup.Count > 0) {
 					this.FireAsupChoice(asupSearchControlResults.FoundAsup[0]);
 				}
 
