@@ -106,9 +106,9 @@ namespace com.galdalor.pelnevan.synergy.AsupWrangler
 
         private void SectionLoadingBackgroundWorker_RunWorkerCompleted(object sender, RunWorkerCompletedEventArgs e)
         {
-            // Null if the loader never raised LoadCompleted; the completion event is still raised,
-            // carrying the null.
-            AsupSearchResults asr = e.Result as AsupSearchResults;
+            // Null if the loader never raised LoadCompleted or the load threw; the completion event
+            // is still raised, carrying the null.
+            AsupSearchResults asr = e.Error == null ? e.Result as AsupSearchResults : null;
             this.OnCompletionReport(new LoadCompletedEventArgs("Load complete.", asr));
         }
 
