@@ -4,8 +4,8 @@
  * and section rows. The view tab is bound to that data set. A background loader then fills in
  * section contents and merges its partial and final results into the same data set, so the list
  * and text update while loading runs. The save button doubles as a cancel button until the loader
- * reports completion. currentAsup is the shared state: the search selection, cloneFromData or an
- * import sets it, and the import, save and load-remaining paths all read it.
+ * reports completion. currentAsup is the shared state: cloneFromData or an import sets it, and the
+ * save and load-remaining paths read it. The search selection is held apart until it is imported.
  */
 using System;
 using System.Net.Cache;
@@ -30,6 +30,8 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
         /// so later loads and saves work on the form's own data.
         /// </summary>
         AsupSearchResults.FoundAsupRow currentAsup;
+
+        AsupSearchResults.FoundAsupRow selectedSearchAsup;
 
         public AsupViewerForm()
         {
@@ -230,11 +232,13 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
                                                          MixColorByte(e.ForeColor.R, e.BackColor.R),
                                                          MixColorByte(e.ForeColor.G, e.BackColor.G),
                                                          MixColorByte(e.ForeColor.B, e.BackColor.B));
+                brush.Dispose();
                 brush = new SolidBrush(disabledForeColor);
             }
 
             e.Graphics.TextRenderingHint = TextRenderingHint.ClearTypeGridFit;
             e.Graphics.DrawString(row.Section, e.Font, brush, e.Bounds, StringFormat.GenericDefault);
+            brush.Dispose();
             e.DrawFocusRectangle();
         }
 
@@ -288,12 +292,12 @@ namespace com.galdalor.pelnevan.synergy.plugins.importer
         private void asupSearchForm_ChoiceAvailable( object sender, SelectionAvailableEventArgs e )
         {
             buttonImport.Enabled = e.Available;
-            currentAsup = e.SelectedAsup;
+            selectedSearchAsup = e.SelectedAsup;
         }
 
         private void buttonImport_Click( object sender, EventArgs e )
         {
-            ImportSelectedAsup(currentAsup);
+            ImportSelectedAsup(selectedSearchAsup);
         }
 
         /// <summary>

@@ -74,7 +74,10 @@ namespace CsTests
 
                 // Save parses the ASUP with its partner and keeps the data set compressed (the host
                 // test has no application folder for a portfolio node); reopening reads that copy.
+                // A new search on the search tab clears its selection; Save still keeps the imported copy.
+                typeof(AsupViewerForm).GetMethod("asupSearchForm_ChoiceAvailable", F).Invoke(form, new object[] { null, new SelectionAvailableEventArgs(null) });
                 var current = (AsupSearchResults.FoundAsupRow)Field(form, "currentAsup");
+                Assert.Same(results, current.Table.DataSet);
                 var parser = new Synergy.AsupParsing.AsupParser();
                 parser.Parse(current.Contents);
                 parser.Parse(current.PartnerAsup.Contents);
