@@ -95,13 +95,13 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.aspose {
 				string strPortionText = portion.Text;
 				foreach (KeyValuePair<string, string> kvp in dictVariables) {
 					int nVarIndex = strPortionText.IndexOf(kvp.Key);
-					// Searching again from the start after each splice replaces every occurrence
-					// of the key.
-					while (nVarIndex >= 0) {
+					// Searching again after the inserted value following each splice replaces every
+					// occurrence of the key.
+					while (nVarIndex >= 0 && kvp.Key.Length > 0) {
 						string strText = strPortionText.Substring(0, nVarIndex);
 						string strRight = strPortionText.Substring(nVarIndex + kvp.Key.Length);
 						strPortionText = string.Format("{0}{1}{2}", strText, kvp.Value, strRight);
-						nVarIndex = strPortionText.IndexOf(kvp.Key);
+						nVarIndex = strPortionText.IndexOf(kvp.Key, strText.Length + (kvp.Value ?? string.Empty).Length);
 					}
 				}
 				portion.Text = strPortionText;
@@ -146,9 +146,10 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.aspose {
 		public Size getShapeSizeInPixels(Shape shape) {
 			Size sizeReturn = new Size(0, 0);
 			if (shape != null) {
-				Bitmap bm = new Bitmap(10, 10); // dummy image to be used to get the metrics 
-				sizeReturn.Width = (int)Math.Round((float)shape.Width / 572d * bm.HorizontalResolution);
-				sizeReturn.Height = (int)Math.Round((float)shape.Height / 572d * bm.VerticalResolution);
+				using (Bitmap bm = new Bitmap(10, 10)) { // dummy image to be used to get the metrics 
+					sizeReturn.Width = (int)Math.Round((float)shape.Width / 572d * bm.HorizontalResolution);
+					sizeReturn.Height = (int)Math.Round((float)shape.Height / 572d * bm.VerticalResolution);
+				}
 			}
 			return sizeReturn;
 		}
