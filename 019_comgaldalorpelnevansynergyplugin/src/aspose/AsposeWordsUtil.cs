@@ -80,13 +80,15 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.aspose {
 			// Abort is returned when doc is null and no dialog is shown.
 			DialogResult dr = DialogResult.Abort;
 			if (doc != null) {
-				PrintPreviewDialogEx pdLg = new PrintPreviewDialogEx();
-				pdLg.Document = new AsposeWordsPrintDocument(doc);
-				if (strDocumentName != null) {
-					pdLg.Document.DocumentName = strDocumentName;
+				using (PrintPreviewDialogEx pdLg = new PrintPreviewDialogEx())
+				using (AsposeWordsPrintDocument printDoc = new AsposeWordsPrintDocument(doc)) {
+					pdLg.Document = printDoc;
+					if (strDocumentName != null) {
+						pdLg.Document.DocumentName = strDocumentName;
+					}
+					pdLg.setDefaultPrinterSettings(doc.PageCount);
+					dr = pdLg.ShowDialog(owner);
 				}
-				pdLg.setDefaultPrinterSettings(doc.PageCount);
-				dr = pdLg.ShowDialog(owner);
 			}
 			return dr;
 		}
