@@ -40,8 +40,8 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
 			set
 			{
 				engine = value;
-				// Only controls placed directly on this panel are reached; controls nested inside
-				// the splitter are not walked.
+				// Only controls placed directly on this panel are walked; the chart nested inside
+				// the splitter is updated separately.
 				foreach (Control containedControl in Controls)
 				{
 					var ourControl = containedControl as UserControlConsumingEfficiencyEngine;
@@ -49,6 +49,10 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
 					{
 						ourControl.EfficiencyEngine = value;
 					}
+				}
+				if (ourGraph != null)
+				{
+					ourGraph.EfficiencyEngine = value;
 				}
 			}
 		}
@@ -94,8 +98,11 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
 
 		private void GraphList_KeyPress(object sender, KeyPressEventArgs e)
 		{
-			// Any key typed while the list has focus copies the table, not only Ctrl+C.
-			CopyGraphDataTableToClipboardForExcel();
+			// Ctrl+C typed while the list has focus copies the table.
+			if (e.KeyChar == (char)3)
+			{
+				CopyGraphDataTableToClipboardForExcel();
+			}
 		}
 
 		private void CopyGraphDataTableToClipboardForExcel()

@@ -172,7 +172,11 @@ namespace CsTests
                 list.SelectedIndex = 1;
                 var chart = AllControls(graphs).OfType<Dundas.Charting.WinControl.Chart>().Single();
                 Assert.Contains(chart.Series.Cast<Dundas.Charting.WinControl.Series>(), s => s.Points.Cast<Dundas.Charting.WinControl.DataPoint>().Any(p => p.YValues[0] > 0));
-                typeof(GraphsWorkbenchPanel).GetMethod("GraphList_KeyPress", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(graphs, new object[] { list, new KeyPressEventArgs('c') });
+                var keyPress = typeof(GraphsWorkbenchPanel).GetMethod("GraphList_KeyPress", BindingFlags.NonPublic | BindingFlags.Instance);
+                Clipboard.SetText("kept");
+                keyPress.Invoke(graphs, new object[] { list, new KeyPressEventArgs('c') });
+                Assert.Equal("kept", Clipboard.GetText());
+                keyPress.Invoke(graphs, new object[] { list, new KeyPressEventArgs('\u0003') });
                 Assert.Equal(factories[1].GetClipboardTextForExcel(engine), Clipboard.GetText());
             }
         }
