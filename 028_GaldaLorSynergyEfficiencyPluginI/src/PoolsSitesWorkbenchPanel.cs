@@ -42,6 +42,8 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
             get { return efficiencyEngine; }
             set 
             {
+                if (efficiencyEngine != null)
+                    efficiencyEngine.PropertyChanged -= new PropertyChangedEventHandler(EfficiencyEngine_PropertyChanged);
                 efficiencyEngine = value;
                 // The handler is added before the first results pull, so a Results change raised
                 // later on this engine reaches GetNewResults.
@@ -515,11 +517,15 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
             if (control != null)
             {
                 this.panel3.SuspendLayout();
+                Control[] oldControls = new Control[this.panel3.Controls.Count];
+                this.panel3.Controls.CopyTo(oldControls, 0);
                 this.panel3.Controls.Clear();
                 this.panel3.Controls.Add(control);
                 // Docked after being added, so it fills panel3 once ResumeLayout runs.
                 control.Dock = DockStyle.Fill;
                 this.panel3.ResumeLayout();
+                foreach (Control oldControl in oldControls)
+                    oldControl.Dispose();
             }
         }
 
