@@ -21,6 +21,13 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
 			SuspendLayout();
 			InitializeComponent();
 			Workload = workload;
+			Disposed += delegate
+			{
+				if (this.workload != null)
+				{
+					this.workload.PropertyChanged -= Workload_PropertyChanged;
+				}
+			};
 			ResumeLayout();
 		}
 
