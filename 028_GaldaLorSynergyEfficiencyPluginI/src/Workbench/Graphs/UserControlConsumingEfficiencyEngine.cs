@@ -22,10 +22,14 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface.Workbench.Graphs
             {
                 if (value == null)
                 {
+                    if (engine != null)
+                        engine.PropertyChanged -= new PropertyChangedEventHandler(Engine_PropertyChanged);
                     engine = null;
                 }
                 else if (engine != value)
                 {
+                    if (engine != null)
+                        engine.PropertyChanged -= new PropertyChangedEventHandler(Engine_PropertyChanged);
                     engine = value;
                     engine.PropertyChanged += new PropertyChangedEventHandler(Engine_PropertyChanged);
                 }
@@ -33,6 +37,14 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface.Workbench.Graphs
                 // must handle a null engine.
                 ConsumeNewSiteHardware();
             }
+        }
+
+        protected override void Dispose(bool disposing)
+        {
+            // A disposed control no longer listens to its engine.
+            if (disposing && engine != null)
+                engine.PropertyChanged -= new PropertyChangedEventHandler(Engine_PropertyChanged);
+            base.Dispose(disposing);
         }
 
         public virtual void ConsumeNewSiteHardware()
