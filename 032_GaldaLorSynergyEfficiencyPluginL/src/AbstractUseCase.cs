@@ -12,7 +12,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 		private UseCaseProvisioningOptions workloadProvisioningOptions;
 
 		public AbstractUseCase() {
-			this.WorkloadProvisioningOptions = new UseCaseProvisioningOptions();
+			this.workloadProvisioningOptions = new UseCaseProvisioningOptions();
 			this.WorkloadProvisioningOptions.PropertyChanged += WorkloadProvisioningOptions_PropertyChanged;
 			// Reads the subclass's DefaultName before the subclass's own constructor body has run.
 			Name = DefaultName;
@@ -45,8 +45,14 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
 		public UseCaseProvisioningOptions WorkloadProvisioningOptions {
 			get { return workloadProvisioningOptions; }
 			set {
+				if (workloadProvisioningOptions != null) {
+					workloadProvisioningOptions.PropertyChanged -= WorkloadProvisioningOptions_PropertyChanged;
+				}
 				workloadProvisioningOptions = value;
-				OnPropertyChanged("UseCaseProvisioningOptions");
+				if (workloadProvisioningOptions != null) {
+					workloadProvisioningOptions.PropertyChanged += WorkloadProvisioningOptions_PropertyChanged;
+				}
+				OnPropertyChanged("WorkloadProvisioningOptions");
 			}
 		}
 
