@@ -44,11 +44,11 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
                                                    SingleSiteSolutionFactoryDelegate singleSiteSolutionFactory) {
             Site = site;
             this.modelHinter = modelHinter;
-            // All hardware is worked out here, before SingleSiteSolutionFactory is assigned, so
+            SingleSiteSolutionFactory = singleSiteSolutionFactory;
+
+            // All hardware is worked out here, after SingleSiteSolutionFactory is assigned, so
             // the whole solution exists once the constructor returns.
             BuildSolutionWithOneOrMoreSystemsPerPool(site);
-
-            SingleSiteSolutionFactory = singleSiteSolutionFactory;
         }
 
         /// <summary>
@@ -123,10 +123,10 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic {
                 try {
                     for (var j = 0; j < slicedBy; j++) {
                         // Each of the slicedBy slices is the pool rebuilt with every requirement
-                        // divided by slicedBy, solved as a standalone single-system site that is
-                        // also given the original pool.
+                        // divided by slicedBy, solved as a standalone single-system site built by
+                        // SingleSiteSolutionFactory.
                         var poolDedicatedSite = MakeDedicatedSiteForPool(pool, slicedBy);
-                        var poolDedicatedSolution = new GaldaLorSingleSystemSolutionDetails(poolDedicatedSite, modelHinter, pool);
+                        var poolDedicatedSolution = SingleSiteSolutionFactory(poolDedicatedSite, modelHinter);
                         solutions.Add(poolDedicatedSolution);
                     }
 
