@@ -62,7 +62,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Localization
 				{
 					localized = true;
 					//Localization code		
-					DisplayNameValue = ResourceLoader.GetString(DisplayNameValue);
+					DisplayNameValue = ResourceLoader.GetString(DisplayNameValue) ?? DisplayNameValue;
 				}
 				return base.DisplayName;
 			}
@@ -135,7 +135,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Localization
                 {
                     localized = true;
                     //Localization code
-                    DescriptionValue = ResourceLoader.GetString(DescriptionValue);
+                    DescriptionValue = ResourceLoader.GetString(DescriptionValue) ?? DescriptionValue;
                 }
                 return base.Description;
             }
