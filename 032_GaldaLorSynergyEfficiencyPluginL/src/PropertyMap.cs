@@ -30,7 +30,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
                 if (recurse && o.GetType().Namespace == property.PropertyType.Namespace)
                 {
                     var o2 = property.GetValue(o, null);
-                    foreach (var kv in GetProperties(o2, true))
+                    foreach (var kv in o2 == null ? new PropertyMap[0] : GetProperties(o2, true))
                     {
                         count++;
                         yield return kv;
