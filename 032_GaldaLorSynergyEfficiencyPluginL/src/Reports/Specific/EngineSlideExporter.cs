@@ -73,6 +73,8 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific
                 // slide only.
                 var index = ppt.Pictures.Add(new Picture(ppt, image));
                 picFrame.PictureId = index;
+                image.Dispose();
+                chart.Dispose();
                 slide.SubstituteVariables(new SlideSubstitutions
                 {
                     {"<_ChartName>", series.Name},
