@@ -61,6 +61,8 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific
         public EfficiencyEngine EfficiencyEngine { get; private set; }
         public string TemplateFileName { get; private set; }
 
+        private readonly List<Bitmap> renderedBitmaps = new List<Bitmap>();
+
         public Document BuildDocument()
         {
             // Every chart gets this size, and handleMergeImageField renders at the chart's own
@@ -160,7 +162,16 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific
             doc.MailMerge.MergeImageField += new MergeImageFieldEventHandler(handleMergeImageField);
 
             // Fire off the mail merge.  Uses parallel arrays to map charts to the "tags".
-            doc.MailMerge.Execute(tags, charts);
+            try
+            {
+                doc.MailMerge.Execute(tags, charts);
+            }
+            finally
+            {
+                foreach (var chart in charts) chart.Dispose();
+                foreach (var bitmap in this.renderedBitmaps) bitmap.Dispose();
+                this.renderedBitmaps.Clear();
+            }
 
             return doc;
         }
@@ -284,6 +295,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific
                 // Only chart values reach here; for any other field value e.Image is left unset.
                 Chart chart = (Chart)e.FieldValue;
                 Bitmap bitmap = DundasChartUtil.Instance.renderChartBitmap(chart, chart.Width, chart.Height);
+                this.renderedBitmaps.Add(bitmap);
                 e.Image = bitmap;
             }
         }
