@@ -33,8 +33,8 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific
     }
 
     /// <summary>
-    /// Shared systems present and more than one pool go to the shared multi-pool maker, otherwise
-    /// to the shared single-pool one. Without shared systems, exactly one pool gives the
+    /// Shared systems present and exactly one pool go to the shared single-pool maker, any other
+    /// count to the shared multi-pool one. Without shared systems, exactly one pool gives the
     /// single-pool maker, and any other count, zero included, gives the multi-pool maker.
     /// </summary>
     public static Func<ISiteHardware, AbstractBullet> ChooseSiteBulletMaker(ISiteHardware siteHardware)
@@ -43,7 +43,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific
 
       if (HasStorageSystems(siteHardware.SiteSharedStorageSystemInformation))
       {
-        if( siteHardware.PoolHardware.Count > 1)
+        if( siteHardware.PoolHardware.Count != 1)
           return MakeBulletForSiteWithMultiplePoolsWithSharedHardware;
         else
           return MakeBulletForSiteWithSinglePoolWithSharedHardware;
