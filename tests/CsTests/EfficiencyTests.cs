@@ -182,6 +182,15 @@ namespace CsTests
         }
 
         [Fact]
+        public void OverheadsAndBenefitsChartTheGaldaLorVendorOnly()
+        {
+            var engine = EfficiencyEngineFactory.BuildEngine();
+            Database(engine, "Orders", 20m);
+            Assert.Equal(2, engine.Vendors.Count());
+            Assert.Equal(new[] { "GaldaLor" }, new YearOneContributions().GetSeries(engine).Select(s => s.Name));
+        }
+
+        [Fact]
         public void SavingToMyPortfolioHoldsTheYear3HardwareAndUseCases()
         {
             var engine = EfficiencyEngineFactory.BuildEngine();

@@ -63,9 +63,9 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic.Reports.Specific {
         public override IEnumerable<SeriesDefinition> GetSeries(EfficiencyEngine engine) {
             // Only the first year is used, which is EOY1 unless Years is replaced.
             var year = Years[0];
-            var vendors = engine.Vendors;
+            var vendors = engine.Vendors.Where(vendor => VendorFilter(vendor));
             var extractors = MediaRequirementExtractor.DefaultExtractors;
-            // One stacked bar series per engine vendor, with one point per media requirement
+            // One stacked bar series per vendor that passes VendorFilter, with one point per media requirement
             // extractor. Results for each vendor are fetched once per enumeration and shared by
             // its points.
             return vendors.Select(vendor => new {
