@@ -141,7 +141,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
         /// </summary>
         private decimal galdaLor_SnapVaultFreeSpace = 5;
 
-        [GaldaLorCategory("SnapMirror"),
+        [GaldaLorCategory("Category_SnapMirror"),
          GaldaLorDisplayName("DisplayName_OffsiteMirrorKept"),
          GaldaLorDescription("Description_OffsiteMirrorKept"),
          Bindable(true),
