@@ -49,9 +49,10 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Logic
                                   "DataSize_GiB",
                                   "RandomWorkingSetProportion_Percent",
                                   "InternalDuplication_Percent",
-                                  "InternalDuplication_Percent",
+                                  "BlockTurnOverDailyOverlap_Percent",
                                   "BlockTurnOverPerActiveDay_Percent",
-                                  "FileTurnOverPerDay_Percent"
+                                  "FileTurnOverPerDay_Percent",
+                                  "ActiveDaysPerWeek"
                               };
 
             foreach (var prop in ucProps)
