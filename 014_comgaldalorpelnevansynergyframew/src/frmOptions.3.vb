@@ -10,9 +10,9 @@ Partial Public Class frmOptions
 
     ''' <summary>
     ''' Control keys (Return, Backspace and code 127) always pass so the user can edit. Below 256
-    ''' characters, an empty box accepts only an underscore or an ASCII letter, and later positions
+    ''' characters, the first position accepts only an underscore or an ASCII letter, and later positions
     ''' also accept digits. Any key that reaches the end is blanked rather than inserted. For
-    ''' example, typing "7" into an empty box is dropped, while typing "7" after "vol" is kept. At
+    ''' example, typing "7" at the start of the box is dropped, while typing "7" after "vol" is kept. At
     ''' 256 characters every printable key is dropped.
     ''' </summary>
     Private Sub tbAutoCompleteBaseNameFlexVol_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbAutoCompleteBaseNameFlexVol.KeyPress
@@ -20,7 +20,7 @@ Partial Public Class frmOptions
         If (e.KeyChar = ChrW(Keys.Back)) Then Return
         If (e.KeyChar = ChrW(127)) Then Return
         If (Len(tbAutoCompleteBaseNameFlexVol.Text) < 256) Then
-            If (Len(tbAutoCompleteBaseNameFlexVol.Text) < 1) Then
+            If (tbAutoCompleteBaseNameFlexVol.SelectionStart = 0) Then
                 If (e.KeyChar = "_"c) Then Return
                 If (e.KeyChar > "@"c And e.KeyChar < "["c) Then Return 'One character
                 If (e.KeyChar > "`"c And e.KeyChar < "{"c) Then Return ' One character
@@ -51,7 +51,7 @@ Partial Public Class frmOptions
         If (e.KeyChar = ChrW(Keys.Back)) Then Return
         If (e.KeyChar = ChrW(127)) Then Return
         If (Len(tbAutoCompleteBaseNameLUN.Text) < 256) Then
-            If (Len(tbAutoCompleteBaseNameLUN.Text) < 1) Then
+            If (tbAutoCompleteBaseNameLUN.SelectionStart = 0) Then
                 If (e.KeyChar = "_"c) Then Return
                 If (e.KeyChar > "@"c And e.KeyChar < "["c) Then Return 'One character
                 If (e.KeyChar > "`"c And e.KeyChar < "{"c) Then Return ' One character
@@ -78,7 +78,7 @@ Partial Public Class frmOptions
         If (e.KeyChar = ChrW(Keys.Back)) Then Return
         If (e.KeyChar = ChrW(127)) Then Return
         If (Len(tbAutoCompleteBaseNameMetaLUN.Text) < 256) Then
-            If (Len(tbAutoCompleteBaseNameMetaLUN.Text) < 1) Then
+            If (tbAutoCompleteBaseNameMetaLUN.SelectionStart = 0) Then
                 If (e.KeyChar = "_"c) Then Return
                 If (e.KeyChar > "@"c And e.KeyChar < "["c) Then Return 'One character
                 If (e.KeyChar > "`"c And e.KeyChar < "{"c) Then Return ' One character
@@ -111,6 +111,7 @@ Partial Public Class frmOptions
             Refresh()
         End If
         numFrm.Close()
+        numFrm.Dispose()
     End Sub
 
     ''' <summary>
