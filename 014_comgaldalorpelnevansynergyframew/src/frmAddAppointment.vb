@@ -61,11 +61,11 @@ Public Class frmAddAppointment
             Case "_"c '//allow underscore
                 Exit Sub
         End Select
-        ' At 256 characters or more, every remaining key is discarded. An empty box accepts only a
-        ' letter first; after that, 'x' (120) passes the a-z test while '<' (60) matches nothing
+        ' At 256 characters or more, every remaining key is discarded. The first position accepts only a
+        ' letter; after that, 'x' (120) passes the a-z test while '<' (60) matches nothing
         ' and is dropped.
         If Len(tbAppointmentName.Text) < 256 Then
-            If Len(tbAppointmentName.Text) < 1 Then
+            If tbAppointmentName.SelectionStart = 0 Then
                 If e.KeyChar > "@"c And e.KeyChar < "["c Then
                     Exit Sub
                 ElseIf e.KeyChar > "`"c And e.KeyChar < "{"c Then
