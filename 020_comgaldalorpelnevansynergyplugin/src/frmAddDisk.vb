@@ -226,6 +226,7 @@ Public Class frmAddDisk
             Me.Refresh()
         End If
         sForm.Close()
+        sForm.Dispose()
     End Sub
 
     ''' <summary>
