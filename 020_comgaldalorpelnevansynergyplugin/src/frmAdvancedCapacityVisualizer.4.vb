@@ -31,6 +31,7 @@ Partial Public Class frmAdvancedCapacityVisualizer
             acDataModel.xmlPlatform = frm.getPlatform()
             RefreshAllTabs(acDataModel)
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub DeletePlatform()
@@ -84,6 +85,7 @@ Partial Public Class frmAdvancedCapacityVisualizer
             pc.strContents = String.Join(", ", arrContents)
             AddContainer(pc, frm.cbParentContainer.SelectedItem)
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub AddContainerWithoutDisks(ByVal nType As ContainerType)
@@ -98,6 +100,7 @@ Partial Public Class frmAdvancedCapacityVisualizer
             pc.strName = frm.tbContainerName.Text
             AddContainer(pc, frm.cbParentContainer.SelectedItem)
         End If
+        frm.Dispose()
     End Sub
 
     ''' <summary>Puts the container under the parent picked in the dialog, else in its own list.</summary>
