@@ -41,5 +41,6 @@ Public Class frmStart
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim frm As New frmEditValues(fds)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class
