@@ -425,11 +425,12 @@ Friend Module ErrorCheck_Volumes
             GUITabRef = "Flexvol"
             currentVolumeQtreesize = 0
             currentVolumeLUNsize = 0
-            ' GetVolumeSubContainerSize is called twice with the volume's FractionalReserve. The
+            ' GetVolumeSubContainerSize is called twice with the volume's FractionalReserve percentage as
+            ' a fraction. The
             ' result of the True call is stored as the LUN total and the result of the False call
             ' as the qtree total.
-            currentVolumeLUNsize = DBHelper.GetVolumeSubContainerSize(flexvol.FlexVolID, flexvol.FractionalReserve, True)
-            currentVolumeQtreesize = DBHelper.GetVolumeSubContainerSize(flexvol.FlexVolID, flexvol.FractionalReserve, False)
+            currentVolumeLUNsize = DBHelper.GetVolumeSubContainerSize(flexvol.FlexVolID, flexvol.FractionalReserve / 100, True)
+            currentVolumeQtreesize = DBHelper.GetVolumeSubContainerSize(flexvol.FlexVolID, flexvol.FractionalReserve / 100, False)
 
             If Not flexvol.AutoSize Then
                 ' Usable size is the volume size converted to MB, multiplied by (1 - SnapReserve),
