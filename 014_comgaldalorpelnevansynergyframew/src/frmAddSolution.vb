@@ -179,7 +179,11 @@ Public Class frmAddSolution
             ' DoEvents lets the red colours paint before the text is replaced and the colours are
             ' restored.
             System.Windows.Forms.Application.DoEvents()
-            Call MessageBeep(-1)
+            Try
+                Call MessageBeep(-1)
+            Catch ex As TypeLoadException
+                ' Mono has no user32 MessageBeep; the red flash alone marks the refused character.
+            End Try
 
             ' Assigning Text raises this handler again. The second pass finds no invalid
             ' characters, so only enableControls runs.

@@ -222,4 +222,15 @@ Public Class FrameworkTests
             settings.setValue("MessageOfTheDay", "nLastOptional", oldOptional)
         End Try
     End Sub
+
+    ' A character that the opportunity id refuses is taken out again as it is typed.
+    <Fact>
+    Public Sub AddSolution_OpportunityIdDropsARefusedCharacter()
+        Using f As New frmAddSolution
+            f.Show()
+            Dim box As TextBox = CType(f.Controls.Find("tbOpportunityID", True)(0), TextBox)
+            box.Text = "AB#C"
+            Assert.Equal("ABC", box.Text)
+        End Using
+    End Sub
 End Class
