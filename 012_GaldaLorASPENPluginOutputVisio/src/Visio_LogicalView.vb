@@ -850,7 +850,6 @@ Module Visio_LogicalView
             Me.VolumeGuarantee = volRow.Guarantee
             Me.w = 72
 
-            Dim prov_space As Double
             Dim volPct As Double
             Me.Root = volRow.RootVolume
             Dim dbh As CalreRix.DBHelper = New CalreRix.DBHelper(volRow.Table.DataSet)
@@ -870,24 +869,7 @@ Module Visio_LogicalView
             Me.Unit = volRow.Unit
             isContinued = False
 
-            Dim sc As CalreRix.SpaceCalculator
-            sc = New CalreRix.SpaceCalculator(volRow.Table.DataSet)
-            sc.getLUNSpaceByVol(volRow.FlexVolID, volRow.FractionalReserve, 0, prov_space, 0, 0, 0, Unit)
-            Dim LUNUsableSpace As Double
-
-            ' Space left for LUNs is the volume size minus its snap reserve fraction, converted
-            ' into the unit used for prov_space.
-            LUNUsableSpace = CalreRix.WAFL.ConvertSize(volRow.Size * (1 - volRow.SnapReserve), volRow.Unit, Unit)
-            ' The zero-usable cases are settled first so the division never divides by 0. Nothing
-            ' usable and nothing provisioned gives 0; provisioned space with nothing usable gives
-            ' 100.
-            If (LUNUsableSpace = 0 And prov_space = 0) Then
-                Me.provisionedPct = 0
-            ElseIf (LUNUsableSpace = 0 And prov_space > 0) Then
-                Me.provisionedPct = 100
-            Else
-                Me.provisionedPct = prov_space / LUNUsableSpace * 100
-            End If
+            SetProvisionedPct(volRow)
 
         End Sub
 
@@ -915,24 +897,36 @@ Module Visio_LogicalView
             Me.h = getVolHeight(numberOfLuns)
             Me.Unit = volRow.Unit
 
+            SetProvisionedPct(volRow)
+
+            If (lunStartIndex > 0) Then
+                isContinued = True
+            Else
+                isContinued = False
+            End If
+        End Sub
+
+        ' Sets provisionedPct from the volume's LUN space over the space left for LUNs, in the
+        ' volume's unit (Unit must be set first).
+        Private Sub SetProvisionedPct(ByVal volRow As FilerDataSet.FlexVolRow)
             Dim prov_space As Double
             Dim sc As CalreRix.SpaceCalculator
             sc = New CalreRix.SpaceCalculator(volRow.Table.DataSet)
             sc.getLUNSpaceByVol(volRow.FlexVolID, volRow.FractionalReserve, 0, prov_space, 0, 0, 0, Unit)
             Dim LUNUsableSpace As Double
+
+            ' Space left for LUNs is the volume size minus its snap reserve fraction, converted
+            ' into the unit used for prov_space.
             LUNUsableSpace = CalreRix.WAFL.ConvertSize(volRow.Size * (1 - volRow.SnapReserve), volRow.Unit, Unit)
+            ' The zero-usable cases are settled first so the division never divides by 0. Nothing
+            ' usable and nothing provisioned gives 0; provisioned space with nothing usable gives
+            ' 100.
             If (LUNUsableSpace = 0 And prov_space = 0) Then
                 Me.provisionedPct = 0
             ElseIf (LUNUsableSpace = 0 And prov_space > 0) Then
                 Me.provisionedPct = 100
             Else
                 Me.provisionedPct = prov_space / LUNUsableSpace * 100
-            End If
-
-            If (lunStartIndex > 0) Then
-                isContinued = True
-            Else
-                isContinued = False
             End If
         End Sub
 
