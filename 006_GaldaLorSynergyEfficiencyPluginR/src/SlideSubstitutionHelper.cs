@@ -34,14 +34,10 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Reporting
 		{
 			//replace all occurrences of keys in "text" with their values ("Value"s) from our dictionary
 			foreach(KeyValuePair<string, string> kvp in this) {
-				// Each pass searches on from the end of the value just inserted, so every occurrence is
-				// replaced: with {N} mapped to Bob, "{N} and {N}" becomes "Bob and Bob". Keys run
-				// in dictionary order, so a later key also sees text inserted by earlier values.
-				for (int occurrence = text.IndexOf(kvp.Key); occurrence >= 0; occurrence = text.IndexOf(kvp.Key, occurrence + kvp.Value.Length)) {
-					string tfirst = text.Substring(0, occurrence);
-					string tsecond = text.Substring(occurrence + kvp.Key.Length);
-					text = string.Format("{0}{1}{2}", tfirst, kvp.Value, tsecond);
-				}
+				// Every occurrence is replaced, and the inserted value is not searched again: with {N}
+				// mapped to Bob, "{N} and {N}" becomes "Bob and Bob". Keys run in dictionary order,
+				// so a later key also sees text inserted by earlier values.
+				text = text.Replace(kvp.Key, kvp.Value);
 			}
 			return text;
 		}

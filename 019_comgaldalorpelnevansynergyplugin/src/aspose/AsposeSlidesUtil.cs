@@ -94,14 +94,10 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.aspose {
 			if (portion != null && dictVariables != null && portion.Text != null && portion.Text.Length > 0 && portion.Text.IndexOf(VAR_PREFIX) >= 0) {//can not remove prefix from variables here
 				string strPortionText = portion.Text;
 				foreach (KeyValuePair<string, string> kvp in dictVariables) {
-					int nVarIndex = strPortionText.IndexOf(kvp.Key);
-					// Searching again after the inserted value following each splice replaces every
-					// occurrence of the key.
-					while (nVarIndex >= 0 && kvp.Key.Length > 0) {
-						string strText = strPortionText.Substring(0, nVarIndex);
-						string strRight = strPortionText.Substring(nVarIndex + kvp.Key.Length);
-						strPortionText = string.Format("{0}{1}{2}", strText, kvp.Value, strRight);
-						nVarIndex = strPortionText.IndexOf(kvp.Key, strText.Length + (kvp.Value ?? string.Empty).Length);
+					// Every occurrence of the key is replaced, and the inserted value is not searched
+					// again; an empty key replaces nothing.
+					if (kvp.Key.Length > 0) {
+						strPortionText = strPortionText.Replace(kvp.Key, kvp.Value);
 					}
 				}
 				portion.Text = strPortionText;
