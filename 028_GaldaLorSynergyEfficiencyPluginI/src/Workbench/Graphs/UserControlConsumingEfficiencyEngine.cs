@@ -20,16 +20,14 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface.Workbench.Graphs
             get { return engine; }
             set
             {
+                if (engine != null && engine != value)
+                    engine.PropertyChanged -= new PropertyChangedEventHandler(Engine_PropertyChanged);
                 if (value == null)
                 {
-                    if (engine != null)
-                        engine.PropertyChanged -= new PropertyChangedEventHandler(Engine_PropertyChanged);
                     engine = null;
                 }
                 else if (engine != value)
                 {
-                    if (engine != null)
-                        engine.PropertyChanged -= new PropertyChangedEventHandler(Engine_PropertyChanged);
                     engine = value;
                     engine.PropertyChanged += new PropertyChangedEventHandler(Engine_PropertyChanged);
                 }
