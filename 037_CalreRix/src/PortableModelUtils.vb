@@ -31,8 +31,9 @@ Public Class PortableModelUtils
             ssRow.DM_OSId = os_id
             ' The platform id comes from the storage system's own Model, while ImportedModel below
             ' records the primary filer's model text as a fallback for the import side.
-            If SynergyDataManager.getInstance.getGaldaLorPlatform(sdsSS.Model) IsNot Nothing Then
-                ssRow.DM_PlatformModelId = SynergyDataManager.getInstance.getGaldaLorPlatform(sdsSS.Model).PlatformModelId
+            Dim platform = SynergyDataManager.getInstance.getGaldaLorPlatform(sdsSS.Model)
+            If platform IsNot Nothing Then
+                ssRow.DM_PlatformModelId = platform.PlatformModelId
             End If
             ssRow.ImportedModel = FilerDS.Filer.FindByFilerID(sdsSS.PrimaryFilerID).Model
             ' The raw version string is kept alongside DM_OSId so ClonePortableModel can still
@@ -210,8 +211,8 @@ Public Class PortableModelUtils
             comadelimitedoptions += "off,"
         End If
 
-        If Not drFlexVol.IsNoSnapNull Then comadelimitedoptions += "NoSnap="
         If Not drFlexVol.IsNoSnapNull Then
+            comadelimitedoptions += "NoSnap="
             If drFlexVol.NoSnap Then
                 comadelimitedoptions += "on,"
             Else
@@ -219,8 +220,8 @@ Public Class PortableModelUtils
             End If
         End If
 
-        If Not drFlexVol.IsNoSnapDirNull Then comadelimitedoptions += "NoSnapDir="
         If Not drFlexVol.IsNoSnapDirNull Then
+            comadelimitedoptions += "NoSnapDir="
             If drFlexVol.NoSnapDir Then
                 comadelimitedoptions += "on,"
             Else
@@ -228,8 +229,8 @@ Public Class PortableModelUtils
             End If
         End If
 
-        If Not drFlexVol.IsCreateUcodeNull Then comadelimitedoptions += "Create_Ucode="
         If Not drFlexVol.IsCreateUcodeNull Then
+            comadelimitedoptions += "Create_Ucode="
             If drFlexVol.CreateUcode Then
                 comadelimitedoptions += "on,"
             Else
@@ -237,8 +238,8 @@ Public Class PortableModelUtils
             End If
         End If
 
-        If Not drFlexVol.IsConvertUcodeNull Then comadelimitedoptions += "Convert_Ucode="
         If Not drFlexVol.IsConvertUcodeNull Then
+            comadelimitedoptions += "Convert_Ucode="
             If drFlexVol.ConvertUcode Then
                 comadelimitedoptions += "on,"
             Else
@@ -246,8 +247,8 @@ Public Class PortableModelUtils
             End If
         End If
 
-        If Not drFlexVol.IsNVFailNull Then comadelimitedoptions += "NVFail="
         If Not drFlexVol.IsNVFailNull Then
+            comadelimitedoptions += "NVFail="
             If drFlexVol.NVFail Then
                 comadelimitedoptions += "on,"
             Else
