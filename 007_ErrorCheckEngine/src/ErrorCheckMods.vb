@@ -425,10 +425,9 @@ Friend Module ErrorCheck_Volumes
             GUITabRef = "Flexvol"
             currentVolumeQtreesize = 0
             currentVolumeLUNsize = 0
-            ' GetVolumeSubContainerSize is called twice with the volume's FractionalReserve percentage as
-            ' a fraction. The
-            ' result of the True call is stored as the LUN total and the result of the False call
-            ' as the qtree total.
+            ' GetVolumeSubContainerSize is called twice with the volume's FractionalReserve percentage
+            ' as a fraction. The result of the True call is stored as the LUN total and the result of
+            ' the False call as the qtree total.
             currentVolumeLUNsize = DBHelper.GetVolumeSubContainerSize(flexvol.FlexVolID, flexvol.FractionalReserve / 100, True)
             currentVolumeQtreesize = DBHelper.GetVolumeSubContainerSize(flexvol.FlexVolID, flexvol.FractionalReserve / 100, False)
 

@@ -147,8 +147,7 @@ Partial Public Class frmProjects
             Dim mpNewAppt As New pluginAPI.MyPortfolioAppointment(CType(tNode.Tag, pluginAPI.MyPortfolioNode))
             ' The name is taken from the control's Text, then trimmed; " Kickoff " yields
             ' "Kickoff".
-            Dim sTemp As String = dlgProjectAppointment.tbAppointmentName.Text
-            sTemp = Trim(sTemp)
+            Dim sTemp As String = Trim(dlgProjectAppointment.tbAppointmentName.Text)
             mpNewAppt.Label = sTemp
             mpNewAppt.DateTime = dlgProjectAppointment.dtpAppointmentDate.Value
             mpNewAppt.RemindMe = dlgProjectAppointment.cbRemindMe.Checked

@@ -533,8 +533,7 @@ Partial Public Class frmProjects
         frmProject.ShowDialog(parentWnd)
         If Len(Trim(frmProject.tbProjectName.Text)) > 0 Then
             ' The entered name is read from the text box and then trimmed.
-            Dim str As String = frmProject.tbProjectName.Text
-            str = Trim(str)
+            Dim str As String = Trim(frmProject.tbProjectName.Text)
 
             Dim tnProject As TreeNodeAdv
             ' The model folder is attached to parentNode. Its tree node is added under whichever

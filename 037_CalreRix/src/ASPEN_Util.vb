@@ -720,7 +720,7 @@ Public Module ASPEN_Util
         ' The time stamp is passed as the version, so the name becomes
         ' Company_Project_<stamp>.bak.ads; the parts are zero-padded, so month 3, day 7 at
         ' 9:05:02 contributes "0307_090502" after the year.
-        Dim mySaveFileName As String = GenerateSaveFileName(Basedir, Company, Project, CStr(curTime.Year) + curTime.Month.ToString("00") + curTime.Day.ToString("00") + "_" + curTime.Hour.ToString("00") + curTime.Minute.ToString("00") + curTime.Second.ToString("00") + ".bak")
+        Dim mySaveFileName As String = GenerateSaveFileName(Basedir, Company, Project, curTime.ToString("yyyyMMdd_HHmmss", Globalization.CultureInfo.InvariantCulture) + ".bak")
         Dim myBackupFileName As String = myBackupDir + "\" + mySaveFileName
         If Not Directory.Exists(FixFileName(myBackupDir)) Then Directory.CreateDirectory(FixFileName(myBackupDir))
         Dim di As New DirectoryInfo(FixFileName(myBackupDir))
