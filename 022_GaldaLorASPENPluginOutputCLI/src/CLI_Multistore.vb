@@ -130,9 +130,10 @@ Module CLI_Multistore
 				If row.Name <> "vfiler0" Then
 					' find out the name of the source vfiler the table has the vfilerid of the source vfiler, but not the actual name 
 					Dim sourceVF = FilerDS.MultiStore.FindByvFilerID(row.SourceVFilerID).Name
-					' For example, source vfiler vf1 and a DR row on filer f2 give "vfiler dr
-					' configure vf1@f2", written to f2's command file.
-					command = "vfiler dr configure " & sourceVF & "@" & filername
+					Dim sourceFiler = helper.GetHostnamebyFilerID(FilerDS.MultiStore.FindByvFilerID(row.SourceVFilerID).FilerID)
+					' For example, source vfiler vf1 on filer f1 and a DR row on filer f2 give
+					' "vfiler dr configure vf1@f1", written to f2's command file.
+					command = "vfiler dr configure " & sourceVF & "@" & sourceFiler
 					print_to_file(fName, command)
 				End If
 			End If

@@ -30,6 +30,11 @@ Public Class AutoSaveProject
     ''' file on disk and is what SaveFile writes.
     ''' </summary>
     Private filerDS As FilerDataSet
+    ''' <summary>
+    ''' The context of the thread that called AutoSave, which owns the dataset; the comparison and
+    ''' the save run there, never beside an edit.
+    ''' </summary>
+    Private ownerContext As SynchronizationContext
 
     Public Sub New()
     End Sub
@@ -38,6 +43,7 @@ Public Class AutoSaveProject
     Public Sub AutoSave(ByVal filerDS As FilerDataSet)
 
         Me.filerDS = filerDS
+        Me.ownerContext = If(SynchronizationContext.Current, New SynchronizationContext())
         Me.workerThread = New Thread(AddressOf Me.AutoSaveThread)
         Me.workerThread.Start()
 
@@ -58,10 +64,12 @@ Public Class AutoSaveProject
 
                 SaveFileName = GenerateSaveFilePath(CStr(ASPEN_Settings.Item("OutputPath")), Me.CompanyName, Me.ProjectName, "")
                 If (FirstTime = False) Then
-                    isUpdated = CBool(Me.isProjectUpdated(Me.SaveFileName))
-                    If (isUpdated) Then
-                        Me.Save_ASPEN_File(Me.SaveFileName)
-                    End If
+                    Me.ownerContext.Send(Sub(state)
+                                             isUpdated = CBool(Me.isProjectUpdated(Me.SaveFileName))
+                                             If (isUpdated) Then
+                                                 Me.Save_ASPEN_File(Me.SaveFileName)
+                                             End If
+                                         End Sub, Nothing)
                 End If
                 FirstTime = False
             End If

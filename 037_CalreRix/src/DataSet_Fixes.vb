@@ -292,6 +292,9 @@ Public Module DataSet_Fixes
             Dim i As Integer
             Dim ontapSize As Long
             For Each AggregateRow In filerDS.Aggregate.Rows
+                ' An aggregate that already has a group with disks keeps its groups, so a reopened
+                ' project is not given them twice.
+                If AggregateRow.GetRaidGroupRows.Any(Function(rg) rg.GetRaidGroupDisksRows.Length > 0) Then Continue For
                 ' This is a ceiling division. For example, 30 disks with RGSize 14 give 30 \ 14 =
                 ' 2 plus 1 for the remainder of 2, so 3 groups.
                 NRGPerAggr = AggregateRow.Disks \ AggregateRow.RGSize

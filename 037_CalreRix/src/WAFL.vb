@@ -444,7 +444,7 @@ Public Module WAFL
     'this method was moved from class ONTAP_RAIDGroup
     'and is used to return usable size of disks for given usecase.
     'this support mixed size RAID groups.
-    Public Function CalculateDisksUsableSize(ByVal DiskModel As String, ByVal DiskCount As Long, ByVal RGSize As Long, ByVal RaidType As String, ByVal SnapReserve As Double, ByVal SyncMirrored As Boolean, ByVal filerDS As FilerDataSet, Optional ByVal unit As String = "MB", Optional ByVal includeParityDisks As Boolean = True) As UInteger
+    Public Function CalculateDisksUsableSize(ByVal DiskModel As String, ByVal DiskCount As Long, ByVal RGSize As Long, ByVal RaidType As String, ByVal SnapReserve As Double, ByVal SyncMirrored As Boolean, ByVal filerDS As FilerDataSet, Optional ByVal unit As String = "MB", Optional ByVal includeParityDisks As Boolean = True) As ULong
         'if includeParityDisks false, we try to let UseObj kows how many usable disks does this CL can be, or how much can be used for sizing
         'below here includes same code as class ONTAP_RAIDGROUP -- does something just like that for one RAID group.
         'this funtion takes a physical disk model in non vSeries filer as a parameter and return approx usable size of the disk

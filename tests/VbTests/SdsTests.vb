@@ -78,6 +78,10 @@ Public Class SdsTests
     <Fact>
     Public Sub NewProject_SavedAndReopened_BackupGoesToItsOwnFolder()
         Dim f = NewDesign()
+        ' An older project's raid group without disk rows.
+        Dim rg = f.project.FilerDS.RaidGroup.NewRaidGroupRow()
+        rg.AggregateID = f.project.FilerDS.Aggregate(0).AggregateID : rg.RGSize = 16
+        f.project.FilerDS.RaidGroup.AddRaidGroupRow(rg)
         f.SaveProject()
         Dim g As New frmSDSProject(plugin, Nothing)
         g.OpenProject(f.projectFile)
@@ -91,6 +95,10 @@ Public Class SdsTests
         Dim back As New FilerDataSet()
         back.ReadXml(f.projectFile)
         Assert.Equal("aggr2", back.Aggregate(0).Name)
+        ' The aggregate's groups were built once, and opening again adds none.
+        Dim h As New frmSDSProject(plugin, Nothing)
+        h.OpenProject(f.projectFile)
+        Assert.Equal(2, h.project.FilerDS.RaidGroup.Count)
     End Sub
 
     <Fact>
@@ -99,6 +107,9 @@ Public Class SdsTests
         ' 14 disks RAID-DP: 12 data disks of 278,528 MB right-sized, less WAFL and snap reserves.
         Dim usable As ULong = New SpaceCalculator(f.project.FilerDS).AggrUsableSize(f.project.FilerDS.Aggregate(0))
         Assert.InRange(usable, CULng(12 * 278528 * 0.8), CULng(12 * 278528))
+        ' 28 disks in KB pass 2^32.
+        f.project.FilerDS.Aggregate(0).Disks = 28
+        Assert.True(New SpaceCalculator(f.project.FilerDS).AggrUsableSize(f.project.FilerDS.Aggregate(0), "KB") > UInteger.MaxValue)
     End Sub
 
     <Fact>
@@ -126,8 +137,16 @@ Public Class SdsTests
         Dim f = NewDesign()
         Dim seen As New List(Of String)
         Dim t = AnswerDialogs(seen)
+        ' fas2 holds the DR copy of fas1's vfiler vf1.
+        Dim ds = f.project.FilerDS
+        Dim fas2 = ds.Filer.NewFilerRow()
+        fas2.ClusterID = ds.StorageSystem(0).ClusterID : fas2.Hostname = "fas2" : fas2.Model = "FAS3070" : fas2.ONTAPVersion = "7.3" : fas2.CFMode = "single_image"
+        ds.Filer.AddFilerRow(fas2)
+        Dim vf1 = ds.MultiStore.AddMultiStoreRow(ds.Filer(0), "vf1", ds.IPSpace.AddIPSpaceRow("default-ipspace", ds.Filer(0), "", ""), "192.0.2.5", "e0a", ds.FlexVol(0), True, True, False, False, False, False, False, Nothing)
+        ds.MultiStore.AddMultiStoreRow(fas2, "vf1", Nothing, "", "", Nothing, True, True, False, False, False, False, True, vf1)
         f.WriteCLIScripts()
         t.Stop()
+        Assert.Contains("vfiler dr configure vf1@fas1", File.ReadAllLines(Path.Combine(outDir, "Acme", "Lab", "CLI Scripts", "fas2_cmds.txt")))
         Dim lines = File.ReadAllLines(Path.Combine(outDir, "Acme", "Lab", "CLI Scripts", "fas1_cmds.txt"))
         Assert.Contains("aggr create aggr1 -t raid_dp -r 16 14", lines)
         Assert.Contains("snap reserve -A aggr1 5", lines)
