@@ -2,7 +2,7 @@
  * Base wizard page for one space-saving feature of a use case, showing a title, a description and
  * an edit control of labelled inputs. Subclasses supply tooltip and description text through the
  * virtual getters and expose their on/off flag through OptionsEnabled. Options reads the
- * provisioning options straight from the use case, so it needs a non-null use case.
+ * provisioning options straight from the use case, and is null when there is no use case.
  */
 using System;
 using System.ComponentModel;
@@ -57,7 +57,7 @@ namespace GaldaLor.Synergy.EfficiencyPlugin.Interface
 
         protected UseCaseProvisioningOptions Options
         {
-            get { return UseCase.WorkloadProvisioningOptions; }
+            get { return UseCase?.WorkloadProvisioningOptions; }
         }
 
         #endregion properties

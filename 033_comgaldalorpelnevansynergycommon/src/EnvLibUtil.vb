@@ -89,7 +89,7 @@ Public Class EnvLibUtil
         If strXmlData.Length <= 0 Then Return pr
 
         Dim IU As InternetUtil = InternetUtil.Instance
-        IU.setHttpsCallback(Nothing) 'Do not validate the SSL certificate on the Environments Library Proxy Server
+        IU.setHttpsCallback(Nothing) 'The Environments Library Proxy Server's certificate must validate without errors
 
         ' Prepare the data to post
         Dim strData As String = String.Format("data={0}", HttpUtility.UrlEncode(strXmlData))

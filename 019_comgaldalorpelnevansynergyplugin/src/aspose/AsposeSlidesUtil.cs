@@ -229,8 +229,8 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.aspose {
 		}
 
 		/// <summary>
-		/// Only the first column is searched. The placeholder row gets lstRows[0]; entry i lands in
-		/// row nStartRow + i after AddRow. Each row fills min(columns, values) cells, so a 2-value
+		/// Only the first column is searched. The placeholder row gets lstRows[0], and each later
+		/// entry the row AddRow appends at the end. Each row fills min(columns, values) cells, so a 2-value
 		/// row in a 4-column table sets columns 0 and 1. An empty list leaves the placeholder but
 		/// still returns true.
 		/// </summary>
@@ -253,7 +253,7 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.aspose {
 						}
 						for (int j = 0; j < nNumColsForCopy; j++) {
 							// GetCell takes the column first, then the row.
-							Cell cell = table.GetCell(j, i + nStartRow);
+							Cell cell = table.GetCell(j, i == 0 ? nStartRow : table.RowsNumber - 1);
 							if (cell != null) {
 								setTableCellText(cell, arrRowValues[j]);
 							}

@@ -39,9 +39,8 @@ namespace com.galdalor.pelnevan.synergy.plugin.util.print {
         }
 
         /// <summary>
-        /// The first item is captured before the inserts; Print borrows its image and is hidden
-        /// when it is a ToolStripButton, so Print shows only when the strip's first item was some
-        /// other kind.
+        /// The first item is captured before the inserts; when it is a ToolStripButton, Print
+        /// borrows its image and that built-in button, which prints at once, is hidden.
         /// </summary>
         private void setupToolStrip() {
             ToolStrip tsMain = null;
