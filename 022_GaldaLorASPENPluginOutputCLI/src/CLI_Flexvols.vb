@@ -562,19 +562,19 @@ Module CLI_FlexVols
                         MyCreateUcode = True
                     Else
                         'see if the volume has LUNs if so set create_ucode to on.
-                        If GetSourceFlexVolRow(FilerDS, FlexVolRow).GetLUNRows.Length > 0 Then
+                        If FilerDS.FlexVol.FindByFlexVolID(FlexVolRow.FlexVolID).GetLUNRows.Length > 0 Then
                             MyCreateUcode = True
                         End If
                     End If
                 Else
                     'see if the volume has LUNs if so set create_ucode to on.
-                    If GetSourceFlexVolRow(FilerDS, FlexVolRow).GetLUNRows.Length > 0 Then
+                    If FilerDS.FlexVol.FindByFlexVolID(FlexVolRow.FlexVolID).GetLUNRows.Length > 0 Then
                         MyCreateUcode = True
                     End If
                 End If
             Else
                 'see if the volume has LUNs if so set create_ucode to on.
-                If GetSourceFlexVolRow(FilerDS, FlexVolRow).GetLUNRows.Length > 0 Then
+                If FilerDS.FlexVol.FindByFlexVolID(FlexVolRow.FlexVolID).GetLUNRows.Length > 0 Then
                     MyCreateUcode = True
                 End If
             End If
@@ -613,16 +613,4 @@ Module CLI_FlexVols
         Next
 
     End Sub
-
-    ''' <summary>
-    ''' Returns the row in the data set's FlexVol table that has the same key as the given copy.
-    ''' </summary>
-    Private Function GetSourceFlexVolRow(ByVal FilerDS As FilerDataSet, ByVal FlexVolRow As FilerDataSet.FlexVolRow) As FilerDataSet.FlexVolRow
-        Dim keyColumns As DataColumn() = FilerDS.FlexVol.PrimaryKey
-        Dim keyValues(keyColumns.Length - 1) As Object
-        For i As Integer = 0 To keyColumns.Length - 1
-            keyValues(i) = FlexVolRow(keyColumns(i).ColumnName)
-        Next
-        Return CType(FilerDS.FlexVol.Rows.Find(keyValues), FilerDataSet.FlexVolRow)
-    End Function
 End Module

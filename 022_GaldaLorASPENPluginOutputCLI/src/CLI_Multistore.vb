@@ -129,8 +129,9 @@ Module CLI_Multistore
 			If Not row.IsDRvFilerNull AndAlso row.DRvFiler Then
 				If row.Name <> "vfiler0" Then
 					' find out the name of the source vfiler the table has the vfilerid of the source vfiler, but not the actual name 
-					Dim sourceVF = FilerDS.MultiStore.FindByvFilerID(row.SourceVFilerID).Name
-					Dim sourceFiler = helper.GetHostnamebyFilerID(FilerDS.MultiStore.FindByvFilerID(row.SourceVFilerID).FilerID)
+					Dim sourceRow = FilerDS.MultiStore.FindByvFilerID(row.SourceVFilerID)
+					Dim sourceVF = sourceRow.Name
+					Dim sourceFiler = helper.GetHostnamebyFilerID(sourceRow.FilerID)
 					' For example, source vfiler vf1 on filer f1 and a DR row on filer f2 give
 					' "vfiler dr configure vf1@f1", written to f2's command file.
 					command = "vfiler dr configure " & sourceVF & "@" & sourceFiler
